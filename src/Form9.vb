@@ -1,0 +1,204 @@
+Imports System.IO
+imports System.Runtime.InteropServices
+Imports System.Xml
+Imports Newtonsoft.Json.Linq
+Imports Newtonsoft.Json
+Imports Ionic.Zip
+Public Class Form9
+    Dim urls As New ArrayList
+    Dim apppath As String = fentaVofrm.appPath
+    Dim tmpdir As String = apppath & "\tmp\ezip"
+    Public addon_name As String
+    Private Sub readxml()
+        ListBox1.Items.Clear()
+        urls.Clear()
+        Dim url As Object = "http://addons.example/TeldeVik/teldevik.xml"
+
+        Dim doc As New XmlDocument
+
+        Dim url2 As String = String.Empty
+
+        doc.Load(url)
+        Dim cont, nm As String
+        Dim xPushnode As XmlElement
+        Dim xnode As XmlElement
+
+        Dim y As XmlNodeList
+        Dim z As XmlNodeList
+        y = doc.GetElementsByTagName("plugins")
+        For Each xPushnode In y
+
+            cont = xPushnode.Attributes.ItemOf("cont").Value
+            If cont = LCase(fentaVofrm.sectionscmb.SelectedItem) Then
+
+                z = xPushnode.GetElementsByTagName("plugin")
+                For Each xnode In z
+
+                    nm = xnode.Attributes.ItemOf("name").Value
+                    url2 = (xnode.Item("url").InnerText.ToString)
+                    Try
+                        urls.Add(url2)
+                        ListBox1.Items.Add(nm)
+                    Catch
+                    End Try
+
+                Next
+            End If
+
+        Next
+        urls.Sort()
+
+        Dim str = fentaVofrm.addonslst.SelectedItem
+
+        If str IsNot Nothing Then
+
+            For Each i As Object In ListBox1.Items
+                If InStr(CStr(i), CStr(str)) Then
+                    ListBox1.SelectedItem = i
+                    Exit Sub
+                End If
+            Next i
+
+        End If
+
+    End Sub
+    Sub Extract(ByVal ZipToUnpack As String, ByVal UnpackDirectory As String)
+
+        Using zip As ZipFile = ZipFile.Read(ZipToUnpack)
+
+            Dim e As ZipEntry
+
+            For Each e In zip
+
+                e.Extract(UnpackDirectory, ExtractExistingFileAction.OverwriteSilently)
+
+            Next
+
+        End Using
+    End Sub
+    Private Sub extract_package(ByVal src)
+        Dim strsrc As String = CStr(src)
+
+        Using zip As ZipFile = New ZipFile
+
+            zip.ExtractAll(src, ExtractExistingFileAction.OverwriteSilently)
+            Dim tmpfolder As String = fentaVofrm.appPath & "\addons\" + LCase(fentaVofrm.sectionscmb.SelectedItem) + "\"
+            zip.Save(tmpfolder)
+
+        End Using
+    End Sub
+    Private Sub Form9_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Me.Show()
+
+
+        Label1.Text = "Please wait.."
+        Application.DoEvents()
+        readxml()
+        Label1.Text = " "
+
+    End Sub
+    Private Sub downloadfile()
+        If ListBox1.SelectedIndex < 0 Then Exit Sub
+        Label1.Text = "Please wait..."
+        Application.DoEvents()
+        Dim url As String = urls(ListBox1.SelectedIndex)
+
+        Dim myWebClient As New Net.WebClient
+        Dim filename As String = IO.Path.GetFileName(url)
+        filename = fentaVofrm.appPath & "\packages\" & filename
+
+        myWebClient.DownloadFile(url, filename)
+
+        Dim tmppath As String = fentaVofrm.appPath & "\tmp\ezip\" + LCase(fentaVofrm.sectionscmb.SelectedItem)
+        IO.Directory.CreateDirectory(tmppath)
+        Dim isextracted As Boolean = extractzip1(filename)
+
+        If isextracted = True Then
+            Label1.Text = "addon installed successfully"
+        Else
+            Label1.Text = "Failed to install addon"
+        End If
+
+
+    End Sub
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+
+    End Sub
+
+    Function UnZip(ByVal src As String)
+        'Beginning of try block
+        Try
+            'declare objects Shell and Output Folder(dst)
+            Dim Shell As Shell32.Shell
+            Dim dst As Shell32.Folder
+            Dim ZipFile As Shell32.Folder
+
+            Shell = New Shell32.Shell()
+
+            Dim addon_name As String = Path.GetFileName(src).Split("_")(0)
+            Dim addon_resol As String = Path.GetFileName(src).Split("_")(1)
+
+            If Directory.Exists(tmpdir) Then
+                removedir(tmpdir)
+                Try
+                    IO.directory.Delete(tmpdir, True)
+                Catch
+
+                End Try
+
+            End If
+            Try
+                IO.Directory.CreateDirectory(tmpdir & "\extracted_files")
+            Catch
+            End Try
+            dst = Shell.NameSpace(tmpdir & "\extracted_files")
+            'ZipFile is gettin created here to be used for the extraction commang
+            ZipFile = Shell.NameSpace(src)
+
+            'this command copies the files from ZipFile to dst 
+            dst.CopyHere(ZipFile.Items, 4)
+            Dim tmpaddonfolder = tmpdir & "\" & addon_name
+            If Directory.Exists(tmpaddonfolder) Then
+
+
+                removedir(tmpaddonfolder)
+
+            End If
+            Dim extractedaddon As Object = apppath & "\tmp\ezip\extracted_files\usr\lib\enigma2\python\Plugins\Extensions\TeldeVik\addons\" & addon_name
+            Dim mytmpfolder As String = tmpdir & "\" & addon_name & "\"
+            IO.Directory.CreateDirectory(mytmpfolder)
+
+            My.Computer.FileSystem.CopyDirectory(extractedaddon, mytmpfolder, True)
+
+
+            If Directory.Exists(apppath & "\addons\" & addon_name & "\" & addon_resol) Then
+                removedir(apppath & "\addons\" & addon_name & "\" & addon_resol)
+
+            End If
+
+            My.Computer.FileSystem.CopyDirectory(mytmpfolder, apppath & "\addons\" & addon_name, True)
+
+            Label1.Text = "Archive extracted successfully"
+
+            fentaVofrm.getaddons()
+
+            fentaVofrm.sectionscmb.SelectedItem = addon_name
+
+            fentaVofrm.addonslst.SelectedItem = addon_resol
+            Return tmpdir
+
+
+        Catch ex As Exception
+            Label1.Text = ex.Message
+            MsgBox(ex.Message)
+            UnZip = Nothing
+        End Try
+
+    End Function
+
+    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
+        downloadfile()
+
+    End Sub
+End Class
