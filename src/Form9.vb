@@ -140,7 +140,7 @@ Public Class Form9
             Dim addon_resol As String = Path.GetFileName(src).Split("_")(1)
 
             If Directory.Exists(tmpdir) Then
-                removedir(tmpdir)
+                Module2.removedir(tmpdir)
                 Try
                     IO.directory.Delete(tmpdir, True)
                 Catch
@@ -162,7 +162,7 @@ Public Class Form9
             If Directory.Exists(tmpaddonfolder) Then
 
 
-                removedir(tmpaddonfolder)
+                Module2.removedir(tmpaddonfolder)
 
             End If
             Dim extractedaddon As Object = apppath & "\tmp\ezip\extracted_files\usr\lib\enigma2\python\Plugins\Extensions\TeldeVik\addons\" & addon_name
@@ -173,7 +173,7 @@ Public Class Form9
 
 
             If Directory.Exists(apppath & "\addons\" & addon_name & "\" & addon_resol) Then
-                removedir(apppath & "\addons\" & addon_name & "\" & addon_resol)
+                Module2.removedir(apppath & "\addons\" & addon_name & "\" & addon_resol)
 
             End If
 

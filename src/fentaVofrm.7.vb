@@ -358,7 +358,7 @@ Partial Public Class fentaVofrm
 
     End Sub
 
-    Private Sub BranovioRepoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BranovioRepoToolStripMenuItem.Click
+    Private Sub BranovioRepoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TunisiasatRepoToolStripMenuItem.Click
         Dim url1 As String = "http://addon-repo.example/TeldeVik/repo/repository.TeldeVik/"
 
         If url1.StartsWith("http") Then
