@@ -686,6 +686,10 @@ Partial Public Class fentaVofrm
 
     End Sub
 
+    Private Sub ExitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem1.Click
+        Me.Close()
+    End Sub
+
     Private Sub CreateNewAddonsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CreateNewAddonsToolStripMenuItem.Click
         Dim frm As New newfrm
         frm.ShowDialog()
