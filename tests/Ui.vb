@@ -1,0 +1,114 @@
+Imports System.Reflection
+
+''' <summary>
+''' Drives the program's windows from a test: a fresh main window through the program's default
+''' instance, handlers called by name, and answers for the modal windows that a handler opens.
+''' </summary>
+Friend Module Ui
+    Public ReadOnly Property AppPath As String
+        Get
+            Return Application.StartupPath
+        End Get
+    End Property
+
+    Public ReadOnly Property Settings As fentaVo.My.MySettings
+        Get
+            Return fentaVo.My.MySettings.Default
+        End Get
+    End Property
+
+    ''' <summary>The main window as the program starts it, shown with the python path set to a folder.</summary>
+    Public Function Main(Optional section As String = Nothing, Optional debugmode As Boolean = False) As fentaVofrm
+        fentaVo.My.MyProject.Forms.fentaVofrm = Nothing
+        For Each p As System.Configuration.SettingsProperty In Settings.Properties
+            Settings(p.Name) = ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(CStr(p.DefaultValue))
+        Next
+        Settings.pythonpath = Path.Combine(AppPath, "tmp")
+        Settings.debugmode = debugmode
+        Settings.lastsection_index = -1
+        Settings.lastaddon_index = -1
+        Dim app As New fentaVo.My.MyApplication
+        CallPrivate(app, "OnCreateMainForm")
+        Dim frm As fentaVofrm = GetType(Microsoft.VisualBasic.ApplicationServices.WindowsFormsApplicationBase).GetProperty("MainForm", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(app)
+        frm.Show()
+        Application.DoEvents()
+        If section IsNot Nothing Then frm.sectionscmb.SelectedItem = section
+        Return frm
+    End Function
+
+    ''' <summary>Calls a window's event handler, private or not, as a click would.</summary>
+    Public Sub Click(target As Object, handler As String)
+        target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, New Object() {target, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Calls a private method of the program by name.</summary>
+    Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf target Is Type, CType(target, Type), target.GetType())
+        Dim m = t.GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.Static)
+        Return m.Invoke(If(TypeOf target Is Type, Nothing, target), args)
+    End Function
+
+    ''' <summary>
+    ''' Answers the modal windows that open while the test goes on, in order: each answer gets the
+    ''' window (a program window, a message box or an input box) and must close it.
+    ''' </summary>
+    Public Sub Answer(ParamArray answers() As Action(Of Form))
+        Dim pending As New Queue(Of Action(Of Form))(answers)
+        Dim seen As New HashSet(Of Form)
+        For Each f As Form In Application.OpenForms
+            seen.Add(f)
+        Next
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If seen.Contains(f) OrElse Not f.Visible Then Continue For
+                                   seen.Add(f)
+                                   If pending.Count = 0 Then t.Stop() : Return
+                                   pending.Dequeue()(f)
+                                   If pending.Count = 0 Then t.Stop()
+                                   Return
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    ''' <summary>Presses the button with this text (message boxes: "OK", "Yes", "No").</summary>
+    Public Function Press(text As String) As Action(Of Form)
+        Return Sub(f) FindAll(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
+    End Function
+
+    ''' <summary>Types the text into an input box and presses OK.</summary>
+    Public Function Type(text As String) As Action(Of Form)
+        Return Sub(f)
+                   FindAll(Of TextBox)(f).First().Text = text
+                   Press("OK")(f)
+               End Sub
+    End Function
+
+    Public Function FindAll(Of T As Control)(root As Control) As List(Of T)
+        Dim found As New List(Of T)
+        For Each c As Control In root.Controls
+            If TypeOf c Is T Then found.Add(CType(c, T))
+            found.AddRange(FindAll(Of T)(c))
+        Next
+        Return found
+    End Function
+
+    ''' <summary>A section folder made anew, with an add-on folder for each name (addon.xml at version 1.0.0).</summary>
+    Public Function MakeSection(section As String, ParamArray addons() As String) As String
+        Dim dir As String = Path.Combine(AppPath, "addons", LCase(section))
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        For Each a In addons
+            MakeAddon(Path.Combine(dir, a), a)
+        Next
+        Return dir
+    End Function
+
+    Public Sub MakeAddon(dir As String, id As String, Optional version As String = "1.0.0")
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(dir, "addon.xml"), "<?xml version=""1.0"" encoding=""UTF-8""?>" & vbCrLf &
+            "<addon id=""" & id & """ name=""" & id & " title"" version=""" & version & """ provider-name=""tester"">" & vbCrLf &
+            "  <extension point=""xbmc.addon.metadata""><description>about " & id & "</description></extension>" & vbCrLf & "</addon>")
+    End Sub
+End Module
