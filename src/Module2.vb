@@ -119,11 +119,11 @@ Module Module2
         Dim textsize As String = "textsize==20"
         Dim infbarforecolor As String = "infobar_forecolor==#00ffe875"
         Dim infobarcolor As String = "infobar_color==#00ffe875"
-        Dim style As String = "thumbnails"
-        Dim fanart As String = "True"
+        Dim style As String = "style==thumbnails"
+        Dim fanart As String = "fanart==True"
         Dim mediatype As String = "video"
-        Dim downloadimageby As String = "thread"
-        Dim autonext As String = "False"
+        Dim downloadimageby As String = "downloadimage_by==thread"
+        Dim autonext As String = "autonext==False"
         Dim newline As String = vbNewLine
         ' Values from an existing params file replace the defaults above. When several lines
         ' match, the last one wins.
