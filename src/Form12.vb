@@ -231,7 +231,7 @@ Public Class Form12
 
     Private Sub Button6_Click(sender As System.Object, e As System.EventArgs) Handles Button6.Click
         uploadrepo()
-        listfiles2("/TeldeVik/repo/", repolist)
+        listfiles2("/TeldeVik/repo/", serverrep)
     End Sub
 
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click

@@ -55,7 +55,7 @@ Public Class Form15
 
             End Try
 
-            stream = Environment.NewLine & "iptv;" & IO.Path.GetFileName(streamlink) & ";" & streamlink
+            stream = Environment.NewLine & "iptv;" & name & ";" & streamlink
 
             My.Computer.FileSystem.WriteAllText(localfile, stream, True)
             mySession.PutFiles(localfile, remotefile).Check()
