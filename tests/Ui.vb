@@ -50,7 +50,8 @@ Friend Module Ui
 
     ''' <summary>
     ''' Answers the modal windows that open while the test goes on, in order: each answer gets the
-    ''' window (a program window, a message box or an input box) and must close it.
+    ''' window (a program window, a message box or an input box) and must close it. A window that an
+    ''' answer itself opens needs an Answer of its own, set up inside that answer.
     ''' </summary>
     Public Sub Answer(ParamArray answers() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(answers)
