@@ -306,7 +306,7 @@ Public Class Form8
         'add server
 
         Dim servers() As String
-        Dim pos As Integer = ListBox1.FindString(ComboBox4.Text & ":")
+        Dim pos As Integer = ListBox1.FindString(ComboBox4.Text & ",")
         Dim myMsgBoxResult As MsgBoxResult
 
         If ComboBox1.Text = "" Or ComboBox2.Text = "" Or ComboBox4.Text = "" Then

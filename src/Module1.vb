@@ -57,10 +57,10 @@ Module Module1
     Public Function ResizeImagefromfile(srcimagefile As String, destimagefile As String, ByVal iwidth As Integer, ByVal iheight As Integer)
         Try
 
-            Dim zimg As Image = Image.FromFile(srcimagefile)
+            Dim zimg As Image = Image.FromFile(srcimagefile.Replace("\", "/"))
             Dim Img As Image = ResizeImage(zimg, iwidth, iheight)
             zimg = Nothing
-            Img.Save(destimagefile)
+            Img.Save(destimagefile.Replace("\", "/"))
             Img = Nothing
 
         Catch ex As Exception

@@ -256,9 +256,10 @@ Module Module2
         ' along with this one.
         removedir(Application.StartupPath + "\tmp\ezip\extracted_files\usr")
         Dim dirname = IO.Path.GetFileName(src)
-        ' The file name must contain an underscore, or the index at the next line throws. For
+        ' A file name without an underscore names no group and add-on, so nothing is installed. For
         ' example, movies_foo_2 gives group movies and name foo; text after the second underscore
         ' is ignored.
+        If Not dirname.Contains("_") Then Return Nothing
         Dim group = dirname.Split("_")(0)
         Dim name = dirname.Split("_")(1)
         Dim destpath As String = Application.StartupPath + "\addons\" + group
@@ -287,11 +288,12 @@ Module Module2
         fentaVofrm.sectionscmb.SelectedItem = group
         fentaVofrm.addonslst.SelectedItem = name
        
-        ' True only when the named addon folder exists after the copy.
+        ' True only when the named addon folder exists after the copy, else Nothing, which zipfrm
+        ' reports as a failure and Form9 reads as False.
         If IO.Directory.Exists(destpath + "\\" + name) Then
             return True
         Else
-            return false 
+            Return Nothing
         End If
 
     End Function
@@ -302,9 +304,6 @@ Module Module2
 
         Dim dirname = IO.Path.GetFileName(src)
         Dim fdir As String = Application.StartupPath + "\addons\" + LCase(zipfrm.ComboBox1.SelectedItem)
-        ' Every addon in the selected section is deleted before extraction, even if the archive
-        ' then fails to read.
-        removedir(fdir)
         Try
 
             Using zipobj As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(src)

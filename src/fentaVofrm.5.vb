@@ -414,7 +414,7 @@ Partial Public Class fentaVofrm
 
                     'var name will change as select button is pressed
                     clean_name = cleancolor(par(2))
-                    var_name = clean_name
+                    jvalues(1) = clean_name
                 End If
 
                 If par(1) = "url" Then
@@ -664,8 +664,7 @@ Partial Public Class fentaVofrm
 
 
     Private Sub InstallAddonFromArchiveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InstallAddonFromArchiveToolStripMenuItem.Click
-        Dim frm As New zipfrm
-        frm.ShowDialog()
+        zipfrm.ShowDialog()
         addonslst.Items.Clear()
         getaddons()
     End Sub

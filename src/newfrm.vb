@@ -196,8 +196,8 @@ Public Class newfrm
 
             Label5.ForeColor = Color.DarkRed
             fentaVofrm.getaddons()
-            fentaVofrm.sectionscmb.SelectedItem = sectionscmb
-            fentaVofrm.addonslst.SelectedItem = TextBox1
+            fentaVofrm.sectionscmb.SelectedItem = sectionscmb.SelectedItem
+            fentaVofrm.addonslst.SelectedItem = TextBox1.Text
             ' The rating is stored as the number of stars, not the text, e.g. "****" is written as
             ' "rating==4".
             create_newparamsfile(destdir, "subsection==" + subsectioncmb.Text, "group==" + cmbgroup.Text, "rating==" + cmbratings.Text.Length.ToString, "baseurl==" + TextBox6.Text.ToString)
