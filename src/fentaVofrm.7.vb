@@ -485,7 +485,7 @@ Partial Public Class fentaVofrm
             Dim imname As String = mindex & ".png"
             Dim d As Integer = 1
             ' The img subfolder must already exist; Image.Save does not create folders.
-            Dim imagefile As String = Application.StartupPath + "\addons\" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imname
+            Dim imagefile As String = Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imname
             ' If the PictureBox has no image, this throws and the message box shows the error.
             PictureBox1.Image.Save(imagefile, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
@@ -505,7 +505,7 @@ Partial Public Class fentaVofrm
             Dim mindex As Integer = menulst.SelectedIndex
             Dim imname As String = mindex & ".png"
             Dim d As Integer = 1
-            Dim imagefile As String = Application.StartupPath + "\addons\" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imname
+            Dim imagefile As String = Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imname
             ' This is the same save as the menu item, except that success is reported in
             ' statuslbl.
             PictureBox1.Image.Save(imagefile, System.Drawing.Imaging.ImageFormat.Png)

@@ -54,16 +54,11 @@ Partial Public Class fentaVofrm
         Try
             Dim num = menulst.SelectedIndex
             Dim imgname = getjparams(menu_data, menulst)(2)
-            If PictureBox1.Image Is Nothing Then
-
-            Else
-                PictureBox1.Image.Dispose()
-            End If
             Dim num1 = 1
-            Dim dst = Application.StartupPath + "\addons\" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imgname
-            PictureBox1.Image.Save(imgname, ImageFormat.Jpeg)
-            statuslbl.Text = "picture saved as " + imgname
-            PictureBox1.BackgroundImage = System.Drawing.Bitmap.FromFile(imgname)
+            Dim dst = Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imgname
+            PictureBox1.Image.Save(dst, ImageFormat.Jpeg)
+            statuslbl.Text = "picture saved as " + dst
+            PictureBox1.BackgroundImage = System.Drawing.Bitmap.FromFile(dst)
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
         End Try
