@@ -1,0 +1,193 @@
+''' <summary>
+''' Add addon from the index and check for updates against the web stand-in; the packages log and
+''' the Kodi repo menus.
+''' </summary>
+Public Class WebRepoTests
+    <Fact>
+    Public Sub AddAddonFromTheIndexDownloadsAndInstallsTheChosenZip()
+        MakeSection("Sport")
+        LinkSection("Sport")
+        Using z As New Ionic.Zip.ZipFile
+            z.AddEntry("usr/lib/enigma2/python/Plugins/Extensions/TeldeVik/addons/Sport/alpha/default.py", "print 1")
+            z.Save(WebFile("http://addons.example/TeldeVik/files/Sport_alpha_1.0.zip"))
+        End Using
+        File.WriteAllText(WebFile("http://addons.example/TeldeVik/teldevik.xml"),
+            "<index><plugins cont=""movies""><plugin name=""film""><url>http://addons.example/TeldeVik/files/Movies_film_1.0.zip</url></plugin></plugins>" &
+            "<plugins cont=""sport""><plugin name=""zeta""><url>http://addons.example/TeldeVik/files/Sport_zeta_1.0.zip</url></plugin>" &
+            "<plugin name=""alpha""><url>http://addons.example/TeldeVik/files/Sport_alpha_1.0.zip</url></plugin></plugins></index>")
+        Dim frm = Main("Sport")
+        Dim listed As String() = Nothing
+        Dim label As String = Nothing
+        Answer(Sub(f)
+                   Dim w = CType(f, Form9)
+                   listed = w.ListBox1.Items.Cast(Of String).ToArray()
+                   w.ListBox1.SelectedItem = "alpha"
+                   Click(w, "Button2_Click")
+                   label = w.Label1.Text
+                   w.Close()
+               End Sub)
+        Click(frm, "Button1_Click")
+        Assert.Equal({"alpha", "zeta"}, listed)
+        Assert.Equal("addon installed successfully", label)
+        Assert.True(File.Exists(Path.Combine(AppPath, "packages", "Sport_alpha_1.0.zip")))
+        Assert.True(File.Exists(Path.Combine(AppPath, "addons", "sport", "alpha", "default.py")))
+        Assert.Contains("alpha", frm.addonslst.Items.Cast(Of String))
+        frm.Close()
+        File.Delete(Path.Combine(AppPath, "packages", "Sport_alpha_1.0.zip"))
+        MakeSection("Sport")
+    End Sub
+
+    <Fact>
+    Public Sub CheckForUpdatesOffersANewerVersionAndSaysWhenThereIsNone()
+        Dim url = "http://updates.example/TSplugins/fentaVo/version"
+        Dim said As New List(Of String)
+        File.WriteAllText(WebFile(url), "fentaVo_17.3.0_10-10-2019")
+        Dim frm = Main("Movies")
+        Answer(Noting(said, "Yes"))
+        Click(frm, "CheckForUpdatesToolStripMenuItem_Click")
+        Pump(Function() frm.IsDisposed)
+        Assert.Equal({"New version 17.3.0 is available,install now?"}, said)
+        ' updates.exe is not in the test folder: the start was attempted, then the window closed.
+        Assert.Equal("unable to open the file", frm.statuslbl.Text)
+        Assert.True(frm.IsDisposed)
+
+        File.WriteAllText(WebFile(url), File.ReadAllText(Path.Combine(AppPath, "version")))
+        frm = Main("Movies")
+        Answer(Noting(said, "OK"))
+        Click(frm, "CheckForUpdatesToolStripMenuItem_Click")
+        Pump(Function() said.Count = 2)
+        Assert.Equal("No updates available", said.Last())
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CheckForUpdatesComparesTheVersionThenTheDate()
+        ' The version file beside the exe is fentaVo_17.2.0_10-10-2019.
+        Dim frm = Main("Movies")
+        Dim said As New List(Of String)
+        Module1.user = True
+        Answer(Noting(said, "No"), Noting(said, "No"), Noting(said, "OK"), Noting(said, "OK"))
+        Module1.CheckForUpdates("fentaVo_17.3.0_10-10-2019")
+        Module1.CheckForUpdates("fentaVo_17.2.0_11-10-2019")
+        Module1.CheckForUpdates("<html>not found</html>")
+        Module1.CheckForUpdates("fentaVo_17.2.0_10-10-2019")
+        Module1.CheckForUpdates("fentaVo_17.1.0_09-10-2019")
+        Assert.Equal({"New version 17.3.0 is available,install now?", "New update 11-10-2019 is available,install now?", "No updates available", "No updates available"}, said)
+        Assert.False(frm.IsDisposed)
+        frm.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PackagesLogFileShowsNewAddons()
+        Dim log = Path.Combine(AppPath, "packages", "new_addons")
+        File.WriteAllText(log, "Title: alpha" & vbLf & "version: 1.0.0")
+        Dim frm = Main("Movies")
+        Dim shown As String = Nothing
+        Answer(Sub(f)
+                   shown = CType(f, logfrm).r1.Text
+                   f.Close()
+               End Sub)
+        Click(frm, "PackagesLogFileToolStripMenuItem_Click")
+        Assert.Equal("Title: alpha" & vbLf & "version: 1.0.0", shown)
+        frm.Close()
+        File.Delete(log)
+    End Sub
+
+    <Fact>
+    Public Sub CreatePackageForKodiZipsTheAddonWithItsIdRewritten()
+        Dim dir = MakeSection("Arabic", "alpha")
+        LinkSection("Arabic")
+        File.WriteAllText(Path.Combine(dir, "alpha", "default.py"), "def start(): pass" & vbLf)
+        Dim frm = Main("Arabic")
+        frm.addonslst.SelectedItem = "alpha"
+        Dim said As New List(Of String)
+        Answer(Noting(said, "OK"))
+        Click(frm, "CreatePackageForKodiToolStripMenuItem_Click")
+        Dim zip = Path.Combine(AppPath, "repo", "packages", "plugin.video.alpha-1.0.0.zip")
+        Using z = Ionic.Zip.ZipFile.Read(zip), xml As New MemoryStream, py As New MemoryStream
+            z("plugin.video.alpha/addon.xml").Extract(xml)
+            z("plugin.video.alpha/default.py").Extract(py)
+            Assert.Contains("id=""plugin.video.alpha""", Text.Encoding.UTF8.GetString(xml.ToArray()))
+            Assert.EndsWith("start()", Text.Encoding.UTF8.GetString(py.ToArray()))
+        End Using
+        Assert.StartsWith("Package created", said.Single())
+        frm.Close()
+        File.Delete(zip)
+        Directory.Delete(Path.Combine(AppPath, "repo", "packages", "plugin.video.alpha"), True)
+        MakeSection("Arabic")
+    End Sub
+
+    <Fact>
+    Public Sub AddPackageToRepoCopiesTheKodiAddonLogsItAndWritesTheRepoBatch()
+        Dim kodi = Path.Combine(AppPath, "tmp", "kodi")
+        MakeAddon(Path.Combine(kodi, "addons", "plugin.video.kx"), "plugin.video.kx")
+        Dim frm = Main("Movies")
+        frm.kodipath = kodi
+        Dim said As New List(Of String)
+        Answer(Noting(said, "OK"))
+        Click(frm, "AddPackageToRepoToolStripMenuItem_Click")
+        Assert.Equal("Kodi", frm.sectionscmb.SelectedItem)
+
+        frm.addonslst.SelectedItem = "plugin.video.kx"
+        Answer(Noting(said, "Yes"), Noting(said, "No"))
+        Click(frm, "AddPackageToRepoToolStripMenuItem_Click")
+        Assert.Equal({"Select kodi mode and select addon from the list  first ", "Create package for kodi,Install the package to kodi and if running well adding to repo,contiue ", "Repo is updated,load to server"}, said)
+        Assert.True(File.Exists(Path.Combine(AppPath, "repo", "plugin.video.kx", "addon.xml")))
+        Assert.EndsWith(String.Join(Environment.NewLine, "Title: plugin.video.kx title", "id: plugin.video.kx", "version: 1.0.0", "provider: tester", "description: about plugin.video.kx"),
+                        File.ReadAllText(Path.Combine(AppPath, "repo", "newaddons")))
+        Assert.Equal(vbCrLf & Settings.pythonpath & "\python " & AppPath & "\repo\_tools\generate_repo.py" & vbCrLf & "pause", File.ReadAllText(Path.Combine(AppPath, "data2.bat")))
+        frm.Close()
+        File.Delete(Path.Combine(AppPath, "repo", "newaddons"))
+        File.Delete(Path.Combine(AppPath, "data2.bat"))
+        Directory.Delete(Path.Combine(AppPath, "repo", "plugin.video.kx"), True)
+        Directory.Delete(kodi, True)
+    End Sub
+
+    <Fact>
+    Public Sub RepoSettingsFillsTheBoxesAndSavesThemOnClose()
+        Dim frm = Main("Movies")
+        Settings.repoid = "repository.test"
+        Dim shown As String = Nothing
+        Answer(Sub(f)
+                   Dim w = CType(f, reposett)
+                   shown = w.TextBox15.Text
+                   w.TextBox16.Text = "2.0.1"
+                   w.Close()
+               End Sub)
+        Click(frm, "RepoSettingsToolStripMenuItem_Click")
+        Assert.Equal("repository.test", shown)
+        Assert.Equal("2.0.1", Settings.repoversion)
+        Assert.Equal("repository.test", Settings.repoid)
+        frm.Close()
+    End Sub
+
+    ''' <summary>Answers a message box with the button, noting the box's text.</summary>
+    Private Function Noting(into As List(Of String), button As String) As Action(Of Form)
+        Return Sub(f)
+                   into.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                   Press(button)(f)
+               End Sub
+    End Function
+
+    ''' <summary>Where the web stand-in serves this url from.</summary>
+    Private Function WebFile(url As String) As String
+        Dim p = Environment.GetEnvironmentVariable("FENTAVO_WEB_ROOT") & "/http:/" & url.Substring("http://".Length)
+        Directory.CreateDirectory(Path.GetDirectoryName(p))
+        Return p
+    End Function
+
+    ''' <summary>Lets the section's text name reach its lower-case folder, as on Windows.</summary>
+    Private Sub LinkSection(section As String)
+        Dim p = Path.Combine(AppPath, "addons", section)
+        If Not Directory.Exists(p) Then Process.Start("ln", "-s " & LCase(section) & " " & p).WaitForExit()
+    End Sub
+
+    ''' <summary>Pumps messages, so the async download's completion can run, until done or 20 s.</summary>
+    Private Sub Pump(done As Func(Of Boolean))
+        Dim limit = Now.AddSeconds(20)
+        While Not done() AndAlso Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+End Class
