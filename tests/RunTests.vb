@@ -29,9 +29,6 @@ Public Class RunTests
         MakeSection("Science", "alpha")
         If Not Directory.Exists(Path.Combine(AppPath, "addons", "Science")) Then Process.Start("ln", "-s science " & Path.Combine(AppPath, "addons", "Science")).WaitForExit()
         Dim frm = Main("Science")
-        ' Under Mono the window scales down but the lists in its split panels do not, leaving them 4 px
-        ' high; Mono's ListBox then throws on losing focus and its default handler exits the program.
-        frm.Size = New Size(1300, 1000)
         frm.addonslst.SelectedItem = "alpha"
         Return frm
     End Function
