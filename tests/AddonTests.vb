@@ -297,7 +297,7 @@ Public Class AddonTests
     ''' <summary>MakeSection, with addons\&lt;Section&gt; linked to it for the code that names the folder as shown.</summary>
     Private Function Section(name As String, ParamArray addons() As String) As String
         Dim dir = MakeSection(name, addons)
-        If Not Directory.Exists(AppFile("addons", name)) Then Process.Start("ln", "-s " & LCase(name) & " " & AppFile("addons", name)).WaitForExit()
+        LinkSection(name)
         Return dir
     End Function
 

@@ -24,7 +24,7 @@ Public Class MainWindowTests
         End Using
         Dim copy = Path.Combine(AppPath, "tmp", "icons", "iconic.png")
         File.Delete(copy)
-        LinkSection()
+        LinkSection(Section)
         Dim frm = Main(Section)
         frm.addonslst.SelectedItem = "iconic"
         Assert.Equal(New Size(16, 16), frm.iconpic.Image.Size)
@@ -78,7 +78,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub EditedVersionIsWhatTheMainWindowReads()
         MakeSection(Section, "alpha", "beta")
-        LinkSection()
+        LinkSection(Section)
         Dim frm = Main(Section)
         frm.addonslst.SelectedItem = "alpha"
         Dim loaded As String = Nothing
@@ -186,12 +186,6 @@ Public Class MainWindowTests
         Application.DoEvents()
         Return frm
     End Function
-
-    ''' <summary>addons\Sport reaches addons\sport, as the start command links them.</summary>
-    Private Sub LinkSection()
-        Dim p = Path.Combine(AppPath, "addons", Section)
-        If Not Directory.Exists(p) Then Process.Start("ln", "-s " & LCase(Section) & " " & p).WaitForExit()
-    End Sub
 
     Private Function Listed(frm As fentaVofrm) As String()
         Return frm.addonslst.Items.Cast(Of String).OrderBy(Function(s) s).ToArray()

@@ -27,7 +27,7 @@ Public Class RunTests
     ''' <summary>Section "Science" with add-on "alpha", both folder names linked, the add-on selected.</summary>
     Private Shared Function Open() As fentaVofrm
         MakeSection("Science", "alpha")
-        If Not Directory.Exists(Path.Combine(AppPath, "addons", "Science")) Then Process.Start("ln", "-s science " & Path.Combine(AppPath, "addons", "Science")).WaitForExit()
+        LinkSection("Science")
         Dim frm = Main("Science")
         frm.addonslst.SelectedItem = "alpha"
         Return frm

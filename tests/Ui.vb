@@ -95,6 +95,12 @@ Friend Module Ui
         Return found
     End Function
 
+    ''' <summary>Lets the section's text name reach its lower-case folder, as stubs/start links them.</summary>
+    Public Sub LinkSection(section As String)
+        Dim p = Path.Combine(AppPath, "addons", section)
+        If Not Directory.Exists(p) Then Process.Start("ln", "-s " & LCase(section) & " " & p).WaitForExit()
+    End Sub
+
     ''' <summary>A section folder made anew, with an add-on folder for each name (addon.xml at version 1.0.0).</summary>
     Public Function MakeSection(section As String, ParamArray addons() As String) As String
         Dim dir As String = Path.Combine(AppPath, "addons", LCase(section))

@@ -176,12 +176,6 @@ Public Class WebRepoTests
         Return p
     End Function
 
-    ''' <summary>Lets the section's text name reach its lower-case folder, as on Windows.</summary>
-    Private Sub LinkSection(section As String)
-        Dim p = Path.Combine(AppPath, "addons", section)
-        If Not Directory.Exists(p) Then Process.Start("ln", "-s " & LCase(section) & " " & p).WaitForExit()
-    End Sub
-
     ''' <summary>Pumps messages, so the async download's completion can run, until done or 20 s.</summary>
     Private Sub Pump(done As Func(Of Boolean))
         Dim limit = Now.AddSeconds(20)
