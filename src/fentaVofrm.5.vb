@@ -157,7 +157,7 @@ Partial Public Class fentaVofrm
         countlbl.Text = itemslst.Items.Count
         cnt = cnt + 1
         counterlbl.Text = cnt
-        maxcounter += 1
+        maxcounter = cnt
         If cnt > 0 Then
             prebtn.Enabled = True
         Else
@@ -236,7 +236,7 @@ Partial Public Class fentaVofrm
     Private Sub downloadimage(url)
         On Error Resume Next
         Using wClient As New WebClient
-            PictureBox1.Image = Image.FromStream(wClient.OpenRead(url))
+            PictureBox1.Image = Image.FromStream(New MemoryStream(wClient.DownloadData(CStr(url))))
         End Using
 
     End Sub
@@ -538,7 +538,7 @@ Partial Public Class fentaVofrm
 
     Private Sub playstream(url As String)
 
-        If itemslst.SelectedItem Is Nothing Then
+        If url Is Nothing Then
             Return
         End If
 

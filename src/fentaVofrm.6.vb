@@ -463,8 +463,8 @@ Partial Public Class fentaVofrm
             statuslbl.Text = "No media file selected"
             Exit Sub
         End If
-        ' Menu entries keep the media link at index 3 of the params, while items use index 2.
-        Dim murl As String = tparams(3)
+        ' Menu entries keep the media link at index 2 of the params, as items do.
+        Dim murl As String = tparams(2)
         Try
 
             Process.Start(getplayerexe, murl)

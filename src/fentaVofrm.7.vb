@@ -395,7 +395,7 @@ Partial Public Class fentaVofrm
 
         End Try
 
-        CopyDirectory(addonfolder, newfolder, False)
+        CopyDirectory(addonfolder, newfolder, True)
         Dim frm = New Form2
         frm.ShowDialog()
     End Sub
@@ -562,7 +562,7 @@ Partial Public Class fentaVofrm
 
         ' The label text is escaped so it stays one argument line and cmd does not act on its
         ' operators. The "pause" line keeps the console open to show the script output.
-        Dim batstr As String = "c:/python27/python " & Application.StartupPath & "/pymodules/opensource.py '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
+        Dim batstr As String = pythonpath & "\python.exe " & Application.StartupPath & "/pymodules/opensource.py '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
 
 
         ' Each run overwrites the same batch file. The tmp folder must already exist; WriteAllText
@@ -581,7 +581,7 @@ Partial Public Class fentaVofrm
 
         ' This is identical to the other Open Source handler; both write and run the same
         ' tmp\opensource.bat.
-        Dim batstr As String = "c:/python27/python " & Application.StartupPath & "/pymodules/opensource.py '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
+        Dim batstr As String = pythonpath & "\python.exe " & Application.StartupPath & "/pymodules/opensource.py '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
 
 
         System.IO.File.WriteAllText(Application.StartupPath & "/tmp/opensource.bat", batstr)

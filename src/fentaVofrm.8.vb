@@ -8,8 +8,12 @@ Partial Public Class fentaVofrm
 
     Private Sub ConvertDefaultModuleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConvertDefaultModuleToolStripMenuItem.Click
         Dim code As String
+        If addonslst.SelectedItem Is Nothing Then
+            statuslbl.Text = "No selected addon"
+            Exit Sub
+        End If
         ' The final pause line keeps the batch window open after converter.py finishes.
-        code = "c:/python27/python " + Application.StartupPath + "/pymodules/converter.py " + " " + Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/default.py" + " " + vbCrLf + " pause"
+        code = pythonpath + "\python.exe " + Application.StartupPath + "/pymodules/converter.py " + " " + Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/default.py" + " " + vbCrLf + " pause"
 
         System.IO.File.WriteAllText(Application.StartupPath + "/tmp/convert.bat", code)
         ' Process.Start does not wait for the batch, so the lines below run while it may still be
@@ -17,10 +21,6 @@ Partial Public Class fentaVofrm
         Dim StartPro = Process.Start(Application.StartupPath + "/tmp/convert.bat")
         Dim path = ""
         Dim cmd = ""
-        If addonslst.SelectedItem Is Nothing Then
-            statuslbl.Text = "No selected addon"
-            Exit Sub
-        End If
         ' Kodi add-ons are looked up under kodipath, while every other section lives under
         ' appPath\addons\<section>.
         If sectionscmb.Text = "Kodi" Then

@@ -41,6 +41,26 @@ Public Class RunTests
         End Try
     End Sub
 
+    ''' <summary>Lays stubs/standin as the player; returns the log where it notes each start.</summary>
+    Private Shared Function Player() As String
+        Dim exe = Tmp("player.exe")
+        File.Copy(Path.Combine(AppPath, "..", "..", "..", "stubs", "standin"), exe, True)
+        Process.Start("chmod", "+x " & exe).WaitForExit()
+        File.Delete(Tmp("player.log"))
+        Environment.SetEnvironmentVariable("FENTAVO_STANDIN_LOG", Tmp("player.log"))
+        Settings.playerpath = exe
+        Return Tmp("player.log")
+    End Function
+
+    ''' <summary>Waits up to 10 s for the count-th start of the player and returns the arguments it was given.</summary>
+    Private Shared Function Played(log As String, count As Integer) As String
+        Dim limit = Now.AddSeconds(10)
+        While Now < limit AndAlso Not (File.Exists(log) AndAlso File.ReadAllLines(log).Length >= count)
+            Threading.Thread.Sleep(50)
+        End While
+        Return File.ReadAllLines(log)(count - 1).Split(vbTab.ToCharArray(), 2)(1)
+    End Function
+
     <Fact>
     Public Sub OpenAddonWritesTheRequestAndListsTheMenu()
         Dim frm = Open()
@@ -66,8 +86,16 @@ Public Class RunTests
     <Fact>
     Public Sub MenuAndItemsRequestTheirLevelsAndNavigate()
         Dim frm = Open()
-        Host(frm, Json("'title':'News','mode':'1'"))
+        Dim log = Player()
+        Host(frm, Json("'title':'News','mode':'1'", "'title':'Live channel','url':'http://stream.example/live.m3u8','mode':'0'"))
         Click(frm, "addonslst_DoubleClick")
+        ' A mode-0 menu entry plays by double-click, with no item selected, and by the menu's play.
+        frm.menulst.SelectedIndex = 1
+        Click(frm, "menulst_DoubleClick")
+        Assert.Equal("http://stream.example/live.m3u8", Played(log, 1))
+        Click(frm, "PlayToolStripMenuItem_Click")
+        Assert.Equal("http://stream.example/live.m3u8", Played(log, 2))
+        frm.menulst.SelectedIndex = 0
         Host(frm, Json("'title':'Cinema','mode':'1'", "'title':'Series','mode':'1'"))
         Click(frm, "menulst_DoubleClick")
         Assert.Equal("file_addons,0", File.ReadAllText(Tmp("param")))
@@ -82,7 +110,7 @@ Public Class RunTests
         Assert.Equal({"Film", "Find"}, frm.itemslst.Items.Cast(Of String).ToArray())
         frm.itemslst.SelectedIndex = 0
         Click(frm, "itemslst_DoubleClick")
-        Assert.Equal("Cannot find the specified file", frm.statuslbl.Text)
+        Assert.Equal("http://media.example/film.mp4", Played(log, 3))
         frm.itemslst.SelectedIndex = 1
         File.Delete(Tmp("param"))
         Answer(Type(" "))
@@ -94,6 +122,15 @@ Public Class RunTests
         Assert.Equal("file_items1,1", File.ReadAllText(Tmp("param")))
         Assert.Equal("matrix", File.ReadAllText(Tmp("xbmc_search.txt")))
         Assert.Equal({"Matrix"}, frm.itemslst.Items.Cast(Of String).ToArray())
+        ' Back to the first level and into another entry: >> no longer reaches the Matrix level.
+        Click(frm, "prebtn_Click")
+        Click(frm, "prebtn_Click")
+        frm.itemslst.SelectedIndex = 0
+        Host(frm, Json("'title':'Drama','mode':'1'"))
+        Click(frm, "itemslst_DoubleClick")
+        Assert.False(frm.forbtn.Enabled)
+        Click(frm, "forbtn_Click")
+        Assert.Equal({"Drama"}, frm.itemslst.Items.Cast(Of String).ToArray())
         frm.Close()
     End Sub
 
@@ -118,16 +155,22 @@ Public Class RunTests
         Dim frm = Open()
         Dim img = Path.Combine(AppPath, "addons", "science", "alpha", "img")
         Directory.CreateDirectory(img)
-        Dim served = Path.Combine(Environment.GetEnvironmentVariable("FENTAVO_WEB_ROOT"), "http:", "img.example", "film.png")
+        Dim served = Path.Combine(Environment.GetEnvironmentVariable("FENTAVO_WEB_ROOT"), "http:", "img.example", "film.gif")
         Directory.CreateDirectory(Path.GetDirectoryName(served))
         Using picture As New Bitmap(8, 8)
-            picture.Save(served, Imaging.ImageFormat.Png)
+            ' A GIF, whose decoder leaves the end of the response unread.
+            picture.Save(served, Imaging.ImageFormat.Gif)
         End Using
         Host(frm, Json("'title':'News','mode':'1','url':'news'"))
         Click(frm, "addonslst_DoubleClick")
-        Host(frm, Json("'title':'Film','mode':'0'", "'title':'Clip','mode':'0','image':'http://img.example/film.png'"))
+        Host(frm, Json("'title':'Film','mode':'0'", "'title':'Clip','mode':'0','image':'http://img.example/film.gif'", "'title':'Trailer','mode':'0','image':'http://img.example/film.gif'"))
         Click(frm, "menulst_DoubleClick")
-        frm.itemslst.SelectedIndex = 1
+        ' Three pictures from one host in a row: each response is closed, so none waits for a connection.
+        Dim watch = Diagnostics.Stopwatch.StartNew()
+        For Each i In {1, 2, 1}
+            frm.itemslst.SelectedIndex = i
+        Next
+        Assert.InRange(watch.Elapsed.TotalSeconds, 0, 20)
         ' A failed save shows its message in a box: closed here, so the test fails on the file instead of blocking.
         Using boxes As New Timer With {.Interval = 200, .Enabled = True}
             AddHandler boxes.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f IsNot frm AndAlso f.Visible).ToList().ForEach(Sub(f) f.Close())
@@ -166,15 +209,21 @@ Public Class RunTests
     <Fact>
     Public Sub HostJobsWriteTheirBatch()
         Dim frm = Open()
+        frm.addonslst.SelectedIndex = -1
+        File.Delete(Tmp("convert.bat"))
+        Click(frm, "ConvertDefaultModuleToolStripMenuItem_Click")
+        Assert.Equal("No selected addon", frm.statuslbl.Text)
+        Assert.False(File.Exists(Tmp("convert.bat")))
+        frm.addonslst.SelectedItem = "alpha"
         ClickToHost(frm, "ConvertDefaultModuleToolStripMenuItem_Click")
-        Assert.Equal("c:/python27/python " & AppPath & "/pymodules/converter.py  " & AppPath & "/addons/Science/alpha/default.py " & vbCrLf & " pause", File.ReadAllText(Tmp("convert.bat")))
+        Assert.Equal(frm.pythonpath & "\python.exe " & AppPath & "/pymodules/converter.py  " & AppPath & "/addons/Science/alpha/default.py " & vbCrLf & " pause", File.ReadAllText(Tmp("convert.bat")))
         For Each d In {("ToolStripMenuItem12", "0.6"), ("ToolStripMenuItem13", "0.4"), ("ToolStripMenuItem14", "0.8")}
             ClickToHost(frm, d.Item1 & "_Click")
             Assert.Equal(vbCrLf & frm.pythonpath & "\python.exe " & AppPath & "\pymodules\darken.py '1' " & AppPath & "\addons\science\alpha\fanart.jpg " & d.Item2 & " " & vbCrLf & "pause", File.ReadAllText(Tmp("darken.bat")))
         Next
         frm.label1.Text = "http://a.example/?q=1&p=50%"
         ClickToHost(frm, "OpenSourceToolStripMenuItem_Click")
-        Assert.Equal("c:/python27/python " & AppPath & "/pymodules/opensource.py 'http://a.example/?q=1^&p=50%%'" & vbCrLf & " pause", File.ReadAllText(Tmp("opensource.bat")))
+        Assert.Equal(frm.pythonpath & "\python.exe " & AppPath & "/pymodules/opensource.py 'http://a.example/?q=1^&p=50%%'" & vbCrLf & " pause", File.ReadAllText(Tmp("opensource.bat")))
         CallPrivate(frm, "updaterepo")
         Assert.Equal(vbCrLf & frm.pythonpath & "\python " & AppPath & "\repo\_tools\generate_repo.py" & vbCrLf & "pause", File.ReadAllText(Path.Combine(AppPath, "data2.bat")))
         Settings.reponame = "A&B, C"
