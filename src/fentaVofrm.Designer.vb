@@ -277,7 +277,6 @@ Partial Class fentaVofrm
         Me.sectionscmb.Name = "sectionscmb"
         Me.sectionscmb.Size = New System.Drawing.Size(293, 41)
         Me.sectionscmb.TabIndex = 1
-        Me.sectionscmb.Text = "Arabic"
         '
         'addonslst
         '
@@ -884,6 +883,7 @@ Partial Class fentaVofrm
         Me.PackagesLogFileToolStripMenuItem.Name = "PackagesLogFileToolStripMenuItem"
         Me.PackagesLogFileToolStripMenuItem.Size = New System.Drawing.Size(245, 30)
         Me.PackagesLogFileToolStripMenuItem.Text = "packages log file"
+        Me.PackagesLogFileToolStripMenuItem.Visible = False
         '
         'RepoToolStripMenuItem
         '

@@ -17,15 +17,15 @@ Friend Module Ui
         End Get
     End Property
 
-    ''' <summary>The main window as the program starts it, shown with the python path set to a folder.</summary>
-    Public Function Main(Optional section As String = Nothing, Optional debugmode As Boolean = False) As fentaVofrm
+    ''' <summary>The main window as the program starts it, shown with the python path set to a folder under the test folder.</summary>
+    Public Function Main(Optional section As String = Nothing, Optional debugmode As Boolean = False, Optional lastsection As Integer = -1, Optional python As String = "tmp") As fentaVofrm
         fentaVo.My.MyProject.Forms.fentaVofrm = Nothing
         For Each p As System.Configuration.SettingsProperty In Settings.Properties
             Settings(p.Name) = ComponentModel.TypeDescriptor.GetConverter(p.PropertyType).ConvertFromInvariantString(CStr(p.DefaultValue))
         Next
-        Settings.pythonpath = Path.Combine(AppPath, "tmp")
+        Settings.pythonpath = Path.Combine(AppPath, python)
         Settings.debugmode = debugmode
-        Settings.lastsection_index = -1
+        Settings.lastsection_index = lastsection
         Settings.lastaddon_index = -1
         Dim app As New fentaVo.My.MyApplication
         CallPrivate(app, "OnCreateMainForm")
@@ -76,6 +76,14 @@ Friend Module Ui
     ''' <summary>Presses the button with this text (message boxes: "OK", "Yes", "No").</summary>
     Public Function Press(text As String) As Action(Of Form)
         Return Sub(f) FindAll(Of Button)(f).First(Function(b) b.Text.Replace("&", "") = text).PerformClick()
+    End Function
+
+    ''' <summary>Answers a message box with the button, noting the box's text.</summary>
+    Public Function Noting(into As List(Of String), button As String) As Action(Of Form)
+        Return Sub(f)
+                   into.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                   Press(button)(f)
+               End Sub
     End Function
 
     ''' <summary>Types the text into an input box and presses OK.</summary>
