@@ -13,6 +13,7 @@ Public Class reposett
     ''' </summary>
     Private Sub Form8_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
+        My.Settings.reponame = Me.TextBox13.Text
         My.Settings.repoid = Me.TextBox15.Text
         My.Settings.repoversion = Me.TextBox16.Text
         My.Settings.repoauthor = Me.TextBox17.Text
