@@ -44,9 +44,8 @@ Public Class Form2
             Dim packagename As String = section + "_" + addon + "_" + version + ".zip"
 
             Using zip As New Ionic.Zip.ZipFile
-                ' The section keeps the case shown in the main window: extractzip1 takes the group
-                ' from the file name and looks for the same name inside the tree.
-                zip.AddDirectory(addonfolder, "usr/lib/enigma2/python/Plugins/Extensions/TeldeVik/addons/" + section + "/" + addon)
+                ' The box keeps each section's add-ons in a lower-case folder, which extractzip1 reads.
+                zip.AddDirectory(addonfolder, "usr/lib/enigma2/python/Plugins/Extensions/TeldeVik/addons/" + LCase(section) + "/" + addon)
                 zip.Save(fentaVofrm.appPath + "\packages\" + packagename)
             End Using
 

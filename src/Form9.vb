@@ -37,8 +37,7 @@ Public Class Form9
                     nm = xnode.Attributes.ItemOf("name").Value
                     url2 = (xnode.Item("url").InnerText.ToString)
                     Try
-                        urls.Add(url2)
-                        ListBox1.Items.Add(nm)
+                        urls.Insert(ListBox1.Items.Add(nm), url2)
                     Catch
                     End Try
 
@@ -46,7 +45,6 @@ Public Class Form9
             End If
 
         Next
-        urls.Sort()
 
         Dim str = fentaVofrm.addonslst.SelectedItem
 

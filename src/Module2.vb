@@ -276,7 +276,7 @@ Module Module2
 
         ' The package must hold this fixed tree. If it doesn't, nothing is copied and the function
         ' returns False.
-        Dim addondirextract = exptempdir1 + "\usr\lib\enigma2\python\Plugins\Extensions\TeldeVik\addons\" + group
+        Dim addondirextract = exptempdir1 + "\usr\lib\enigma2\python\Plugins\Extensions\TeldeVik\addons\" + LCase(group)
        
         If IO.Directory.Exists(destpath + "\" + name) Then
             removedir(destpath + "\\" + name)

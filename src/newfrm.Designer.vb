@@ -264,7 +264,7 @@ Partial Class newfrm
         Me.sectionscmb.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.sectionscmb.ForeColor = System.Drawing.Color.Black
         Me.sectionscmb.FormattingEnabled = True
-        Me.sectionscmb.Items.AddRange(New Object() {"Arabic", "Movies", "IPTV", "Music", "Radio", "Netmedia", "Kids", "Sports", "Science", "Asian", "French", "International", "Kodi", "E2iplayer", "TSiplayer"})
+        Me.sectionscmb.Items.AddRange(New Object() {"Arabic", "Movies", "IPTV", "Music", "Radio", "Netmedia", "Kids", "Sport", "Science", "Asian", "French", "International", "Kodi", "E2iplayer", "TSiplayer"})
         Me.sectionscmb.Location = New System.Drawing.Point(164, 55)
         Me.sectionscmb.Margin = New System.Windows.Forms.Padding(4, 4, 4, 4)
         Me.sectionscmb.Name = "sectionscmb"

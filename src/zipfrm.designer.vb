@@ -69,7 +69,7 @@ Partial Class zipfrm
         '
         Me.ComboBox1.BackColor = System.Drawing.Color.PaleGoldenrod
         Me.ComboBox1.FormattingEnabled = True
-        Me.ComboBox1.Items.AddRange(New Object() {"Arabic", "Movies", "IPTV", "Music", "Radio", "Netmedia", "Kids", "Sports", "Science", "Asian", "French", "International"})
+        Me.ComboBox1.Items.AddRange(New Object() {"Arabic", "Movies", "IPTV", "Music", "Radio", "Netmedia", "Kids", "Sport", "Science", "Asian", "French", "International"})
         Me.ComboBox1.Location = New System.Drawing.Point(89, 83)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(246, 21)

@@ -155,8 +155,8 @@ Public Class zipfrm
                 ComboBox1.SelectedItem = "Arabic"
             Else
                 Try
-                    ' The text before the first "_" is the section, e.g. "Sports_x_1.zip" gives
-                    ' "Sports".
+                    ' The text before the first "_" is the section, e.g. "Sport_x_1.zip" gives
+                    ' "Sport".
                     ComboBox1.Text = fname.Split("_")(0)
                 Catch ex As Exception
                     ComboBox1.Text = "Arabic"

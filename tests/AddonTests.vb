@@ -3,11 +3,11 @@ Public Class AddonTests
 
     <Fact>
     Public Sub InstallAddonFromArchiveInBothFormats()
-        Section("Arabic")
-        Dim frm = Main("Arabic")
+        Section("Sport")
+        Dim frm = Main("Sport")
         Dim labels As New List(Of String)
-        Install(frm, MakeZip("Arabic_alpha_1.0.0.zip", StbTree & "Arabic/alpha/"), labels)
-        Install(frm, MakeZip("plugin.video.beta.zip", "plugin.video.beta/"), labels, "Arabic")
+        Install(frm, MakeZip("Sport_alpha_1.0.0.zip", StbTree & "sport/alpha/"), labels)
+        Install(frm, MakeZip("plugin.video.beta.zip", "plugin.video.beta/"), labels, "Sport")
         Assert.All(labels, Sub(l) Assert.StartsWith("Archive extracted successfully", l))
         Assert.Equal({"alpha", "plugin.video.beta"}, frm.addonslst.Items.Cast(Of String).OrderBy(Function(s) s))
         frm.Close()
@@ -42,8 +42,8 @@ Public Class AddonTests
 
     <Fact>
     Public Sub CreateNewAddonThenDoneAddsItToTheSection()
-        Section("Arabic")
-        Dim frm = Main("Arabic")
+        Section("Sport")
+        Dim frm = Main("Sport")
         Open(Of newfrm)(frm, "CreateNewAddonsToolStripMenuItem_Click", Sub(n)
             n.TextBox1.Text = "mysite"
             n.TextBox6.Text = "http://mysite.example"
@@ -54,9 +54,9 @@ Public Class AddonTests
         Dim code = File.ReadAllText(AppFile("tmp", "new_addons", "mysite", "default.py"))
         Assert.Contains("class mysite(CBaseAddonClass)", code)
         Assert.Contains("self.MAIN_URL = 'http://mysite.example'", code)
-        Dim params = File.ReadAllLines(AppFile("addons", "arabic", "mysite", "params"))
+        Dim params = File.ReadAllLines(AppFile("addons", "sport", "mysite", "params"))
         Assert.Contains("plugin_id==mysite", params)
-        Assert.Contains("section==arabic", params)
+        Assert.Contains("section==sport", params)
         Assert.Contains("mysite", frm.addonslst.Items.Cast(Of String))
         frm.Close()
     End Sub
@@ -149,6 +149,8 @@ Public Class AddonTests
         Dim dir = Section("Arabic", "alpha", "beta")
         Dim frm = Main("Arabic")
         frm.addonslst.SelectedItem = "alpha"
+        ' A copy from an earlier packaging, which the add-on as it is now replaces.
+        MakeAddon(AppFile("packages", "Arabic", "alpha"), "alpha", "0.9.0")
         Dim label As String = ""
         Open(Of Form2)(frm, "CreateAddonPackageToolStripMenuItem_Click", Sub(f)
             Click(f, "Button1_Click")
@@ -158,7 +160,7 @@ Public Class AddonTests
         Try
             Assert.Equal("Package created: Arabic_alpha_1.0.0.zip", label)
             Using z = Ionic.Zip.ZipFile.Read(zip)
-                Assert.Contains(StbTree & "Arabic/alpha/addon.xml", z.EntryFileNames)
+                Assert.Contains(StbTree & "arabic/alpha/addon.xml", z.EntryFileNames)
             End Using
             Assert.Contains("id: alpha" & Environment.NewLine & "version: 1.0.0", File.ReadAllText(log))
             Directory.Delete(Path.Combine(dir, "alpha"), True)

@@ -182,7 +182,7 @@ Public Class FtpTests
         MakeAddon(Path.Combine(tree, "beta"), "beta")
         Directory.CreateDirectory(Ftp("TeldeVik/movies"))
         Using zip As New Ionic.Zip.ZipFile
-            zip.AddDirectory(tree, "usr/lib/enigma2/python/Plugins/Extensions/TeldeVik/addons/Movies")
+            zip.AddDirectory(tree, "usr/lib/enigma2/python/Plugins/Extensions/TeldeVik/addons/movies")
             zip.Save(Ftp("TeldeVik/movies/Movies_beta_1.0.0.zip"))
         End Using
         Dim frm = Main("Movies")

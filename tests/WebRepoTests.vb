@@ -8,26 +8,26 @@ Public Class WebRepoTests
         MakeSection("Sport")
         LinkSection("Sport")
         Using z As New Ionic.Zip.ZipFile
-            z.AddEntry("usr/lib/enigma2/python/Plugins/Extensions/TeldeVik/addons/Sport/alpha/default.py", "print 1")
+            z.AddEntry("usr/lib/enigma2/python/Plugins/Extensions/TeldeVik/addons/sport/alpha/default.py", "print 1")
             z.Save(WebFile("http://addons.example/TeldeVik/files/Sport_alpha_1.0.zip"))
         End Using
         File.WriteAllText(WebFile("http://addons.example/TeldeVik/teldevik.xml"),
             "<index><plugins cont=""movies""><plugin name=""film""><url>http://addons.example/TeldeVik/files/Movies_film_1.0.zip</url></plugin></plugins>" &
-            "<plugins cont=""sport""><plugin name=""zeta""><url>http://addons.example/TeldeVik/files/Sport_zeta_1.0.zip</url></plugin>" &
-            "<plugin name=""alpha""><url>http://addons.example/TeldeVik/files/Sport_alpha_1.0.zip</url></plugin></plugins></index>")
+            "<plugins cont=""sport""><plugin name=""Kickoff TV""><url>http://addons.example/TeldeVik/files/Sport_alpha_1.0.zip</url></plugin>" &
+            "<plugin name=""Arena Live""><url>http://addons.example/TeldeVik/files/Sport_zeta_1.0.zip</url></plugin></plugins></index>")
         Dim frm = Main("Sport")
         Dim listed As String() = Nothing
         Dim label As String = Nothing
         Answer(Sub(f)
                    Dim w = CType(f, Form9)
                    listed = w.ListBox1.Items.Cast(Of String).ToArray()
-                   w.ListBox1.SelectedItem = "alpha"
+                   w.ListBox1.SelectedItem = "Kickoff TV"
                    Click(w, "Button2_Click")
                    label = w.Label1.Text
                    w.Close()
                End Sub)
         Click(frm, "Button1_Click")
-        Assert.Equal({"alpha", "zeta"}, listed)
+        Assert.Equal({"Arena Live", "Kickoff TV"}, listed)
         Assert.Equal("addon installed successfully", label)
         Assert.True(File.Exists(Path.Combine(AppPath, "packages", "Sport_alpha_1.0.zip")))
         Assert.True(File.Exists(Path.Combine(AppPath, "addons", "sport", "alpha", "default.py")))
@@ -152,22 +152,18 @@ Public Class WebRepoTests
                    Dim w = CType(f, reposett)
                    shown = w.TextBox15.Text
                    w.TextBox16.Text = "2.0.1"
+                   w.TextBox13.Text = "MyRepo"
                    w.Close()
                End Sub)
         Click(frm, "RepoSettingsToolStripMenuItem_Click")
         Assert.Equal("repository.test", shown)
         Assert.Equal("2.0.1", Settings.repoversion)
         Assert.Equal("repository.test", Settings.repoid)
+        Answer(Press("Yes"))
+        Click(frm, "CreateRepoToolStripMenuItem_Click")
+        Assert.Contains("configtools.py MyRepo,repository.test,2.0.1,", File.ReadAllText(Path.Combine(AppPath, "tmp", "data7.bat")))
         frm.Close()
     End Sub
-
-    ''' <summary>Answers a message box with the button, noting the box's text.</summary>
-    Private Function Noting(into As List(Of String), button As String) As Action(Of Form)
-        Return Sub(f)
-                   into.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
-                   Press(button)(f)
-               End Sub
-    End Function
 
     ''' <summary>Where the web stand-in serves this url from.</summary>
     Private Function WebFile(url As String) As String
