@@ -63,7 +63,14 @@ Namespace WinSCP
     End Class
 
     Public Class Session
+        Implements IDisposable
         Private client As FluentFTP.FtpClient
+
+        Public ReadOnly Property Opened As Boolean
+            Get
+                Return client IsNot Nothing
+            End Get
+        End Property
 
         Public Sub Open(sessionOptions As SessionOptions)
             If client IsNot Nothing Then
@@ -75,8 +82,15 @@ Namespace WinSCP
         End Sub
 
         Public Sub Close()
-            Opened().Dispose()
+            Connected().Dispose()
             client = Nothing
+        End Sub
+
+        ''' <summary>
+        ''' Closes the session if it is open; the object is not used again.
+        ''' </summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If Opened Then Close()
         End Sub
 
         ''' <summary>
@@ -85,7 +99,7 @@ Namespace WinSCP
         ''' in "/". Missing remote folders are created.
         ''' </summary>
         Public Function PutFiles(localPath As String, remotePath As String) As TransferOperationResult
-            Dim ftp As FluentFTP.FtpClient = Opened()
+            Dim ftp As FluentFTP.FtpClient = Connected()
             Dim result As New TransferOperationResult
             Dim source As String = LocalName(localPath)
             Try
@@ -117,7 +131,7 @@ Namespace WinSCP
         ''' Downloads a remote file to a local file path, or into a local folder under its own name.
         ''' </summary>
         Public Function GetFiles(remotePath As String, localPath As String, remove As Boolean, options As TransferOptions) As TransferOperationResult
-            Dim ftp As FluentFTP.FtpClient = Opened()
+            Dim ftp As FluentFTP.FtpClient = Connected()
             Dim result As New TransferOperationResult
             Dim target As String = LocalName(localPath)
             If IO.Directory.Exists(target) OrElse target.EndsWith(IO.Path.DirectorySeparatorChar) Then
@@ -137,7 +151,7 @@ Namespace WinSCP
 
         Public Function ListDirectory(path As String) As RemoteDirectoryInfo
             Dim directory As New RemoteDirectoryInfo
-            For Each item As FluentFTP.FtpListItem In Opened().GetListing(path)
+            For Each item As FluentFTP.FtpListItem In Connected().GetListing(path)
                 directory.Files.Add(New RemoteFileInfo With {.Name = item.Name})
             Next
             Return directory
@@ -147,7 +161,7 @@ Namespace WinSCP
         ''' A folder is removed with its contents, a file on its own.
         ''' </summary>
         Public Function RemoveFiles(path As String) As RemovalOperationResult
-            Dim ftp As FluentFTP.FtpClient = Opened()
+            Dim ftp As FluentFTP.FtpClient = Connected()
             Dim result As New RemovalOperationResult
             Try
                 If ftp.DirectoryExists(path) Then
@@ -162,10 +176,10 @@ Namespace WinSCP
         End Function
 
         Public Function FileExists(path As String) As Boolean
-            Return Opened().FileExists(path)
+            Return Connected().FileExists(path)
         End Function
 
-        Private Function Opened() As FluentFTP.FtpClient
+        Private Function Connected() As FluentFTP.FtpClient
             If client Is Nothing Then
                 Throw New InvalidOperationException("Session is not opened")
             End If
