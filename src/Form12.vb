@@ -12,13 +12,14 @@ Public Class Form12
     Dim tmpdir As String = fentaVofrm.appPath & "\tmp\ezip"
 
     ''' <summary>
-    ''' The server fields go back into My.Settings so the next Load refills them. Any error from
+    ''' The server fields go back into My.Settings, the password encrypted, so the next Load refills
+    ''' them. Any error from
     ''' closing the session is only shown in Label7.
     ''' </summary>
     Private Sub Form12_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         My.Settings.serverip = TextBox6.Text
         My.Settings.serverhost = TextBox5.Text
-        My.Settings.serverpassword = TextBox4.Text
+        My.Settings.serverpassword = protectpassword(TextBox4.Text)
         Try
             mySession.Close()
         Catch ex As Exception
@@ -139,7 +140,7 @@ Public Class Form12
 
         TextBox6.Text = My.Settings.serverip
         TextBox5.Text = My.Settings.serverhost
-        TextBox4.Text = My.Settings.serverpassword
+        TextBox4.Text = unprotectpassword(My.Settings.serverpassword)
         Me.Show()
         Label7.Text = "Please wait.."
         serverlst.Items.Clear()
@@ -190,7 +191,7 @@ Public Class Form12
 
     ''' <summary>
     ''' Session options are rebuilt from the text boxes on each call, so edits take effect on the
-    ''' next connect.
+    ''' next connect; an open session is closed first.
     ''' </summary>
     Private Sub connect()
 
@@ -205,6 +206,7 @@ Public Class Form12
         End With
 
         Try
+            If mySession.Opened Then mySession.Close()
             mySession.Open(mySessionOptions)
             Label7.Text = "connect is successful"
             connectlbl.ForeColor = Color.Green
@@ -285,10 +287,10 @@ Public Class Form12
             mySession.Close()
             connectlbl.ForeColor = Color.Red
             connectlbl.Text = "disconnected"
-        Catch ex As ExecutionEngineException
+        Catch ex As Exception
             Label7.Text = ex.Message
-            connectlbl.ForeColor = Color.Red
-            connectlbl.Text = "connected"
+            connectlbl.ForeColor = If(mySession.Opened, Color.Green, Color.Red)
+            connectlbl.Text = If(mySession.Opened, "connected", "disconnected")
         End Try
 
     End Sub
@@ -302,7 +304,7 @@ Public Class Form12
         If pass Is Nothing Then
             Label2.Text = "Host is not available,please select from list"
         Else
-            str = "ftp://" & host & ":" & user & "@" & pass
+            str = "ftp://" & user & ":" & pass & "@" & host
             Process.Start(appname, """" & str & """")
         End If
 

@@ -20,7 +20,7 @@ Public Class Form15
             downloadfile = True
         Catch ex As Exception
             MsgBox(ex.Message)
-            Label2.Text = ex.Message
+            Label4.Text = ex.Message
             downloadfile = False
         End Try
     End Function
@@ -38,7 +38,8 @@ Public Class Form15
         remotefile = "/media/hdd/TeldeVik/iptv/iptvlist"
         Try
 
-            downloadfile(remotefile, localfile)
+            ' A list that could not be fetched is not replaced by one holding only the new stream.
+            If Not downloadfile(remotefile, localfile) Then Exit Sub
             streamlink = InputBox("Enter your stream link", "Stream")
             If streamlink = "" Then
                 Label4.Text = "stb Connected"
@@ -62,7 +63,7 @@ Public Class Form15
             Label4.Text = "Your stream added successfully,open stb TeldeVik/iptv/useriptv to watch your stream"
 
         Catch ex As Exception
-            Label2.Text = ex.Message
+            Label4.Text = ex.Message
         End Try
     End Sub
     Private Sub sendm3u()
@@ -99,12 +100,12 @@ Public Class Form15
             .Password = TextBox3.Text
         End With
         Try
-
+            If mySession.Opened Then mySession.Close()
             mySession.Open(mySessionOptions)
             Label4.Text = "connect is successful"
             My.Settings.stbip = TextBox1.Text
             My.Settings.stbuser = TextBox2.Text
-            My.Settings.stbpass = TextBox3.Text
+            My.Settings.stbpass = protectpassword(TextBox3.Text)
             My.Settings.Save()
             If fentaVofrm.form4str = "stream" Then
                 sendstream()
@@ -119,8 +120,7 @@ Public Class Form15
                 Exit Sub
             End If
         Catch ex As Exception
-            Label4.Text = ex.Message
-            Label4.Text = "connection failed,check box ip,username,password "
+            Label4.Text = "connection failed,check box ip,username,password " & ex.Message
 
             Exit Sub
         End Try
@@ -148,6 +148,10 @@ Public Class Form15
     Private Sub Form15_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         TextBox1.Text = Trim(My.Settings.stbip)
         TextBox2.Text = Trim(My.Settings.stbuser)
-        TextBox3.Text = Trim(My.Settings.stbpass)
+        TextBox3.Text = Trim(unprotectpassword(My.Settings.stbpass))
+    End Sub
+
+    Private Sub Form15_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        mySession.Dispose()
     End Sub
 End Class

@@ -17,7 +17,7 @@ Public Class Form16
         ' readparmfile ends that routine early and returns here.
         On Error Resume Next
         Dim s As String = fentaVofrm.appPath + "\addons\" + LCase(fentaVofrm.sectionscmb.Text) + "\" + fentaVofrm.addonslst.SelectedItem + "\fanart.jpg"
-        Me.BackgroundImage = Image.FromFile(s)
+        Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(s)))
         readparmfile()
     End Sub
     Private Sub readparmfile()

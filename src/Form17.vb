@@ -15,7 +15,7 @@ Public Class Form17
             IO.File.Delete(batfile)
         End If
         ' The trailing pause keeps the console open so pip's output can be read.
-        Dim datatoadd As String = vbNewLine + fentaVofrm.pythonpath + "\python.exe -m pip install " + name + vbNewLine + "pause"
+        Dim datatoadd As String = vbNewLine + """" + fentaVofrm.pythonpath + "\python.exe"" -m pip install " + name + vbNewLine + "pause"
         My.Computer.FileSystem.WriteAllText(batfile, datatoadd, True)
         Label1.Text = "Installing " + name + ".."
         Application.DoEvents()

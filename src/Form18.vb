@@ -21,7 +21,7 @@ Public Class Form18
         End If
         Dim outfolder As String = IO.Path.GetDirectoryName(pyfile)
         ' The trailing pause keeps the console open so the decompiler's output can be read.
-        Dim datatoadd As String = vbNewLine + fentaVofrm.pythonpath + "\Scripts\uncompyle6.exe -o " + outfolder + " " + pyfile + vbNewLine + "pause"
+        Dim datatoadd As String = vbNewLine + """" + fentaVofrm.pythonpath + "\Scripts\uncompyle6.exe"" -o """ + outfolder + """ """ + pyfile + """" + vbNewLine + "pause"
         My.Computer.FileSystem.WriteAllText(batfile, datatoadd, True)
         Label1.Text = "Converting " + pyfile + ".."
         Application.DoEvents()

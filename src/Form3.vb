@@ -33,8 +33,13 @@ Public Class Form3
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         Dim addonUrl As String = (fentaVofrm.appPath & "\addons\" & fentaVofrm.sectionscmb.Text & "\") + fentaVofrm.addonslst.SelectedItem
         ' Button2 sits under the settings box, so it saves r3. Button3 sits under the params box
-        ' and saves r2.
-        r3.SaveFile(addonUrl & "\resources\settings.xml", RichTextBoxStreamType.PlainText)
+        ' and saves r2. The note shown for a missing settings.xml is not saved as its content.
+        If r3.Text = "Settings.xml is not available" Then Exit Sub
+        Try
+            r3.SaveFile(addonUrl & "\resources\settings.xml", RichTextBoxStreamType.PlainText)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub Button3_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button3.Click

@@ -15,7 +15,7 @@ Public Class Form4
             .Protocol = WinSCP.Protocol.Ftp
             .HostName = My.Settings.stbip
             .UserName = My.Settings.stbuser
-            .Password = My.Settings.stbpass
+            .Password = unprotectpassword(My.Settings.stbpass)
         End With
         Try
             mySession = New WinSCP.Session

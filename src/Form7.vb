@@ -19,7 +19,7 @@ Public Class Form7
         File.WriteAllText(tmpzip, "version=1.0")
         For Each item As Object In addonslst.SelectedItems
             Dim source As String = fentaVofrm.appPath + "\packages\" + item
-            Dim destination As String = "/TeldeVik/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem
+            Dim destination As String = "/TeldeVik/" + sectionscmb.SelectedItem + "/" + item
             counter = counter + 1
             Label2.Text = "Uploading file " + CStr(counter) + " wait...."
             ' Transfers run on the UI thread, so DoEvents lets the label repaint before each
@@ -33,7 +33,8 @@ Public Class Form7
             If File.Exists(sourcetxt) Then
                 Dim uploadedtxt As Boolean = uploadfile(sourcetxt, destinationtxt)
             End If
-            ' The status reports the zip upload only; a failed note upload is not shown.
+            ' The status reports the zip upload and the stub copies; a failed note upload is not
+            ' shown.
             If uploaded Then
                 Label2.Text = "file " + CStr(counter) + " uploaded successfully"
             Else
@@ -43,23 +44,23 @@ Public Class Form7
             ' chosen. Exactly one of new or updated is written, and top is written as well when
             ' CheckBox1 is ticked.
             If RadioButton1.Checked Then
-                destination = "/TeldeVik/new/" + addonslst.SelectedItem
-                uploadfile(tmpzip, destination)
+                destination = "/TeldeVik/new/" + item
+                If Not uploadfile(tmpzip, destination) Then Label2.Text = "file " + CStr(counter) + " upload failed"
                 If File.Exists(sourcetxt) Then
                     Dim newtxt As String = Replace(destination, ".zip", ".txt")
                     Dim uploadednew As Boolean = uploadfile(sourcetxt, newtxt)
                 End If
             Else
-                destination = "/TeldeVik/updated/" + addonslst.SelectedItem
-                uploadfile(tmpzip, destination)
+                destination = "/TeldeVik/updated/" + item
+                If Not uploadfile(tmpzip, destination) Then Label2.Text = "file " + CStr(counter) + " upload failed"
                 If File.Exists(sourcetxt) Then
                     Dim updatedtxt As String = Replace(destination, ".zip", ".txt")
                     Dim uploadedupdated As Boolean = uploadfile(sourcetxt, updatedtxt)
                 End If
             End If
             If CheckBox1.Checked Then
-                destination = "/TeldeVik/top/" + addonslst.SelectedItem
-                uploadfile(tmpzip, destination)
+                destination = "/TeldeVik/top/" + item
+                If Not uploadfile(tmpzip, destination) Then Label2.Text = "file " + CStr(counter) + " upload failed"
                 If File.Exists(sourcetxt) Then
                     Dim toptxt As String = Replace(destination, ".zip", ".txt")
                     Dim uploadedtop As Boolean = uploadfile(sourcetxt, toptxt)
@@ -84,7 +85,7 @@ Public Class Form7
         If (_lastFileName IsNot Nothing) AndAlso (_lastFileName <> e.FileName) Then
             Console.WriteLine()
         End If
-        Console.Write("\r{0} ({1:P0})", e.FileName, e.FileProgress)
+        Console.Write(vbCr & "{0} ({1:P0})", e.FileName, e.FileProgress)
         ' Because the handler is Shared, it reaches the label through the default Form7 instance.
         Form7.Label9.Text = FormatPercent(e.FileProgress, 2)
         _lastFileName = e.FileName
@@ -93,13 +94,13 @@ Public Class Form7
     End Sub
 
     ''' <summary>
-    ''' Connection fields, including the password as typed, are saved to settings before the session
-    ''' is closed. Errors from Close go to Label2.
+    ''' Connection fields, the password encrypted, are saved to settings before the session is
+    ''' closed. Errors from Close go to Label2.
     ''' </summary>
     Private Sub Form7_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         My.Settings.serverip = TextBox1.Text
         My.Settings.serverhost = TextBox2.Text
-        My.Settings.serverpassword = TextBox3.Text
+        My.Settings.serverpassword = protectpassword(TextBox3.Text)
         Try
             'Disconnect, clean up 
             mySession.Close()
@@ -255,7 +256,7 @@ Public Class Form7
         Label6.Text = Form2.ListBox2.SelectedItem
         TextBox1.Text = My.Settings.serverip
         TextBox2.Text = My.Settings.serverhost
-        TextBox3.Text = My.Settings.serverpassword
+        TextBox3.Text = unprotectpassword(My.Settings.serverpassword)
         ' Setting Text to one of the listed sections selects that item. That raises
         ' SelectedIndexChanged, which fills addonslst through getaddons, and the selection loop
         ' below relies on that list already being filled.
@@ -445,7 +446,7 @@ Public Class Form7
         Dim dst As String = fentaVofrm.appPath + "\packages\" + serverlst.SelectedItem
         Label2.Text = "Downloading file....."
         Application.DoEvents()
-        downloadfile(src, dst)
+        If Not downloadfile(src, dst) Then Exit Sub
         Label2.Text = "download complete ,unzipping file....."
         Application.DoEvents()
         ' archivename is set only while the modal zipfrm dialog is open and is cleared once it
@@ -565,8 +566,8 @@ Public Class Form7
 
     End Sub
     ''' <summary>
-    ''' Options are rebuilt from the three text boxes on each call, using plain FTP. A failure turns
-    ''' the status red and leaves the message in Label2.
+    ''' Options are rebuilt from the three text boxes on each call, using plain FTP; an open session
+    ''' is closed first. A failure turns the status red and leaves the message in Label2.
     ''' </summary>
     Private Sub connect()
         ' Setup session options
@@ -579,6 +580,7 @@ Public Class Form7
 
         Try
             ' Connect
+            If mySession.Opened Then mySession.Close()
             mySession.Open(mySessionOptions)
             Label2.Text = "connect is successful"
             connectlbl.ForeColor = Color.Green
@@ -597,18 +599,17 @@ Public Class Form7
     End Sub
 
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
-        ' Only ExecutionEngineException is caught, so any other exception from Close leaves this
-        ' handler with the status unchanged.
+        ' A failed Close leaves the status showing whether the session is still open.
         Try
             'close connection
             mySession.Close()
             connectlbl.ForeColor = Color.Red
             connectlbl.Text = "disconnected"
 
-        Catch ex As ExecutionEngineException
+        Catch ex As Exception
             Label2.Text = ex.Message
-            connectlbl.ForeColor = Color.Red
-            connectlbl.Text = "connected"
+            connectlbl.ForeColor = If(mySession.Opened, Color.Green, Color.Red)
+            connectlbl.Text = If(mySession.Opened, "connected", "disconnected")
         End Try
     End Sub
 

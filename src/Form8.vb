@@ -149,6 +149,7 @@ Public Class Form8
 
     Private Sub getfiles()
         ComboBox2.Items.Clear()
+        ComboBox4.Items.Clear()
         Dim di As IO.DirectoryInfo
         Dim aryFi As IO.FileInfo()
         Dim fi As IO.FileInfo
@@ -177,7 +178,6 @@ Public Class Form8
                     ' Example: streamhost.py becomes streamhost.
                     temp = Replace(fi.ToString, ".py", "")
                     ComboBox2.Items.Add(temp)
-                    ' ComboBox4 is not cleared in this method, so each call appends to its list.
                     ComboBox4.Items.Add(temp)
 
                 End If
@@ -429,7 +429,7 @@ Public Class Form8
             filePath = ddir & "/" & ComboBox2.Text & ".py"
         End If
         If ComboBox1.Text = "pelisresolver" Then
-            filePath = Application.StartupPath & "\scripts\script.module.urlresolver\lib\youtube_dl\extractor" & "\" & ComboBox2.Text & ".py"
+            filePath = Application.StartupPath & "\scripts\script.module.urlresolver\lib\urlresolver\servers" & "\" & ComboBox2.Text & ".py"
         End If
         If ComboBox1.Text = "tsresolver" Then
             filePath = Application.StartupPath & "\scripts\script.module.urlresolver\lib\urlresolver\hosts\" & ComboBox2.Text & ".py"
@@ -445,7 +445,7 @@ Public Class Form8
         Try
             ' This opens the module in IDLE from the Python install that fentaVofrm.pythonpath
             ' points to. Any start failure is reported as one message.
-            System.Diagnostics.Process.Start(file, filePath)
+            System.Diagnostics.Process.Start(file, fentaVofrm.QuoteArgument(filePath))
         Catch
             MsgBox("unable to open file")
         End Try
@@ -555,7 +555,7 @@ Public Class Form8
         Dim file As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
 
         Try
-            System.Diagnostics.Process.Start(file, filePath)
+            System.Diagnostics.Process.Start(file, fentaVofrm.QuoteArgument(filePath))
         Catch
             Label1.Text = "Unable to open supported servers file"
         End Try
@@ -627,7 +627,7 @@ Public Class Form8
             filePath = ddir & "/" & ComboBox2.Text & ".py"
         End If
         If ComboBox1.Text = "pelisresolver" Then
-            filePath = Application.StartupPath & "/scripts/script.module.urlresolver/lib/youtube_dl/extractor" & "/" & ComboBox2.Text & ".py"
+            filePath = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers" & "/" & ComboBox2.Text & ".py"
         End If
         If ComboBox1.Text = "tsresolver" Then
             filePath = Application.StartupPath & "\scripts\script.module.urlresolver" & "/lib/urlresolver\hosts\" & ComboBox2.Text & ".py"
@@ -650,13 +650,13 @@ Public Class Form8
         ' ComboBox4.
         sampletext = Replace(sampletext, "moshahda", ComboBox4.Text)
         ' This overwrites an existing file without asking. For e2ipresolver the target is the
-        ' shared urlparser.py, so this write replaces it.
-        IO.File.WriteAllText(filePath, sampletext)
+        ' shared urlparser.py, which is only opened, so the new host is added to it by hand.
+        If ComboBox1.Text <> "e2ipresolver" Then IO.File.WriteAllText(filePath, sampletext)
         ''watch for python editor
         Dim file As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
 
         Try
-            System.Diagnostics.Process.Start(file, filePath)
+            System.Diagnostics.Process.Start(file, fentaVofrm.QuoteArgument(filePath))
         Catch
             MsgBox("unable to open file")
         End Try

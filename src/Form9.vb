@@ -91,8 +91,12 @@ Public Class Form9
 
         Label1.Text = "Please wait.."
         Application.DoEvents()
-        readxml()
-        Label1.Text = " "
+        Try
+            readxml()
+            Label1.Text = " "
+        Catch ex As Exception
+            Label1.Text = ex.Message
+        End Try
 
     End Sub
     Private Sub downloadfile()
@@ -101,11 +105,17 @@ Public Class Form9
         Application.DoEvents()
         Dim url As String = urls(ListBox1.SelectedIndex)
 
-        Dim myWebClient As New Net.WebClient
         Dim filename As String = IO.Path.GetFileName(url)
         filename = fentaVofrm.appPath & "\packages\" & filename
 
-        myWebClient.DownloadFile(url, filename)
+        Try
+            Using myWebClient As New Net.WebClient
+                myWebClient.DownloadFile(url, filename)
+            End Using
+        Catch ex As Exception
+            Label1.Text = ex.Message
+            Exit Sub
+        End Try
 
         Dim tmppath As String = fentaVofrm.appPath & "\tmp\ezip\" + LCase(fentaVofrm.sectionscmb.SelectedItem)
         IO.Directory.CreateDirectory(tmppath)
@@ -127,13 +137,6 @@ Public Class Form9
     Function UnZip(ByVal src As String)
         'Beginning of try block
         Try
-            'declare objects Shell and Output Folder(dst)
-            Dim Shell As Shell32.Shell
-            Dim dst As Shell32.Folder
-            Dim ZipFile As Shell32.Folder
-
-            Shell = New Shell32.Shell()
-
             Dim addon_name As String = Path.GetFileName(src).Split("_")(0)
             Dim addon_resol As String = Path.GetFileName(src).Split("_")(1)
 
@@ -150,12 +153,9 @@ Public Class Form9
                 IO.Directory.CreateDirectory(tmpdir & "\extracted_files")
             Catch
             End Try
-            dst = Shell.NameSpace(tmpdir & "\extracted_files")
-            'ZipFile is gettin created here to be used for the extraction commang
-            ZipFile = Shell.NameSpace(src)
-
-            'this command copies the files from ZipFile to dst 
-            dst.CopyHere(ZipFile.Items, 4)
+            ' The shell's folder copy would return before the zip is extracted, so Extract unpacks
+            ' it in full before the copies below.
+            Extract(src, tmpdir & "\extracted_files")
             Dim tmpaddonfolder = tmpdir & "\" & addon_name
             If Directory.Exists(tmpaddonfolder) Then
 

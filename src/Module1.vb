@@ -17,7 +17,9 @@ Module Module1
 
     Public Function ResizeImage(SourceImage As Image, ByVal TargetWidth As Integer, ByVal TargetHeight As Integer) As Bitmap
 
-        Return ResizeImage(New Bitmap(SourceImage), TargetWidth, TargetHeight)
+        Using bmSource As New Bitmap(SourceImage)
+            Return ResizeImage(bmSource, TargetWidth, TargetHeight)
+        End Using
 
     End Function
 
@@ -59,9 +61,9 @@ Module Module1
 
             Dim zimg As Image = Image.FromFile(srcimagefile.Replace("\", "/"))
             Dim Img As Image = ResizeImage(zimg, iwidth, iheight)
-            zimg = Nothing
+            zimg.Dispose()
             Img.Save(destimagefile.Replace("\", "/"))
-            Img = Nothing
+            Img.Dispose()
 
         Catch ex As Exception
             Return "resizing failed " + Path.GetFileName(srcimagefile)
@@ -69,7 +71,6 @@ Module Module1
         Return "resizing success " + Path.GetFileName(srcimagefile)
     End Function
     Public Function downloaddata(url As String)
-        AddHandler wClient.DownloadStringCompleted, AddressOf client_DownloadCompleted
         Try
             wClient.DownloadStringAsync(New Uri(url))
         Catch
@@ -95,6 +96,10 @@ Module Module1
             End If
         End If
         counter = counter + 1
+        If e.Error IsNot Nothing Then
+            fentaVofrm.statuslbl.Text = e.Error.Message
+            Exit Sub
+        End If
         versionstring = e.Result
         CheckForUpdates(e.Result)
     End Sub
@@ -136,8 +141,8 @@ Module Module1
 
         Dim newverisiontrue As Boolean = False
         Dim newupdatetrue As Boolean = False
-        Dim newvernum As Double
-        If Double.TryParse(compareverinf.Replace(".", ""), newvernum) AndAlso newvernum > CDbl(versioninf.Replace(".", "")) Then
+        Dim newvernum As Version = Nothing
+        If Version.TryParse(compareverinf, newvernum) AndAlso newvernum > New Version(versioninf) Then
             newupdatetrue = True
         Else
             newupdatetrue = False
@@ -146,9 +151,9 @@ Module Module1
             If compareupdate = patchdate Then
                 newverisiontrue = False
             Else
-                Dim tdate As Date = Convert.ToDateTime(patchdate)
+                Dim tdate As Date = Date.ParseExact(patchdate, "d-M-yyyy", Globalization.CultureInfo.InvariantCulture)
                 Dim [cdate] As Date
-                If Date.TryParse(compareupdate, [cdate]) AndAlso [cdate] > tdate Then
+                If Date.TryParseExact(compareupdate, "d-M-yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, [cdate]) AndAlso [cdate] > tdate Then
                     newverisiontrue = True
                 Else
                     newverisiontrue = False
@@ -162,7 +167,7 @@ Module Module1
 
             Dim res As MsgBoxResult = MsgBox("New version " + compareverinf + " is available,install now?", MsgBoxStyle.YesNo)
             If res = MsgBoxResult.Yes Then
-                ShellExecute(Application.StartupPath + "/updates.exe")
+                If Not ShellExecute(Application.StartupPath + "/updates.exe") Then Exit Sub
                 fentaVofrm.Close()
             End If
             fentaVofrm.statuslbl.Text = " "
@@ -170,7 +175,7 @@ Module Module1
             If newverisiontrue = True Then
                 Dim res As MsgBoxResult = MsgBox("New update " + compareupdate + " is available,install now?", MsgBoxStyle.YesNo)
                 If res = MsgBoxResult.Yes Then
-                    ShellExecute(Application.StartupPath + "/updates.exe")
+                    If Not ShellExecute(Application.StartupPath + "/updates.exe") Then Exit Sub
                     fentaVofrm.Close()
                 End If
                 fentaVofrm.statuslbl.Text = " "
@@ -189,11 +194,26 @@ Module Module1
             oProcess.StartInfo.RedirectStandardOutput = False
             oProcess.Start()
             oProcess.Dispose()
-
+            Return True
         Catch
             fentaVofrm.statuslbl.Text = "unable to open the file"
+            Return False
         End Try
 
+    End Function
+    ''' <summary>
+    ''' A saved password is kept encrypted for the current Windows user (DPAPI), as base64. A value
+    ''' that does not decrypt, such as one saved before as plain text, is returned as it is.
+    ''' </summary>
+    Public Function protectpassword(ByVal password As String) As String
+        Return Convert.ToBase64String(ProtectedData.Protect(Text.Encoding.UTF8.GetBytes(password), Nothing, DataProtectionScope.CurrentUser))
+    End Function
+    Public Function unprotectpassword(ByVal saved As String) As String
+        Try
+            Return Text.Encoding.UTF8.GetString(ProtectedData.Unprotect(Convert.FromBase64String(saved), Nothing, DataProtectionScope.CurrentUser))
+        Catch
+            Return saved
+        End Try
     End Function
     Function getpotplayer()
         Dim potpath As String = My.Settings.potplayerpath

@@ -135,7 +135,8 @@ Public Class downloadfrm
     End Function
 
     Private Sub wc_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles wc.DownloadProgressChanged
-        Dim fileRatio As Double = e.BytesReceived / remoteFileSize
+        ' A size the server reported as zero or too small gives no ratio above 100 %.
+        Dim fileRatio As Double = If(remoteFileSize > 0, Math.Min(e.BytesReceived / remoteFileSize, 1), 0)
         Dim sofar As String = Math.Round((e.BytesReceived / 1048576), 1, MidpointRounding.AwayFromZero) & "MB"
         Dim totalsize As String = Math.Round((remoteFileSize / 1048576), 1, MidpointRounding.AwayFromZero) & "MB"
 
@@ -154,8 +155,12 @@ Public Class downloadfrm
     Private Sub wc_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles wc.DownloadFileCompleted
         ProgressBar1.Visible = False
         lbl_DownloadStatus.Text = ""
+        btn_Cancel.Enabled = False
+        btn_DownloadFile.Enabled = True
         If (e.Cancelled) Then
             Label2.Text = "The user cancelled the download."
+        ElseIf e.Error IsNot Nothing Then
+            Label2.Text = e.Error.Message
         Else
             Label2.Text = "File download completed."
         End If

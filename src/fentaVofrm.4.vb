@@ -167,7 +167,7 @@ Partial Public Class fentaVofrm
         Dim rf As String = pythonpath & "\python.exe"
         ' The batch line passes '1' and the parameter in single quotes; in debug mode a trailing
         ' pause keeps the console open.
-        res = vbCrLf & rf & " " & pythmodule_path & " '1'" & " '" & param & "' " & vbCr & vbLf & mystring
+        res = vbCrLf & """" & rf & """ """ & pythmodule_path & """ '1'" & " '" & param & "' " & vbCr & vbLf & mystring
 
         IO.File.WriteAllText(appPath & "/tmp/param", param)
         ' Only args.txt gets the space-free parameter, e.g. "my film" becomes "myfilm"; the param
@@ -318,7 +318,7 @@ Partial Public Class fentaVofrm
         f = appPath & "\__init__.py"
         wsyspath = appPath & "\addons\" & sectionscmb.SelectedItem & "\" & addonslst.SelectedItem & "\__init__.py"
         If sectionscmb.SelectedItem = "Kodi" Then
-            destfile = kodipath & "\addons\" & addonslst.SelectedItem & "\__init__.py"
+            wsyspath = kodipath & "\addons\" & addonslst.SelectedItem & "\__init__.py"
 
             IO.File.WriteAllText(kodipath & "\addons\" & addonslst.SelectedItem & "\scripts_path", appPath & "\scripts")
         End If
@@ -403,6 +403,8 @@ Partial Public Class fentaVofrm
         ' Image.FromFile keeps its source file open while the image lives, so the lock falls on
         ' this copy, not the add-on's icon.
         destp = appPath & "/tmp/icons/" & addonslst.SelectedItem & ".png"
+        If iconpic.Image IsNot Nothing Then iconpic.Image.Dispose()
+        iconpic.Image = Nothing
         Try
 
             My.Computer.FileSystem.CopyFile(iconpath, destp, True)
@@ -427,6 +429,7 @@ Partial Public Class fentaVofrm
         ' Menu fields: 1 is the URL, 2 is the stream, 3 is the mode code that decides the action
         ' below.
         Dim v_info = getjparams(menu_data, menulst)
+        If v_info Is Nothing Then Exit Sub
         prmdata = v_info(3)
         Dim v_info1 = getjparams(menu_data, menulst)
         b = v_info1(2)

@@ -20,6 +20,7 @@ Partial Public Class fentaVofrm
     Private Sub menulst_SelectedIndexChanged(sender As Object, e As EventArgs) Handles menulst.SelectedIndexChanged
         statuslbl.Text = ""
         maxcounter = 0
+        If PictureBox2.Image IsNot Nothing Then PictureBox2.Image.Dispose()
         PictureBox2.Image = Nothing
         Dim addon_base As String = appPath & "\addons\"
 
@@ -51,7 +52,7 @@ Partial Public Class fentaVofrm
                 If itemslst.SelectedIndex = 0 And first = True Then
                     first = False
                 Else
-                    downloadimage(image_url)
+                    downloadimage(image_url, PictureBox2)
                 End If
 
                 Return
@@ -75,6 +76,7 @@ Partial Public Class fentaVofrm
         Dim srv_categ = ""
 
         'play mode
+        If getjparams(items_data, itemslst) Is Nothing Then Return
         srv_categ = getjparams(items_data, itemslst)(3)
 
         If srv_categ = "-1" Then
@@ -226,6 +228,7 @@ Partial Public Class fentaVofrm
                 End If
                 Return
             End If
+            If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
             PictureBox1.Image = Nothing
             PictureBox1.Image = Image.FromFile(image_url)
         Catch ex As Exception
@@ -233,10 +236,11 @@ Partial Public Class fentaVofrm
         End Try
     End Sub
 
-    Private Sub downloadimage(url)
+    Private Sub downloadimage(url As Object, Optional box As PictureBox = Nothing)
+        If box Is Nothing Then box = PictureBox1
         On Error Resume Next
         Using wClient As New WebClient
-            PictureBox1.Image = Image.FromStream(New MemoryStream(wClient.DownloadData(CStr(url))))
+            box.Image = Image.FromStream(New MemoryStream(wClient.DownloadData(CStr(url))))
         End Using
 
     End Sub
@@ -285,7 +289,7 @@ Partial Public Class fentaVofrm
             prebtn.Enabled = False
             Try
 
-                itemslst.SelectedItem = psel(counterlbl.Text)
+                itemslst.SelectedIndex = psel(counterlbl.Text)
 
             Catch ex As Exception
 
@@ -301,9 +305,9 @@ Partial Public Class fentaVofrm
         Dim param2 = "pause"
         Dim parampart2 = "pause"
         If debugmode = True Then
-            param2 = "pause"
+            parampart2 = "pause"
         Else
-            param2 = ""
+            parampart2 = ""
         End If
 
         filebat = Application.StartupPath & "\data2.bat"
@@ -334,7 +338,7 @@ Partial Public Class fentaVofrm
         param1 = Replace(param1, "^", "^^")
         param1 = Replace(Replace(Replace(param1, "|", "^|"), "<", "^<"), ">", "^>")
 
-        firstcommand = "" & vbNewLine & exe & " " & param & " '" & 1 & "' " & "'" & param1 & "'" & Chr(13) & vbLf & parampart2
+        firstcommand = "" & vbNewLine & """" & exe & """ """ & param & """ '" & 1 & "' " & "'" & param1 & "'" & Chr(13) & vbLf & parampart2
 
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data2.bat", firstcommand, True)
 
@@ -574,7 +578,7 @@ Partial Public Class fentaVofrm
             forbtn.Enabled = False
 
             Try
-                itemslst.SelectedItem = psel(counterlbl.Text)
+                itemslst.SelectedIndex = psel(counterlbl.Text)
 
             Catch ex As Exception
 
@@ -583,7 +587,7 @@ Partial Public Class fentaVofrm
             forbtn.Enabled = False
 
             Try
-                itemslst.SelectedItem = psel(counterlbl.Text)
+                itemslst.SelectedIndex = psel(counterlbl.Text)
 
             Catch ex As Exception
 

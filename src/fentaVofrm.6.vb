@@ -25,7 +25,7 @@ Partial Public Class fentaVofrm
         Try
             ' Process.Start uses shell execute here, so the .pyw file runs through its file
             ' association and IDLE receives default.py as its argument.
-            System.Diagnostics.Process.Start(defpath1, defpath)
+            System.Diagnostics.Process.Start(defpath1, QuoteArgument(defpath))
         Catch
             statuslbl.Text = "Unable to open default file"
         End Try
@@ -37,7 +37,7 @@ Partial Public Class fentaVofrm
 
         setpath = Application.StartupPath & "\packages\new_addons"
 
-        Process.Start("notepad++.exe", setpath)
+        Process.Start("notepad++.exe", QuoteArgument(setpath))
     End Sub
 
     Private Sub OpenAddonPathToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenAddonPathToolStripMenuItem.Click
@@ -75,6 +75,7 @@ Partial Public Class fentaVofrm
         If itemslst.SelectedItem IsNot Nothing Then
             tparams = getjparams(items_data, itemslst)
         End If
+        If tparams Is Nothing Then Exit Sub
         url = tparams(2)
 
         ' Only links beginning with "http" are passed to the shell; this covers https too.
@@ -195,9 +196,9 @@ Partial Public Class fentaVofrm
 
         CopyDirectory(pathin, pathdst, True)
 
-        ' This appends to the copy under repo\packages, not to the addon source; the text is added
-        ' with no line break before it.
-        File.AppendAllText(infile, "start()")
+        ' This appends to the copy under repo\packages, not to the addon source, on a line of its
+        ' own.
+        File.AppendAllText(infile, vbNewLine & "start()")
 
         Dim fcontent = File.ReadAllText(infile1)
         ' The id is rewritten to match the "plugin.video." folder name that the zip is built with
@@ -281,7 +282,7 @@ Partial Public Class fentaVofrm
         Dim datatoadd As String = ""
 
         fileout = Replace(fileout, "&", "@")
-        datatoadd = vbNewLine + pythondrive + " " + scriptfile + vbNewLine + pyner
+        datatoadd = vbNewLine + """" + pythondrive + """ """ + scriptfile + """" + vbNewLine + pyner
 
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data2.bat", datatoadd, True)
         ShellandWait(batfile)
@@ -367,9 +368,9 @@ Partial Public Class fentaVofrm
 
         Dim datatoadd As String
 
-        ' ", " is replaced inside each field so that the comma stays the only separator between
-        ' the eight fields.
-        datatoadd = My.Settings.reponame.Replace(", ", "_") + "," + My.Settings.repoid.Replace(", ", "_") + "," + My.Settings.repoversion.Replace(", ", "_") + "," + My.Settings.repoauthor.Replace(", ", "_") + "," + My.Settings.reposummary.Replace(", ", "_") + "," + My.Settings.repodescription.Replace(", ", "_") + "," + My.Settings.repourl + "," + My.Settings.repooutputpath
+        ' ", " and "," are replaced inside each field so that the comma stays the only separator
+        ' between the eight fields.
+        datatoadd = My.Settings.reponame.Replace(", ", "_").Replace(",", "_") + "," + My.Settings.repoid.Replace(", ", "_").Replace(",", "_") + "," + My.Settings.repoversion.Replace(", ", "_").Replace(",", "_") + "," + My.Settings.repoauthor.Replace(", ", "_").Replace(",", "_") + "," + My.Settings.reposummary.Replace(", ", "_").Replace(",", "_") + "," + My.Settings.repodescription.Replace(", ", "_").Replace(",", "_") + "," + My.Settings.repourl + "," + My.Settings.repooutputpath
 
         ' Spaces become underscores so the whole comma-joined value reaches the script as one
         ' command-line argument.
@@ -384,7 +385,7 @@ Partial Public Class fentaVofrm
         datatoadd = datatoadd.Replace("%", "%%")
         ' The trailing "pause" keeps the console window open so the script output can be read
         ' before ShellandWait returns.
-        datatoadd = vbNewLine + pythondrive + " " + scriptfile + " " + datatoadd + " " + vbNewLine + pyner
+        datatoadd = vbNewLine + """" + pythondrive + """ """ + scriptfile + """ " + datatoadd + " " + vbNewLine + pyner
 
         'write file  
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\tmp\data7.bat", datatoadd, True)
@@ -397,7 +398,7 @@ Partial Public Class fentaVofrm
 
         setpath = appPath + "\repo\newaddons"
 
-        Process.Start("notepad++.exe", setpath)
+        Process.Start("notepad++.exe", QuoteArgument(setpath))
     End Sub
 
     Private Sub RepoFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RepoFolderToolStripMenuItem.Click

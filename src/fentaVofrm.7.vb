@@ -91,7 +91,7 @@ Partial Public Class fentaVofrm
             Dim WebBrowserPath As String
 
             WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, myfile)
+            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -103,7 +103,7 @@ Partial Public Class fentaVofrm
             Dim WebBrowserPath As String
 
             WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, myfile)
+            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -203,7 +203,7 @@ Partial Public Class fentaVofrm
 
 
         Try
-            Process.Start(WebBrowserPath, pluginpath)
+            Process.Start(WebBrowserPath, QuoteArgument(pluginpath))
         Catch
             statuslbl.Text = "Unable to open default file"
         End Try
@@ -252,7 +252,7 @@ Partial Public Class fentaVofrm
             Dim WebBrowserPath As String
 
             WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, myfile)
+            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -268,9 +268,14 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub RemoveAddonToolStripMenuItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RemoveAddonToolStripMenuItem.Click
+        If addonslst.SelectedItem Is Nothing Then
+            statuslbl.Text = "No selected addon"
+            Exit Sub
+        End If
         Dim pluginpath As String = appPath & "\addons\"
-        ' The section name is lower-cased, and this path is always under appPath, Kodi included.
+        ' The section name is lower-cased; Kodi add-ons are under kodipath.
         Dim addonpath As String = pluginpath + LCase(sectionscmb.SelectedItem) + "\" + addonslst.SelectedItem
+        If sectionscmb.SelectedItem = "Kodi" Then addonpath = kodipath + "\addons\" + addonslst.SelectedItem
         If MsgBox("Are sure you want to remove " + addonslst.SelectedItem, MsgBoxStyle.YesNo, "Remove addon") = MsgBoxResult.Yes Then
             Try
                 ' DeleteAllContents removes the addon folder and everything in it. The list is
@@ -284,8 +289,13 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        If addonslst.SelectedItem Is Nothing Then
+            statuslbl.Text = "No selected addon"
+            Exit Sub
+        End If
         Dim pluginpath As String = appPath & "\addons\"
         Dim addonpath As String = pluginpath + LCase(sectionscmb.SelectedItem) + "\" + addonslst.SelectedItem
+        If sectionscmb.SelectedItem = "Kodi" Then addonpath = kodipath + "\addons\" + addonslst.SelectedItem
         If MsgBox("Are sure you want to remove " + addonslst.SelectedItem, MsgBoxStyle.YesNo, "Remove addon") = MsgBoxResult.Yes Then
             Try
                 My.Computer.FileSystem.DeleteDirectory(addonpath, FileIO.DeleteDirectoryOption.DeleteAllContents)
@@ -324,7 +334,7 @@ Partial Public Class fentaVofrm
         ' "C:\K\addons" becomes "C:\K\kodi.log".
         kodilog = kodipath.Replace("\addons", "") & "\kodi.log"
         ' This needs notepad++.exe to be reachable by name; otherwise Process.Start throws.
-        System.Diagnostics.Process.Start("notepad++.exe", kodilog)
+        System.Diagnostics.Process.Start("notepad++.exe", QuoteArgument(kodilog))
     End Sub
 
     Private Sub TeldeVikUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -469,7 +479,7 @@ Partial Public Class fentaVofrm
             Dim WebBrowserPath As String
 
             WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, myfile)
+            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -562,7 +572,7 @@ Partial Public Class fentaVofrm
 
         ' The label text is escaped so it stays one argument line and cmd does not act on its
         ' operators. The "pause" line keeps the console open to show the script output.
-        Dim batstr As String = pythonpath & "\python.exe " & Application.StartupPath & "/pymodules/opensource.py '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
+        Dim batstr As String = """" & pythonpath & "\python.exe"" """ & Application.StartupPath & "/pymodules/opensource.py"" '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
 
 
         ' Each run overwrites the same batch file. The tmp folder must already exist; WriteAllText
@@ -581,7 +591,7 @@ Partial Public Class fentaVofrm
 
         ' This is identical to the other Open Source handler; both write and run the same
         ' tmp\opensource.bat.
-        Dim batstr As String = pythonpath & "\python.exe " & Application.StartupPath & "/pymodules/opensource.py '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
+        Dim batstr As String = """" & pythonpath & "\python.exe"" """ & Application.StartupPath & "/pymodules/opensource.py"" '" & EscapeBatchText(label1.Text) & "'" & vbCrLf & " pause"
 
 
         System.IO.File.WriteAllText(Application.StartupPath & "/tmp/opensource.bat", batstr)

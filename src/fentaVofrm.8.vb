@@ -13,7 +13,7 @@ Partial Public Class fentaVofrm
             Exit Sub
         End If
         ' The final pause line keeps the batch window open after converter.py finishes.
-        code = pythonpath + "\python.exe " + Application.StartupPath + "/pymodules/converter.py " + " " + Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/default.py" + " " + vbCrLf + " pause"
+        code = """" + pythonpath + "\python.exe"" """ + Application.StartupPath + "/pymodules/converter.py"" " + " """ + Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/default.py""" + " " + vbCrLf + " pause"
 
         System.IO.File.WriteAllText(Application.StartupPath + "/tmp/convert.bat", code)
         ' Process.Start does not wait for the batch, so the lines below run while it may still be
@@ -30,7 +30,7 @@ Partial Public Class fentaVofrm
         End If
         cmd = pythonpath + "\Lib\idlelib\idle.pyw"
         Try
-            Dim MYBIN = Process.Start(cmd, path)
+            Dim MYBIN = Process.Start(cmd, QuoteArgument(path))
         Catch ex As Exception
             statuslbl.Text = "Unable to open default file"
             Exit Sub
@@ -78,11 +78,10 @@ Partial Public Class fentaVofrm
 
     End Sub
     Private Function getpage(ByVal url As String) 'read html
-        Dim sr As StreamReader
         Dim request As WebRequest = WebRequest.Create(url)
-        Dim response As WebResponse = request.GetResponse()
-        sr = New StreamReader(response.GetResponseStream())
-        getpage = sr.ReadToEnd
+        Using response As WebResponse = request.GetResponse(), sr As New StreamReader(response.GetResponseStream())
+            getpage = sr.ReadToEnd
+        End Using
     End Function
 
 
@@ -111,8 +110,9 @@ Partial Public Class fentaVofrm
     Private Sub ManageIconsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
     ''' <summary>
-    ''' Only the E2iplayer section is handled. For any other section the method just clears the
-    ''' status text. srcdir must hold icon.png and default.py, and may hold logo.png.
+    ''' Only the E2iplayer section is handled, and the status then shows the result of each step.
+    ''' For any other section the method just clears the status text. srcdir must hold icon.png
+    ''' and default.py, and may hold logo.png.
     ''' </summary>
     Sub manageimages(ByVal srcdir As String)
         Dim tx = vbCrLf
@@ -129,8 +129,8 @@ Partial Public Class fentaVofrm
             ' and "hostghost" gives "g".
             Dim hostname As String = addonslst.SelectedItem.Replace("host", "") 'try to find addons name
             Dim res As String
-            ' Any failure here is swallowed and skips the rest of this block. The logo block below
-            ' still runs.
+            ' Any failure here is noted in the status and skips the rest of this block. The logo
+            ' block below still runs.
             Try
                 Directory.CreateDirectory(srcdir + "\IPTVPlayer\icons\PlayerSelector\")
                 Directory.CreateDirectory(srcdir + "\IPTVPlayer\hosts\")
@@ -148,7 +148,7 @@ Partial Public Class fentaVofrm
                 ' overwrites any existing file.
                 File.Copy(srcdir + "\default.py", srcdir + "\IPTVPlayer\hosts\" + addonslst.SelectedItem + ".py", True) 'addons name is not always parsers name
             Catch e As Exception
-
+                msg += tx + e.Message
 
             End Try
 
@@ -166,12 +166,12 @@ Partial Public Class fentaVofrm
                 End If
 
             Catch e As Exception
-
+                msg += tx + e.Message
             End Try
 
 
         End If
-        statuslbl.Text = ""
+        statuslbl.Text = msg
     End Sub
     Private Sub ResizeImagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResizeImagesToolStripMenuItem.Click
         ' Builds the folder that manageimages expects as srcdir. With no selected add-on this ends
@@ -232,7 +232,7 @@ Partial Public Class fentaVofrm
         Try
             ' The same file can also be opened by SToolToolStripMenuItem with iTools.py casing,
             ' which matches on a case-insensitive file system.
-            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", path)
+            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
@@ -243,7 +243,7 @@ Partial Public Class fentaVofrm
     Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
         Dim path = appPath + "\scripts\script.module.main\lib\tstools.py"
         Try
-            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", path)
+            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
@@ -290,7 +290,7 @@ Partial Public Class fentaVofrm
     ''' until the next character shows which case applies. Example: a\"b becomes "a\\\"b" and
     ''' C:\dir\ becomes "C:\dir\\".
     ''' </summary>
-    Private Shared Function QuoteArgument(ByVal value As String) As String
+    Friend Shared Function QuoteArgument(ByVal value As String) As String
         ' A null value becomes "", so an empty argument is still passed rather than dropped.
         If value Is Nothing Then value = ""
         Dim sb As New System.Text.StringBuilder()
@@ -336,7 +336,7 @@ Partial Public Class fentaVofrm
     Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem12.Click
         Dim msg, darkym, command, path As String
         ' The three darken handlers differ only in this trailing value passed to darken.py.
-        msg = appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg 0.6"
+        msg = """" + appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg"" 0.6"
         darkym = appPath + "\pymodules\darken.py"
         command = ""
         command = "pause"
@@ -349,7 +349,7 @@ Partial Public Class fentaVofrm
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
         ' The trailing pause line keeps the console open so the script output can be read.
-        msg = vbCrLf + pythoncli + " " + darkym + " " + "'1' " + msg + " " + vbCrLf + command
+        msg = vbCrLf + """" + pythoncli + """ """ + darkym + """ " + "'1' " + msg + " " + vbCrLf + command
         ' The True flag appends, which relies on the delete above to start from an empty file.
         My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
         Dim MYBIN = Process.Start(Application.StartupPath + "\tmp\darken.bat")
@@ -359,7 +359,7 @@ Partial Public Class fentaVofrm
     Private Sub ToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
         Dim msg, darkym, command, path As String
         ' Same as the 0.6 handler except for the trailing value.
-        msg = appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg 0.4"
+        msg = """" + appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg"" 0.4"
         darkym = appPath + "\pymodules\darken.py"
         command = ""
         command = "pause"
@@ -369,7 +369,7 @@ Partial Public Class fentaVofrm
         End If
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
-        msg = vbCrLf + pythoncli + " " + darkym + " " + "'1' " + msg + " " + vbCrLf + command
+        msg = vbCrLf + """" + pythoncli + """ """ + darkym + """ " + "'1' " + msg + " " + vbCrLf + command
         My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
         Dim MYBIN = Process.Start(Application.StartupPath + "\tmp\darken.bat")
 
@@ -378,7 +378,7 @@ Partial Public Class fentaVofrm
     Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
         Dim msg, darkym, command, path As String
         ' Same as the 0.6 handler except for the trailing value.
-        msg = appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg 0.8"
+        msg = """" + appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg"" 0.8"
         darkym = appPath + "\pymodules\darken.py"
         command = ""
         command = "pause"
@@ -388,7 +388,7 @@ Partial Public Class fentaVofrm
         End If
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
-        msg = vbCrLf + pythoncli + " " + darkym + " " + "'1' " + msg + " " + vbCrLf + command
+        msg = vbCrLf + """" + pythoncli + """ """ + darkym + """ " + "'1' " + msg + " " + vbCrLf + command
         My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
         Dim MYBIN = Process.Start(Application.StartupPath + "\tmp\darken.bat")
 
@@ -401,7 +401,7 @@ Partial Public Class fentaVofrm
     Private Sub SToolToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SToolToolStripMenuItem.Click
         Dim path = appPath + "\scripts\script.module.main\lib\iTools.py"
         Try
-            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", path)
+            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub

@@ -25,6 +25,8 @@ Public Class logfrm
             myfile = fentaVofrm.appPath & "\tmp\fentaVo_log"
 
         End If
+        On Error Resume Next
+        r1.LoadFile(myfile, RichTextBoxStreamType.PlainText)
 
 
     End Sub

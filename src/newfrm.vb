@@ -65,8 +65,8 @@ Public Class newfrm
         Dim xml2 As String = "<addon"
         Dim xml3 As String = " id=" + Chr(34) + TextBox1.Text + Chr(34)
         Dim xml4 As String = "  version=" + Chr(34) + TextBox5.Text + Chr(34)
-        Dim xml5 As String = " name=" + Chr(34) + TextBox2.Text + Chr(34)
-        Dim xml6 As String = " provider-name=" + Chr(34) + TextBox3.Text + Chr(34) + ">"
+        Dim xml5 As String = " name=" + Chr(34) + Security.SecurityElement.Escape(TextBox2.Text) + Chr(34)
+        Dim xml6 As String = " provider-name=" + Chr(34) + Security.SecurityElement.Escape(TextBox3.Text) + Chr(34) + ">"
         Dim xml7 As String = " <requires>"
         Dim xml8 As String = "        <import addon=" + Chr(34) + "xbmc.python" + Chr(34) + " version=" + Chr(34) + "2.1.0" + Chr(34) + " optional=" + Chr(34) + "true" + Chr(34) + " />"
         Dim xml06 As String = ""
@@ -74,7 +74,7 @@ Public Class newfrm
         ' Each selected dependency adds one import line. With nothing selected, only an empty line
         ' sits between the python import and </requires>.
         For Each itm As String In ListBox1.SelectedItems
-            Dim xml07 As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>" + Chr(34)
+            Dim xml07 As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>"
             xml06 = xml06 + xml60 + xml07
         Next
 
@@ -93,8 +93,8 @@ Public Class newfrm
         Dim xml14 As String = "  <extension point=" + Chr(34) + "xbmc.addon.metadata" + Chr(34) + ">"
         ' The summary carries the site address from TextBox6. The description text goes in the
         ' description element below.
-        Dim xml15 As String = "    <summary> " + TextBox6.Text + " </summary>"
-        Dim xml16 As String = "    <description> " + TextBox4.Text + " </description>"
+        Dim xml15 As String = "    <summary> " + Security.SecurityElement.Escape(TextBox6.Text) + " </summary>"
+        Dim xml16 As String = "    <description> " + Security.SecurityElement.Escape(TextBox4.Text) + " </description>"
         Dim xml17 As String = "   <platform>all</platform>"
         Dim xml18 As String = "  </extension>"
         Dim xml19 As String = "</addon>"
@@ -180,7 +180,7 @@ Public Class newfrm
         url = ""
         drivet = System.Windows.Forms.Application.StartupPath.Substring(0, 2)
         ' The image search query is the addon title.
-        url = "https://www.google.co.in/search?q=" + TextBox2.Text + "&source=lnms&tbm=isch"
+        url = "https://www.google.co.in/search?q=" + Uri.EscapeDataString(TextBox2.Text) + "&source=lnms&tbm=isch"
 
         fentaVofrm.ShellExecute(url)
     End Sub
@@ -204,9 +204,10 @@ Public Class newfrm
             Label5.Text = "Addon created,close this window and search for the new addon in addons list"
         Catch ex As Exception
             Label5.Text = ex.Message
+            Exit Sub
         End Try
-        ' The form closes whether or not the copy succeeded, so the error text set in Catch is not
-        ' left on screen.
+        ' The form closes once the add-on is in place; after an error it stays open with the error
+        ' text.
         Me.Close()
     End Sub
 
@@ -332,14 +333,14 @@ Public Class newfrm
             Dim xml2 As String = "<addon"
             Dim xml3 As String = " id=" + Chr(34) + TextBox1.Text + Chr(34)
             Dim xml4 As String = "  version=" + Chr(34) + TextBox5.Text + Chr(34)
-            Dim xml5 As String = " name=" + Chr(34) + TextBox2.Text + Chr(34)
-            Dim xml6 As String = " provider-name=" + Chr(34) + TextBox3.Text + Chr(34) + ">"
+            Dim xml5 As String = " name=" + Chr(34) + Security.SecurityElement.Escape(TextBox2.Text) + Chr(34)
+            Dim xml6 As String = " provider-name=" + Chr(34) + Security.SecurityElement.Escape(TextBox3.Text) + Chr(34) + ">"
             Dim xml7 As String = " <requires>"
             Dim xml8 As String = "        <import addon=" + Chr(34) + "xbmc.python" + Chr(34) + " version=" + Chr(34) + "2.1.0" + Chr(34) + " optional=" + Chr(34) + "true" + Chr(34) + " />"
             Dim xml06 As String = ""
             Dim xml60 As String = vbCrLf
             For Each itm As String In ListBox1.SelectedItems
-                Dim xml07 As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>" + Chr(34)
+                Dim xml07 As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>"
                 xml06 = xml06 + xml60 + xml07
             Next
 
@@ -354,8 +355,8 @@ Public Class newfrm
 
             Dim xml13 As String = "  </extension>"
             Dim xml14 As String = "  <extension point=" + Chr(34) + "xbmc.addon.metadata" + Chr(34) + ">"
-            Dim xml15 As String = "    <summary> " + TextBox6.Text + " </summary>"
-            Dim xml16 As String = "    <description> " + TextBox4.Text + " </description>"
+            Dim xml15 As String = "    <summary> " + Security.SecurityElement.Escape(TextBox6.Text) + " </summary>"
+            Dim xml16 As String = "    <description> " + Security.SecurityElement.Escape(TextBox4.Text) + " </description>"
             Dim xml17 As String = "   <platform>all</platform>"
             Dim xml18 As String = "  </extension>"
             Dim xml19 As String = "</addon>"

@@ -130,7 +130,7 @@ Partial Class zipfrm
         '
         Me.Label3.AutoSize = True
         Me.Label3.ForeColor = System.Drawing.Color.Red
-        Me.Label3.Location = New System.Drawing.Point(12, 228)
+        Me.Label3.Location = New System.Drawing.Point(12, 205)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(0, 13)
         Me.Label3.TabIndex = 9

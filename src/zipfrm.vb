@@ -37,10 +37,9 @@ Public Class zipfrm
     End Sub
     Public Function UnZip(ByVal src As String)
         Try
-            Dim sApp As New Shell32.Shell
-            ' The plugin id is the second "_" piece of the file name. A name without "_" throws
-            ' here, and the Catch shows the error in Label3.
-            Dim get_pluginid = System.IO.Path.GetFileName(src).Split("_")(1)
+            ' The plugin id is the file name between "<section>_" and the last "_" piece, or
+            ' Nothing when the name does not start with the section.
+            Dim get_pluginid = getpluginid(src)
             Dim section As String = LCase(ComboBox1.Text)
             If IO.Directory.Exists(tmpdir) Then
                 DeleteFilesFromFolder(tmpdir)
@@ -53,10 +52,11 @@ Public Class zipfrm
                 IO.Directory.CreateDirectory(tmpdir & "\extracted_files")
             Catch
             End Try
-            Dim sFldr As Shell32.Folder = sApp.Namespace(tmpdir & "\extracted_files")
-            Dim sZip As Shell32.Folder = sApp.Namespace(src)
-            ' Flag 4 tells the shell not to show its progress dialog.
-            sFldr.CopyHere(sZip.Items, 4)
+            ' The shell's folder copy would return before the zip is extracted, so the zip is
+            ' extracted here in full before the copies below.
+            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(src)
+                zip.ExtractAll(tmpdir & "\extracted_files", Ionic.Zip.ExtractExistingFileAction.OverwriteSilently)
+            End Using
             Dim usrdir As String = tmpdir & "\" & section
             If IO.Directory.Exists(usrdir) Then
                 DeleteFilesFromFolder(usrdir)
@@ -85,7 +85,6 @@ Public Class zipfrm
     End Function
     Public Function UnZip2(ByVal src As String)
         Try
-            Dim sApp As New Shell32.Shell
             Dim section As String = LCase(ComboBox1.Text)
             If IO.Directory.Exists(tmpdir) Then
                 DeleteFilesFromFolder(tmpdir)
@@ -98,9 +97,9 @@ Public Class zipfrm
                 IO.Directory.CreateDirectory(tmpdir & "\extracted_files")
             Catch
             End Try
-            Dim sFldr As Shell32.Folder = sApp.Namespace(tmpdir & "\extracted_files")
-            Dim sZip As Shell32.Folder = sApp.Namespace(src)
-            sFldr.CopyHere(sZip.Items, 4)
+            Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(src)
+                zip.ExtractAll(tmpdir & "\extracted_files", Ionic.Zip.ExtractExistingFileAction.OverwriteSilently)
+            End Using
             Dim usrdir As String = tmpdir & "\" & section
             If IO.Directory.Exists(usrdir) Then
                 DeleteFilesFromFolder(usrdir)
@@ -129,16 +128,17 @@ Public Class zipfrm
             Exit Sub
         End If
         Dim archive As String = TextBox1.Text
+        Dim extracted As Object
         Label2.Text = "please wait"
         ' This lets "please wait" paint before the extraction blocks the UI thread.
         Application.DoEvents()
         If RadioButton1.Checked = True Then
-            tmpdir = extractzip1(archive)
+            extracted = extractzip1(archive)
         Else
-            tmpdir = extractzip2(archive)
+            extracted = extractzip2(archive)
         End If
-        If tmpdir IsNot Nothing Then
-            Label2.Text = "Archive extracted successfully to " & tmpdir
+        If extracted IsNot Nothing Then
+            Label2.Text = "Archive extracted successfully to " & extracted
         Else
             Label2.Text = "Failed to extract archive "
         End If

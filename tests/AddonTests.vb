@@ -120,9 +120,10 @@ Public Class AddonTests
 
     <Fact>
     Public Sub AddonInfoAndSettingsAreShownAndSaved()
-        Dim dir = Path.Combine(Section("Movies", "alpha"), "alpha")
+        Dim dir = Path.Combine(Section("Movies", "alpha", "beta", "gamma"), "alpha")
         Directory.CreateDirectory(Path.Combine(dir, "resources"))
         File.WriteAllText(Path.Combine(dir, "resources", "settings.xml"), "<settings/>")
+        Directory.CreateDirectory(Path.Combine(AppFile("addons", "movies", "beta", "resources")))
         Dim frm = Main("Movies")
         frm.addonslst.SelectedItem = "alpha"
         Dim shown As New List(Of String)
@@ -139,6 +140,18 @@ Public Class AddonTests
         Assert.Contains("plugin_id==alpha", shown(1))
         Assert.Equal("<settings/>", shown(2))
         Assert.Equal(edited, shown.Skip(3))
+        ' Without a settings.xml the note is not saved as one; without a resources folder saving says why.
+        For Each addon In {"beta", "gamma"}
+            frm.addonslst.SelectedItem = addon
+            Open(Of Form3)(frm, "PluginSettingsToolStripMenuItem_Click", Sub(f)
+                shown.Add(f.r3.Text)
+                If addon = "gamma" Then f.r3.Text = "<settings/>" : Answer(Noting(shown, "OK"))
+                Click(f, "Button2_Click")
+            End Sub)
+        Next
+        Assert.False(File.Exists(AppFile("addons", "movies", "beta", "resources", "settings.xml")))
+        Assert.Equal("Settings.xml is not available", shown(6))
+        Assert.Contains("resources", shown.Last())
         frm.Close()
     End Sub
 
@@ -219,9 +232,12 @@ Public Class AddonTests
     Public Sub ServersManagementAddsAServerThatSurvivesSaveAndReload()
         Dim supservers = AppFile("scripts", "script.module.urlresolver", "lib", "urlresolver", "supservers.py")
         Dim resolver = Path.Combine(Path.GetDirectoryName(supservers), "resolver.txt")
+        Dim urlparser = AppFile("scripts", "script.module.urlresolver", "lib", "IPTVPlayer", "libs", "urlparser.py")
+        Dim parser = File.ReadAllText(urlparser)
         Dim before = File.ReadAllText(supservers)
         Dim hadResolver = File.Exists(resolver)
         Dim frm = Main()
+        Dim log = Standin(Path.Combine(frm.pythonpath, "Lib", "idlelib", "idle.pyw"))
         Dim first As New List(Of String), second As New List(Of String)
         Dim stayed As Boolean
         Try
@@ -248,7 +264,23 @@ Public Class AddonTests
             Assert.Equal(first.Concat({"newhost,newmod,tsresolver"}).OrderBy(Function(x) x), second)
             Assert.Contains("""newhost"":[""newmod"",""tsresolver""],", File.ReadAllText(supservers))
             Assert.True(stayed)
+            ' pelisresolver modules are edited and made in its servers folder; e2ipresolver's shared parser is kept.
+            Open(Of Form8)(frm, "EditServersToolStripMenuItem_Click", Sub(f)
+                f.ComboBox1.Text = "pelisresolver"
+                f.ComboBox2.Text = "streamup"
+                Click(f, "Button7_Click")
+                f.ComboBox2.Text = "newserver"
+                f.ComboBox4.Text = "newhost"
+                Click(f, "Button8_Click_2")
+                f.ComboBox1.Text = "e2ipresolver"
+                Click(f, "Button8_Click_2")
+            End Sub)
+            Assert.Equal(AppPath & "\scripts\script.module.urlresolver\lib\urlresolver\servers\streamup.py", Started(log, 1))
+            Assert.Contains("newhost", File.ReadAllText(AppFile("scripts", "script.module.urlresolver", "lib", "urlresolver", "servers", "newserver.py")))
+            Assert.Equal(parser, File.ReadAllText(urlparser))
         Finally
+            File.Delete(AppFile("scripts", "script.module.urlresolver", "lib", "urlresolver", "servers", "newserver.py"))
+            File.WriteAllText(urlparser, parser)
             File.WriteAllText(supservers, before)
             If Not hadResolver Then File.Delete(resolver)
             frm.Close()

@@ -24,8 +24,9 @@ Public Class FtpTests
                    c.TextBox1.Text = "127.0.0.1"
                    c.TextBox2.Text = "tester"
                    c.TextBox3.Text = password
-                   If inner.Length > 0 Then Answer(inner)
+                   Dim pending = Answer(inner)
                    Click(c, "Button1_Click")
+                   pending.Stop()
                    status = c.Label4.Text
                    If c.Visible Then status &= " (open)"
                    c.Close()
@@ -48,7 +49,7 @@ Public Class FtpTests
     Private Shared Sub ServerSettings()
         Settings.serverip = "127.0.0.1"
         Settings.serverhost = "tester"
-        Settings.serverpassword = "secret"
+        Settings.serverpassword = Module1.protectpassword("secret")
     End Sub
 
     <Fact>
@@ -71,8 +72,13 @@ Public Class FtpTests
         Wipe("media")
         Directory.CreateDirectory(iptv)
         Dim list As String = Path.Combine(iptv, "iptvlist")
-        File.WriteAllText(list, "iptv;one;http://127.0.0.1/one")
         Dim frm = Main()
+        ' A list that cannot be fetched is not replaced by one holding only the new stream.
+        Answer(Box("secret", Press("OK"), Type("http://127.0.0.1/live/lost.m3u8")))
+        Click(frm, "PlayStreamOnStbToolStripMenuItem_Click")
+        Assert.False(File.Exists(list))
+        Assert.DoesNotContain("added", status)
+        File.WriteAllText(list, "iptv;one;http://127.0.0.1/one")
         Answer(Box("secret", Type("")))
         Click(frm, "PlayStreamOnStbToolStripMenuItem_Click")
         Assert.Equal("stb Connected", status)
@@ -118,7 +124,8 @@ Public Class FtpTests
         Assert.True(File.Exists(Path.Combine(remote, "alpha", "addon.xml")))
         Assert.False(Directory.Exists(Path.Combine(remote, "old")))
         Assert.Equal("connect is successful", status)
-        Assert.Equal("secret", Settings.stbpass)
+        Assert.NotEqual("secret", Settings.stbpass)
+        Assert.Equal("secret", Module1.unprotectpassword(Settings.stbpass))
         Wipe("usr")
         frm.Close()
     End Sub
@@ -128,7 +135,9 @@ Public Class FtpTests
         Dim frm = Main()
         Answer(Box("wrong"))
         Click(frm, "SendAddToBoxToolStripMenuItem_Click")
-        Assert.Equal("connection failed,check box ip,username,password  (open)", status)
+        Assert.StartsWith("connection failed,check box ip,username,password ", status)
+        Assert.Contains("530", status)
+        Assert.EndsWith(" (open)", status)
         Assert.Equal("", Settings.stbpass)
         frm.Close()
     End Sub
@@ -142,7 +151,7 @@ Public Class FtpTests
         File.WriteAllText(pkg & ".txt", "notes")
         Dim frm = Main("Movies")
         ServerSettings()
-        Dim local, uploaded, deleted As String()
+        Dim local, uploaded, deleted, closed As String()
         Answer(Sub(f)
                    Dim m As Form7 = f
                    local = Names(m.addonslst)
@@ -153,9 +162,15 @@ Public Class FtpTests
                    m.serverlst.SelectedItem = "Movies_alpha_1.0.0.zip"
                    Click(m, "Button2_Click_1")
                    deleted = Names(m.serverlst)
+                   Click(m, "Button8_Click")
+                   closed = {Failed(m, "Button8_Click"), m.connectlbl.Text}
                    m.Close()
                End Sub)
         Click(frm, "ServerFileManagerToolStripMenuItem_Click")
+        ' Disconnecting twice says so and fails nothing; the password is kept encrypted.
+        Assert.Equal({Nothing, "disconnected"}, closed)
+        Assert.NotEqual("secret", Settings.serverpassword)
+        Assert.Equal("secret", Module1.unprotectpassword(Settings.serverpassword))
         Assert.Contains("Movies_alpha_1.0.0.zip", local)
         Assert.Contains("Movies_alpha_1.0.0.txt", local)
         Assert.Equal({"Movies_alpha_1.0.0.txt", "Movies_alpha_1.0.0.zip"}, uploaded)
@@ -231,7 +246,8 @@ Public Class FtpTests
         frm.addonslst.SelectedItem = "plugin.video.alpha"
         ServerSettings()
         Settings.teldevikPath = Path.GetDirectoryName(updates)
-        Dim local, today, server, uploaded As String()
+        Dim local, today, server, uploaded, connection As String()
+        Dim log = Standin(Path.Combine(AppPath, "WinSCP.exe"))
         Answer(Sub(f)
                    Dim m As Form12 = f
                    local = Names(m.repolist)
@@ -241,9 +257,26 @@ Public Class FtpTests
                    m.updateslst.SelectedItem = "new_1.1.zip"
                    Click(m, "Button3_Click")
                    uploaded = Names(m.serverlst)
+                   ' Reconnect while connected, then disconnect twice.
+                   Dim box = Answer(Press("OK"))
+                   Click(m, "Button9_Click")
+                   box.Stop()
+                   connection = {m.connectlbl.Text, Nothing, Nothing}
+                   Click(m, "Button10_Click")
+                   connection(1) = Failed(m, "Button10_Click")
+                   connection(2) = m.connectlbl.Text
+                   m.TextBox2.Text = "127.0.0.1"
+                   m.TextBox3.Text = "tester"
+                   m.TextBox1.Text = "secret"
+                   Click(m, "Button4_Click")
                    m.Close()
                End Sub)
         Click(frm, "UpdateRepoToolStripMenuItem_Click")
+        Assert.Equal({"connected", Nothing, "disconnected"}, connection)
+        Assert.Equal("ftp://tester:secret@127.0.0.1", Started(log, 1))
+        File.Delete(Path.Combine(AppPath, "WinSCP.exe"))
+        Assert.Equal("secret", Module1.unprotectpassword(Settings.serverpassword))
+        Assert.NotEqual("secret", Settings.serverpassword)
         Assert.Contains("addons.xml", local)
         Assert.Contains("addons.xml.md5", local)
         Assert.Equal({"new_1.1.zip"}, today)

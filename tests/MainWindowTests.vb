@@ -115,6 +115,15 @@ Public Class MainWindowTests
         Click(frm, "RemoveAddonToolStripMenuItem_Click_1")
         Assert.False(Directory.Exists(Path.Combine(dir, "beta")))
         Assert.Equal({"gamma"}, Listed(frm))
+        ' With no add-on selected nothing is removed, whatever the answer.
+        frm.addonslst.SelectedIndex = -1
+        For Each handler In {"Button6_Click", "RemoveAddonToolStripMenuItem_Click_1"}
+            Dim yes = Answer(Press("Yes"))
+            Click(frm, handler)
+            yes.Stop()
+            Assert.True(Directory.Exists(Path.Combine(dir, "gamma")))
+            Assert.Equal("No selected addon", frm.statuslbl.Text)
+        Next
         frm.Close()
     End Sub
 

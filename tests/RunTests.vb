@@ -43,22 +43,8 @@ Public Class RunTests
 
     ''' <summary>Lays stubs/standin as the player; returns the log where it notes each start.</summary>
     Private Shared Function Player() As String
-        Dim exe = Tmp("player.exe")
-        File.Copy(Path.Combine(AppPath, "..", "..", "..", "stubs", "standin"), exe, True)
-        Process.Start("chmod", "+x " & exe).WaitForExit()
-        File.Delete(Tmp("player.log"))
-        Environment.SetEnvironmentVariable("FENTAVO_STANDIN_LOG", Tmp("player.log"))
-        Settings.playerpath = exe
-        Return Tmp("player.log")
-    End Function
-
-    ''' <summary>Waits up to 10 s for the count-th start of the player and returns the arguments it was given.</summary>
-    Private Shared Function Played(log As String, count As Integer) As String
-        Dim limit = Now.AddSeconds(10)
-        While Now < limit AndAlso Not (File.Exists(log) AndAlso File.ReadAllLines(log).Length >= count)
-            Threading.Thread.Sleep(50)
-        End While
-        Return File.ReadAllLines(log)(count - 1).Split(vbTab.ToCharArray(), 2)(1)
+        Settings.playerpath = Tmp("player.exe")
+        Return Standin(Tmp("player.exe"))
     End Function
 
     <Fact>
@@ -71,7 +57,7 @@ Public Class RunTests
         Dim request = "{'csection_id':'Science','caddon_id':'alpha'}"
         Assert.Equal(request, File.ReadAllText(Tmp("param")))
         Assert.Equal(AppPath & "\TeldeVikTools.py 1 " & request, File.ReadAllText(Tmp("args.txt")))
-        Assert.Equal(vbCrLf & frm.pythonpath & "\python.exe " & AppPath & "\TeldeVikTools.py '1' '" & request & "' " & vbCrLf, File.ReadAllText(Tmp("data.bat")))
+        Assert.Equal(vbCrLf & """" & frm.pythonpath & "\python.exe"" """ & AppPath & "\TeldeVikTools.py"" '1' '" & request & "' " & vbCrLf, File.ReadAllText(Tmp("data.bat")))
         Assert.Equal({"News", "Search"}, frm.menulst.Items.Cast(Of String).ToArray())
         Assert.Contains("Done ", status)
         Host(frm, "")
@@ -80,6 +66,17 @@ Public Class RunTests
         Click(frm, "addonslst_DoubleClick")
         Assert.Equal("No data found", frm.statuslbl.Text)
         Assert.Empty(frm.menulst.Items)
+        ' A Kodi add-on gets the init file in its own folder under kodipath.
+        Dim kodi = Tmp("kodi")
+        MakeAddon(Path.Combine(kodi, "addons", "plugin.video.kx"), "plugin.video.kx")
+        File.WriteAllText(Path.Combine(AppPath, "__init__.py"), "")
+        frm.kodipath = kodi
+        frm.sectionscmb.SelectedItem = "Kodi"
+        frm.addonslst.SelectedItem = "plugin.video.kx"
+        Click(frm, "addonslst_DoubleClick")
+        Assert.True(File.Exists(Path.Combine(kodi, "addons", "plugin.video.kx", "__init__.py")))
+        File.Delete(Path.Combine(AppPath, "__init__.py"))
+        Directory.Delete(kodi, True)
         frm.Close()
     End Sub
 
@@ -92,9 +89,15 @@ Public Class RunTests
         ' A mode-0 menu entry plays by double-click, with no item selected, and by the menu's play.
         frm.menulst.SelectedIndex = 1
         Click(frm, "menulst_DoubleClick")
-        Assert.Equal("http://stream.example/live.m3u8", Played(log, 1))
+        Assert.Equal("http://stream.example/live.m3u8", Started(log, 1))
         Click(frm, "PlayToolStripMenuItem_Click")
-        Assert.Equal("http://stream.example/live.m3u8", Played(log, 2))
+        Assert.Equal("http://stream.example/live.m3u8", Started(log, 2))
+        ' With nothing selected a double-click or the browse button does nothing.
+        frm.menulst.SelectedIndex = -1
+        Click(frm, "menulst_DoubleClick")
+        Click(frm, "itemslst_DoubleClick")
+        Click(frm, "chromebtn_Click")
+        Assert.Equal("No selected addon", frm.statuslbl.Text)
         frm.menulst.SelectedIndex = 0
         Host(frm, Json("'title':'Cinema','mode':'1'", "'title':'Series','mode':'1'"))
         Click(frm, "menulst_DoubleClick")
@@ -110,7 +113,7 @@ Public Class RunTests
         Assert.Equal({"Film", "Find"}, frm.itemslst.Items.Cast(Of String).ToArray())
         frm.itemslst.SelectedIndex = 0
         Click(frm, "itemslst_DoubleClick")
-        Assert.Equal("http://media.example/film.mp4", Played(log, 3))
+        Assert.Equal("http://media.example/film.mp4", Started(log, 3))
         frm.itemslst.SelectedIndex = 1
         File.Delete(Tmp("param"))
         Answer(Type(" "))
@@ -216,21 +219,24 @@ Public Class RunTests
         Assert.False(File.Exists(Tmp("convert.bat")))
         frm.addonslst.SelectedItem = "alpha"
         ClickToHost(frm, "ConvertDefaultModuleToolStripMenuItem_Click")
-        Assert.Equal(frm.pythonpath & "\python.exe " & AppPath & "/pymodules/converter.py  " & AppPath & "/addons/Science/alpha/default.py " & vbCrLf & " pause", File.ReadAllText(Tmp("convert.bat")))
+        Assert.Equal("""" & frm.pythonpath & "\python.exe"" """ & AppPath & "/pymodules/converter.py""  """ & AppPath & "/addons/Science/alpha/default.py"" " & vbCrLf & " pause", File.ReadAllText(Tmp("convert.bat")))
         For Each d In {("ToolStripMenuItem12", "0.6"), ("ToolStripMenuItem13", "0.4"), ("ToolStripMenuItem14", "0.8")}
             ClickToHost(frm, d.Item1 & "_Click")
-            Assert.Equal(vbCrLf & frm.pythonpath & "\python.exe " & AppPath & "\pymodules\darken.py '1' " & AppPath & "\addons\science\alpha\fanart.jpg " & d.Item2 & " " & vbCrLf & "pause", File.ReadAllText(Tmp("darken.bat")))
+            Assert.Equal(vbCrLf & """" & frm.pythonpath & "\python.exe"" """ & AppPath & "\pymodules\darken.py"" '1' """ & AppPath & "\addons\science\alpha\fanart.jpg"" " & d.Item2 & " " & vbCrLf & "pause", File.ReadAllText(Tmp("darken.bat")))
         Next
         frm.label1.Text = "http://a.example/?q=1&p=50%"
         ClickToHost(frm, "OpenSourceToolStripMenuItem_Click")
-        Assert.Equal(frm.pythonpath & "\python.exe " & AppPath & "/pymodules/opensource.py 'http://a.example/?q=1^&p=50%%'" & vbCrLf & " pause", File.ReadAllText(Tmp("opensource.bat")))
+        Assert.Equal("""" & frm.pythonpath & "\python.exe"" """ & AppPath & "/pymodules/opensource.py"" 'http://a.example/?q=1^&p=50%%'" & vbCrLf & " pause", File.ReadAllText(Tmp("opensource.bat")))
+        frm.label1.Text = "plugin://plugin.video.youtube/play/?video_id=a1"
+        CallPrivate(frm, "playtube")
+        Assert.StartsWith(vbCrLf & """" & frm.pythonpath & "/python"" """ & AppPath & "/scripts/tube_resolver/plugin.py"" '1' 'plugin://", File.ReadAllText(Path.Combine(AppPath, "data2.bat")))
         CallPrivate(frm, "updaterepo")
-        Assert.Equal(vbCrLf & frm.pythonpath & "\python " & AppPath & "\repo\_tools\generate_repo.py" & vbCrLf & "pause", File.ReadAllText(Path.Combine(AppPath, "data2.bat")))
+        Assert.Equal(vbCrLf & """" & frm.pythonpath & "\python"" """ & AppPath & "\repo\_tools\generate_repo.py""" & vbCrLf & "pause", File.ReadAllText(Path.Combine(AppPath, "data2.bat")))
         Settings.reponame = "A&B, C"
-        Settings.reposummary = "50% done"
+        Settings.reposummary = "50% done,now"
         Answer(Press("Yes"))
         Click(frm, "CreateRepoToolStripMenuItem_Click")
-        Assert.Equal(vbCrLf & frm.pythonpath & "\python " & AppPath & "\repo\_tools\configtools.py A^&B_C,repository.TeldeVik,1.0.0,repoauthor,50%%_done," &
+        Assert.Equal(vbCrLf & """" & frm.pythonpath & "\python"" """ & AppPath & "\repo\_tools\configtools.py"" A^&B_C,repository.TeldeVik,1.0.0,repoauthor,50%%_done_now," &
                      "Collection_of_arabic_addons_created_by_TeldeVik_team_for_TeldeVik_and_kodi,http://repo-host.example/TeldeVik/,repo/ " & vbCrLf & "pause", File.ReadAllText(Tmp("data7.bat")))
         Dim labels As New List(Of String)
         File.Delete(Tmp("pip.bat"))
@@ -246,7 +252,7 @@ Public Class RunTests
                End Sub)
         Click(frm, "InstallPythonPackageToolStripMenuItem_Click")
         Assert.Equal({"Enter python package name", "False", "Done: pip install requests"}, labels)
-        Assert.Equal(vbCrLf & frm.pythonpath & "\python.exe -m pip install requests" & vbCrLf & "pause", File.ReadAllText(Tmp("pip.bat")))
+        Assert.Equal(vbCrLf & """" & frm.pythonpath & "\python.exe"" -m pip install requests" & vbCrLf & "pause", File.ReadAllText(Tmp("pip.bat")))
         Dim pyc = Path.Combine(AppPath, "tmp", "mods", "m.pyc")
         Answer(Sub(f)
                    CType(f, Form18).uncompyle(pyc)
@@ -255,7 +261,17 @@ Public Class RunTests
                End Sub)
         Click(frm, "ConvertPyoOrPycModuleToPyToolStripMenuItem_Click")
         Assert.Equal("Done: output in " & Path.GetDirectoryName(pyc), labels.Last())
-        Assert.Equal(vbCrLf & frm.pythonpath & "\Scripts\uncompyle6.exe -o " & Path.GetDirectoryName(pyc) & " " & pyc & vbCrLf & "pause", File.ReadAllText(Tmp("uncompyle.bat")))
+        Assert.Equal(vbCrLf & """" & frm.pythonpath & "\Scripts\uncompyle6.exe"" -o """ & Path.GetDirectoryName(pyc) & """ """ & pyc & """" & vbCrLf & "pause", File.ReadAllText(Tmp("uncompyle.bat")))
+        ' IDLE gets the default module of an add-on under a path with a space as one argument.
+        Dim log = Standin(Path.Combine(frm.pythonpath, "Lib", "idlelib", "idle.pyw"))
+        Dim kodi = Tmp("ko di")
+        MakeAddon(Path.Combine(kodi, "addons", "plugin.video.sp"), "plugin.video.sp")
+        frm.kodipath = kodi
+        frm.sectionscmb.SelectedItem = "Kodi"
+        frm.addonslst.SelectedItem = "plugin.video.sp"
+        Click(frm, "EditDefaultModuleToolStripMenuItem_Click")
+        Assert.Equal(kodi & "\addons\plugin.video.sp\default.py", Started(log, 1))
+        Directory.Delete(kodi, True)
         frm.Close()
     End Sub
 

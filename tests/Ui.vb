@@ -41,6 +41,16 @@ Friend Module Ui
         target.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, New Object() {target, EventArgs.Empty})
     End Sub
 
+    ''' <summary>Calls a handler as Click does; returns the message of an exception it throws, or Nothing.</summary>
+    Public Function Failed(target As Object, handler As String) As String
+        Try
+            Click(target, handler)
+            Return Nothing
+        Catch ex As TargetInvocationException
+            Return ex.InnerException.Message
+        End Try
+    End Function
+
     ''' <summary>Calls a private method of the program by name.</summary>
     Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
         Dim t As Type = If(TypeOf target Is Type, CType(target, Type), target.GetType())
@@ -51,9 +61,10 @@ Friend Module Ui
     ''' <summary>
     ''' Answers the modal windows that open while the test goes on, in order: each answer gets the
     ''' window (a program window, a message box or an input box) and must close it. A window that an
-    ''' answer itself opens needs an Answer of its own, set up inside that answer.
+    ''' answer itself opens needs an Answer of its own, set up inside that answer. Stopping the timer
+    ''' it returns drops the answers that no window took.
     ''' </summary>
-    Public Sub Answer(ParamArray answers() As Action(Of Form))
+    Public Function Answer(ParamArray answers() As Action(Of Form)) As Timer
         Dim pending As New Queue(Of Action(Of Form))(answers)
         Dim seen As New HashSet(Of Form)
         For Each f As Form In Application.OpenForms
@@ -65,13 +76,17 @@ Friend Module Ui
                                    If seen.Contains(f) OrElse Not f.Visible Then Continue For
                                    seen.Add(f)
                                    If pending.Count = 0 Then t.Stop() : Return
+                                   ' Mono's finalizer of a closed dialog leaves its owner, a main window the test has
+                                   ' disposed by then, which throws and ends the run; the test disposes none of them.
+                                   GC.SuppressFinalize(f)
                                    pending.Dequeue()(f)
                                    If pending.Count = 0 Then t.Stop()
                                    Return
                                Next
                            End Sub
         t.Start()
-    End Sub
+        Return t
+    End Function
 
     ''' <summary>Presses the button with this text (message boxes: "OK", "Yes", "No").</summary>
     Public Function Press(text As String) As Action(Of Form)
@@ -101,6 +116,26 @@ Friend Module Ui
             found.AddRange(FindAll(Of T)(c))
         Next
         Return found
+    End Function
+
+    ''' <summary>Lays stubs/standin as this program; returns the log where it notes each start.</summary>
+    Public Function Standin(exe As String) As String
+        Directory.CreateDirectory(Path.GetDirectoryName(exe))
+        File.Copy(Path.Combine(AppPath, "..", "..", "..", "stubs", "standin"), exe, True)
+        Process.Start("chmod", "+x " & exe).WaitForExit()
+        Dim log = Path.Combine(AppPath, "tmp", "standin.log")
+        File.Delete(log)
+        Environment.SetEnvironmentVariable("FENTAVO_STANDIN_LOG", log)
+        Return log
+    End Function
+
+    ''' <summary>Waits up to 10 s for the count-th start noted in the log and returns the arguments it was given.</summary>
+    Public Function Started(log As String, count As Integer) As String
+        Dim limit = Now.AddSeconds(10)
+        While Now < limit AndAlso Not (File.Exists(log) AndAlso File.ReadAllLines(log).Length >= count)
+            Threading.Thread.Sleep(50)
+        End While
+        Return File.ReadAllLines(log)(count - 1).Split(vbTab.ToCharArray(), 2)(1)
     End Function
 
     ''' <summary>Lets the section's text name reach its lower-case folder, as stubs/start links them.</summary>

@@ -17,21 +17,37 @@ Public Class WebRepoTests
             "<plugin name=""Arena Live""><url>http://addons.example/TeldeVik/files/Sport_zeta_1.0.zip</url></plugin></plugins></index>")
         Dim frm = Main("Sport")
         Dim listed As String() = Nothing
-        Dim label As String = Nothing
+        Dim label As String = Nothing, missing As String = Nothing, crash As String = Nothing
         Answer(Sub(f)
                    Dim w = CType(f, Form9)
                    listed = w.ListBox1.Items.Cast(Of String).ToArray()
                    w.ListBox1.SelectedItem = "Kickoff TV"
                    Click(w, "Button2_Click")
                    label = w.Label1.Text
+                   ' Arena Live's zip is not on the server.
+                   w.ListBox1.SelectedItem = "Arena Live"
+                   crash = Failed(w, "Button2_Click")
+                   missing = w.Label1.Text
                    w.Close()
                End Sub)
         Click(frm, "Button1_Click")
         Assert.Equal({"Arena Live", "Kickoff TV"}, listed)
         Assert.Equal("addon installed successfully", label)
+        Assert.Null(crash)
+        Assert.Contains("404", missing)
         Assert.True(File.Exists(Path.Combine(AppPath, "packages", "Sport_alpha_1.0.zip")))
         Assert.True(File.Exists(Path.Combine(AppPath, "addons", "sport", "alpha", "default.py")))
         Assert.Contains("alpha", frm.addonslst.Items.Cast(Of String))
+        ' With no index on the server the window opens and says so.
+        File.Delete(WebFile("http://addons.example/TeldeVik/teldevik.xml"))
+        Dim pending = Answer(Sub(f)
+                                 label = CType(f, Form9).Label1.Text
+                                 f.Close()
+                             End Sub)
+        crash = Failed(frm, "Button1_Click")
+        pending.Stop()
+        Assert.Null(crash)
+        Assert.Contains("404", label)
         frm.Close()
         File.Delete(Path.Combine(AppPath, "packages", "Sport_alpha_1.0.zip"))
         MakeSection("Sport")
@@ -45,18 +61,22 @@ Public Class WebRepoTests
         Dim frm = Main("Movies")
         Answer(Noting(said, "Yes"))
         Click(frm, "CheckForUpdatesToolStripMenuItem_Click")
-        Pump(Function() frm.IsDisposed)
+        Pump(Function() frm.statuslbl.Text = "unable to open the file")
         Assert.Equal({"New version 17.3.0 is available,install now?"}, said)
-        ' updates.exe is not in the test folder: the start was attempted, then the window closed.
+        ' updates.exe is not in the test folder: the start failed, so the window stays open.
         Assert.Equal("unable to open the file", frm.statuslbl.Text)
-        Assert.True(frm.IsDisposed)
+        Assert.False(frm.IsDisposed)
 
         File.WriteAllText(WebFile(url), File.ReadAllText(Path.Combine(AppPath, "version")))
-        frm = Main("Movies")
         Answer(Noting(said, "OK"))
         Click(frm, "CheckForUpdatesToolStripMenuItem_Click")
         Pump(Function() said.Count = 2)
         Assert.Equal("No updates available", said.Last())
+        ' No version file on the server: the error is shown.
+        File.Delete(WebFile(url))
+        Click(frm, "CheckForUpdatesToolStripMenuItem_Click")
+        Pump(Function() frm.statuslbl.Text.Contains("404"))
+        Assert.Contains("404", frm.statuslbl.Text)
         frm.Close()
     End Sub
 
@@ -73,6 +93,20 @@ Public Class WebRepoTests
         Module1.CheckForUpdates("fentaVo_17.2.0_10-10-2019")
         Module1.CheckForUpdates("fentaVo_17.1.0_09-10-2019")
         Assert.Equal({"New version 17.3.0 is available,install now?", "New update 11-10-2019 is available,install now?", "No updates available", "No updates available"}, said)
+        ' Dates are day first whatever the machine's culture.
+        Dim version = Path.Combine(AppPath, "version")
+        Dim before = File.ReadAllText(version)
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Try
+            File.WriteAllText(version, "fentaVo_17.2.0_25-10-2019")
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Answer(Noting(said, "No"))
+            Module1.CheckForUpdates("fentaVo_17.2.0_26-10-2019")
+            Assert.Equal("New update 26-10-2019 is available,install now?", said.Last())
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            File.WriteAllText(version, before)
+        End Try
         Assert.False(frm.IsDisposed)
         frm.Close()
     End Sub
@@ -97,7 +131,7 @@ Public Class WebRepoTests
     Public Sub CreatePackageForKodiZipsTheAddonWithItsIdRewritten()
         Dim dir = MakeSection("Arabic", "alpha")
         LinkSection("Arabic")
-        File.WriteAllText(Path.Combine(dir, "alpha", "default.py"), "def start(): pass" & vbLf)
+        File.WriteAllText(Path.Combine(dir, "alpha", "default.py"), "def start(): pass")
         Dim frm = Main("Arabic")
         frm.addonslst.SelectedItem = "alpha"
         Dim said As New List(Of String)
@@ -108,7 +142,7 @@ Public Class WebRepoTests
             z("plugin.video.alpha/addon.xml").Extract(xml)
             z("plugin.video.alpha/default.py").Extract(py)
             Assert.Contains("id=""plugin.video.alpha""", Text.Encoding.UTF8.GetString(xml.ToArray()))
-            Assert.EndsWith("start()", Text.Encoding.UTF8.GetString(py.ToArray()))
+            Assert.EndsWith("pass" & vbCrLf & "start()", Text.Encoding.UTF8.GetString(py.ToArray()))
         End Using
         Assert.StartsWith("Package created", said.Single())
         frm.Close()
@@ -135,7 +169,7 @@ Public Class WebRepoTests
         Assert.True(File.Exists(Path.Combine(AppPath, "repo", "plugin.video.kx", "addon.xml")))
         Assert.EndsWith(String.Join(Environment.NewLine, "Title: plugin.video.kx title", "id: plugin.video.kx", "version: 1.0.0", "provider: tester", "description: about plugin.video.kx"),
                         File.ReadAllText(Path.Combine(AppPath, "repo", "newaddons")))
-        Assert.Equal(vbCrLf & Settings.pythonpath & "\python " & AppPath & "\repo\_tools\generate_repo.py" & vbCrLf & "pause", File.ReadAllText(Path.Combine(AppPath, "data2.bat")))
+        Assert.Equal(vbCrLf & """" & Settings.pythonpath & "\python"" """ & AppPath & "\repo\_tools\generate_repo.py""" & vbCrLf & "pause", File.ReadAllText(Path.Combine(AppPath, "data2.bat")))
         frm.Close()
         File.Delete(Path.Combine(AppPath, "repo", "newaddons"))
         File.Delete(Path.Combine(AppPath, "data2.bat"))
@@ -161,7 +195,7 @@ Public Class WebRepoTests
         Assert.Equal("repository.test", Settings.repoid)
         Answer(Press("Yes"))
         Click(frm, "CreateRepoToolStripMenuItem_Click")
-        Assert.Contains("configtools.py MyRepo,repository.test,2.0.1,", File.ReadAllText(Path.Combine(AppPath, "tmp", "data7.bat")))
+        Assert.Contains("configtools.py"" MyRepo,repository.test,2.0.1,", File.ReadAllText(Path.Combine(AppPath, "tmp", "data7.bat")))
         frm.Close()
     End Sub
 
