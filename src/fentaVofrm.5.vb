@@ -76,8 +76,9 @@ Partial Public Class fentaVofrm
         Dim srv_categ = ""
 
         'play mode
-        If getjparams(items_data, itemslst) Is Nothing Then Return
-        srv_categ = getjparams(items_data, itemslst)(3)
+        Dim params = getjparams(items_data, itemslst)
+        If params Is Nothing Then Return
+        srv_categ = params(3)
 
         If srv_categ = "-1" Then
             Return
