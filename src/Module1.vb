@@ -1,10 +1,5 @@
-Imports Newtonsoft.Json
 Imports System.IO
-Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.Net
-Imports System.Xml.Serialization
-Imports System.Drawing.Text
-Imports System.Net.Mail
 Imports System.Security.Cryptography
 
 Module Module1
@@ -59,9 +54,9 @@ Module Module1
     Public Function ResizeImagefromfile(srcimagefile As String, destimagefile As String, ByVal iwidth As Integer, ByVal iheight As Integer)
         Try
 
-            Dim zimg As Image = Image.FromFile(srcimagefile.Replace("\", "/"))
-            Dim Img As Image = ResizeImage(zimg, iwidth, iheight)
-            zimg.Dispose()
+            Dim srcimg As Image = Image.FromFile(srcimagefile.Replace("\", "/"))
+            Dim Img As Image = ResizeImage(srcimg, iwidth, iheight)
+            srcimg.Dispose()
             Img.Save(destimagefile.Replace("\", "/"))
             Img.Dispose()
 
@@ -83,7 +78,6 @@ Module Module1
     End Sub
 
     Private Sub client_DownloadCompleted(ByVal sender As Object, ByVal e As DownloadStringCompletedEventArgs) Handles wClient.DownloadStringCompleted
-        Dim versionstring As String
         If user = False Then
             If counter > 0 Then
                 counter = 0
@@ -100,7 +94,6 @@ Module Module1
             fentaVofrm.statuslbl.Text = e.Error.Message
             Exit Sub
         End If
-        versionstring = e.Result
         CheckForUpdates(e.Result)
     End Sub
     Public Sub CheckForUpdates(versioninfo_new As String)
@@ -121,8 +114,6 @@ Module Module1
         Dim compareverinf As String = versioninf
         Dim newversiontext As String = versiontext
         Dim compareupdate As String = patchdate
-        Dim url As String = "http://updates.example/TSplugins/fentaVo/version"
-        Dim text As String = ""
         Try
             newversiontext = versioninfo_new
         Catch ex As Exception
@@ -139,31 +130,31 @@ Module Module1
         compareverinf = newversion(1)
         compareupdate = newversion(2)
 
-        Dim newverisiontrue As Boolean = False
-        Dim newupdatetrue As Boolean = False
+        Dim isnewpatch As Boolean = False
+        Dim isnewversion As Boolean = False
         Dim newvernum As Version = Nothing
         If Version.TryParse(compareverinf, newvernum) AndAlso newvernum > New Version(versioninf) Then
-            newupdatetrue = True
+            isnewversion = True
         Else
-            newupdatetrue = False
+            isnewversion = False
         End If
-        If newupdatetrue = False Then
+        If isnewversion = False Then
             If compareupdate = patchdate Then
-                newverisiontrue = False
+                isnewpatch = False
             Else
                 Dim tdate As Date = Date.ParseExact(patchdate, "d-M-yyyy", Globalization.CultureInfo.InvariantCulture)
                 Dim [cdate] As Date
                 If Date.TryParseExact(compareupdate, "d-M-yyyy", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, [cdate]) AndAlso [cdate] > tdate Then
-                    newverisiontrue = True
+                    isnewpatch = True
                 Else
-                    newverisiontrue = False
+                    isnewpatch = False
                 End If
             End If
         End If
 
         fentaVofrm.statuslbl.Text = " "
 
-        If newupdatetrue = True Then
+        If isnewversion = True Then
 
             Dim res As MsgBoxResult = MsgBox("New version " + compareverinf + " is available,install now?", MsgBoxStyle.YesNo)
             If res = MsgBoxResult.Yes Then
@@ -172,7 +163,7 @@ Module Module1
             End If
             fentaVofrm.statuslbl.Text = " "
         Else
-            If newverisiontrue = True Then
+            If isnewpatch = True Then
                 Dim res As MsgBoxResult = MsgBox("New update " + compareupdate + " is available,install now?", MsgBoxStyle.YesNo)
                 If res = MsgBoxResult.Yes Then
                     If Not ShellExecute(Application.StartupPath + "/updates.exe") Then Exit Sub
@@ -180,7 +171,7 @@ Module Module1
                 End If
                 fentaVofrm.statuslbl.Text = " "
             Else
-                If newupdatetrue = False And newverisiontrue = False And user = True Then
+                If isnewversion = False And isnewpatch = False And user = True Then
                     MsgBox("No updates available")
                 End If
             End If

@@ -1,7 +1,5 @@
 Imports System.Xml
 Imports System.IO
-Imports WinSCP
-Imports Newtonsoft.Json
 
 
 Module Module2
@@ -59,12 +57,12 @@ Module Module2
                 End If
 
                 ' copy all the files
-                For Each File In SourceDir.GetFiles
+                For Each srcfile In SourceDir.GetFiles
                     If Overwrite Then
-                        File.CopyTo(IO.Path.Combine(DestDir.FullName, File.Name), True)
+                        srcfile.CopyTo(IO.Path.Combine(DestDir.FullName, srcfile.Name), True)
                     Else
-                        If Not IO.File.Exists(IO.Path.Combine(DestDir.FullName, File.Name)) Then
-                            File.CopyTo(IO.Path.Combine(DestDir.FullName, File.Name), False)
+                        If Not IO.File.Exists(IO.Path.Combine(DestDir.FullName, srcfile.Name)) Then
+                            srcfile.CopyTo(IO.Path.Combine(DestDir.FullName, srcfile.Name), False)
                         End If
                     End If
                 Next
@@ -103,7 +101,6 @@ Module Module2
             Dim version As String = ""
 
             Dim providername As String = ""
-            Dim type As String = ""
 
             For Each xn As XmlNode In xmlnode
                 ' From here to the end of the sub every error is skipped, including the read and
@@ -121,7 +118,6 @@ Module Module2
         Dim infobarcolor As String = "infobar_color==#00ffe875"
         Dim style As String = "style==thumbnails"
         Dim fanart As String = "fanart==True"
-        Dim mediatype As String = "video"
         Dim downloadimageby As String = "downloadimage_by==thread"
         Dim autonext As String = "autonext==False"
         Dim newline As String = vbNewLine
@@ -197,7 +193,6 @@ Module Module2
             Dim version As String = ""
 
             Dim providername As String = ""
-            Dim type As String = ""
 
             For Each xn As XmlNode In xmlnode
                 ' From here on every error in the sub is skipped, including the file write.
@@ -213,16 +208,10 @@ Module Module2
         Dim newline As String = vbNewLine
         If IO.File.Exists(paramspath) Then
             For Each line As String In System.IO.File.ReadAllLines(paramspath)
-                If line.StartsWith("subsection") And subsection = "subsection==general" Then
-                    subsection =subsection
-                End If
                 If line.StartsWith("audio==True") Then
                     ' The leading newline puts audio on its own line directly after baseurl. When
                     ' there is no audio line, nothing is added.
                     audio =newline + line
-                End If
-                If line.Contains("baseurl") Then
-                    baseurl = baseurl
                 End If
                 If line.Contains("textcolor") Then
                     textcolor = line
@@ -300,8 +289,6 @@ Module Module2
     
     
     Function extractzip2(src) As Object
-        Dim exptempdir As String = Application.StartupPath + "\tmp\ezip\extracted_files"
-
         Dim dirname = IO.Path.GetFileName(src)
         Dim fdir As String = Application.StartupPath + "\addons\" + LCase(zipfrm.ComboBox1.SelectedItem)
         Try

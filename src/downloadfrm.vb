@@ -7,16 +7,16 @@ Public Class downloadfrm
     Dim completed As Boolean = False
 
     Private Sub filllist()
-        Dim dirwtstuff As String = Application.StartupPath & "\updates"
+        Dim updatesdir As String = Application.StartupPath & "\updates"
         ListBox1.Items.Clear()
-        Dim filewtstuff As String = ""
+        Dim filename As String = ""
         Try
-            For Each ff As String In IO.Directory.GetFiles(dirwtstuff)
-                filewtstuff = System.IO.Path.GetFileName(ff)
-                ListBox1.Items.Add(filewtstuff)
+            For Each ff As String In IO.Directory.GetFiles(updatesdir)
+                filename = System.IO.Path.GetFileName(ff)
+                ListBox1.Items.Add(filename)
             Next
         Catch ex As Exception
-            Label3.Text = ex.Message.ToString
+            Label3.Text = ex.Message
         End Try
     End Sub
 
@@ -62,7 +62,7 @@ Public Class downloadfrm
             filllist()
             Application.DoEvents()
         Catch ex As Exception
-            Label2.Text = ex.Message.ToString
+            Label2.Text = ex.Message
         End Try
 
     End Sub
@@ -97,41 +97,41 @@ Public Class downloadfrm
     End Sub
 
     Private Function ReturnRemoteFileSize(ByVal url As String) As Int64
-        Dim localFileSize As Int64 = 0
+        Dim filesize As Int64 = 0
 
         Try
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create(url)
             request.Method = "HEAD"
 
             Using response As System.Net.WebResponse = request.GetResponse
-                localFileSize = response.ContentLength
+                filesize = response.ContentLength
             End Using
 
         Catch ex As Exception
-            localFileSize = -1
+            filesize = -1
 
         End Try
-        Return localFileSize
+        Return filesize
 
 
     End Function
 
 
     Private Function ReturnRemoteFileSize(ByVal uri As Uri, ByVal cred As System.Net.NetworkCredential) As Long
-        Dim needLength As Long = 0
+        Dim filesize As Long = 0
         Try
             Dim fr As System.Net.HttpWebRequest = DirectCast(System.Net.WebRequest.Create(uri), System.Net.HttpWebRequest)
             With fr
                 .Method = System.Net.WebRequestMethods.Ftp.GetFileSize
 
-                Using whatIWant As System.Net.HttpWebResponse = fr.GetResponse
-                    needLength = whatIWant.ContentLength
+                Using response As System.Net.HttpWebResponse = fr.GetResponse
+                    filesize = response.ContentLength
                 End Using
             End With
         Catch ex As Exception
-            needLength = -1
+            filesize = -1
         End Try
-        Return needLength
+        Return filesize
     End Function
 
     Private Sub wc_DownloadProgressChanged(ByVal sender As Object, ByVal e As System.Net.DownloadProgressChangedEventArgs) Handles wc.DownloadProgressChanged

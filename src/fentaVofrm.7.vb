@@ -20,7 +20,6 @@ Partial Public Class fentaVofrm
             Dim xFile As Object = pluginpath & "\addon.xml"
             Dim xmlFile As XmlDocument
             xmlFile = New XmlDocument
-            Dim xPath As String = String.Empty
             xmlFile.Load(xFile)
             ' If the file holds several addon elements, the loop keeps the attributes of the last
             ' one. If it holds none, Version stays "" and "" is returned.
@@ -56,13 +55,11 @@ Partial Public Class fentaVofrm
     Private Sub EditAddonToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditAddonToolStripMenuItem.Click
         Dim frm = New editfrm
         Dim addonname As String = addonslst.SelectedItem
-        Dim addonpath As String = Application.StartupPath & "/addons/" & LCase(sectionscmb.Text) & "/" & addonname
         ' The name is saved before getaddons() rebuilds the list, so the same entry can be
         ' selected again afterwards.
         If InStr(addonname, ".") > 0 Then
-            Dim addonx As String = addonname
             getaddons()
-            addonslst.SelectedItem = addonx
+            addonslst.SelectedItem = addonname
         End If
 
         ' ShowDialog blocks until editfrm closes.
@@ -88,10 +85,10 @@ Partial Public Class fentaVofrm
     Private Sub CodeBankToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CodeBankToolStripMenuItem.Click
         Dim myfile As String = appPath & "\development\codebank.py"
         Try
-            Dim WebBrowserPath As String
+            Dim idlepath As String
 
-            WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
+            idlepath = pythonpath & "\\Lib\idlelib\idle.bat"
+            System.Diagnostics.Process.Start(idlepath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -100,18 +97,17 @@ Partial Public Class fentaVofrm
     Private Sub XbmctoolToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles XbmctoolToolStripMenuItem.Click
         Dim myfile As String = appPath & "\scripts\script.module.main\lib\xbmctools.py"
         Try
-            Dim WebBrowserPath As String
+            Dim idlepath As String
 
-            WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
+            idlepath = pythonpath & "\\Lib\idlelib\idle.bat"
+            System.Diagnostics.Process.Start(idlepath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
     End Sub
 
     Private Sub UrlresolverPluginsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UrlresolverPluginsToolStripMenuItem.Click
-        Dim pluginpath = ""
-        pluginpath = appPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins"
+        Dim pluginpath = appPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins"
         Try
             Process.Start(pluginpath)
         Catch
@@ -120,10 +116,9 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub ScriToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScriToolStripMenuItem.Click
-        Dim pluginpath = ""
-        pluginpath = appPath & "/scripts"
+        Dim folderpath = appPath & "/scripts"
         Try
-            Process.Start(pluginpath)
+            Process.Start(folderpath)
         Catch
             label1.Text = "Unable to open default file"
         End Try
@@ -184,7 +179,6 @@ Partial Public Class fentaVofrm
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim pluginpath As String = ""
-        Dim mycommand As String = ""
         ' With no selection the path would end in "\\default.py", so the method stops early.
         If addonslst.SelectedItem Is Nothing Then
             statuslbl.Text = "No selected addon"
@@ -195,15 +189,15 @@ Partial Public Class fentaVofrm
         Else
             pluginpath = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem + "\default.py"
         End If
-        Dim WebBrowserPath As String
+        Dim idlepath As String
 
         ' Process.Start goes through the shell, so the .pyw runs through its file association,
         ' with the script path as its argument.
-        WebBrowserPath = pythonpath & "\Lib\idlelib\idle.pyw"
+        idlepath = pythonpath & "\Lib\idlelib\idle.pyw"
 
 
         Try
-            Process.Start(WebBrowserPath, QuoteArgument(pluginpath))
+            Process.Start(idlepath, QuoteArgument(pluginpath))
         Catch
             statuslbl.Text = "Unable to open default file"
         End Try
@@ -211,7 +205,6 @@ Partial Public Class fentaVofrm
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim pluginpath As String = ""
-        Dim mycommand As String = ""
         If addonslst.SelectedItem Is Nothing Then
             statuslbl.Text = "No selected addon"
             Return
@@ -221,10 +214,6 @@ Partial Public Class fentaVofrm
         Else
             pluginpath = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem
         End If
-        Dim WebBrowserPath As String
-
-        WebBrowserPath = pythonpath & "\Lib\idlelib\idle.pyw"
-
 
         Try
             ' Starting a folder path opens it in Explorer.
@@ -249,10 +238,10 @@ Partial Public Class fentaVofrm
     Private Sub TsmresolverToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TsmresolverToolStripMenuItem.Click
         Dim myfile As String = appPath & "/scripts/script.module.urlresolver/lib/urlresolver/tsmresolver.py"
         Try
-            Dim WebBrowserPath As String
+            Dim idlepath As String
 
-            WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
+            idlepath = pythonpath & "\\Lib\idlelib\idle.bat"
+            System.Diagnostics.Process.Start(idlepath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -385,7 +374,7 @@ Partial Public Class fentaVofrm
         ' The package target always uses the section name as selected, even when the source comes
         ' from kodipath.
         Dim newfolder As String = appPath + "\packages\" + sectionscmb.SelectedItem + "\" + addonslst.SelectedItem
-        Dim delete1, delete2 As String
+        Dim pyofile, pycfile As String
 
         ' This comparison ignores case, unlike the "Kodi" checks elsewhere that match the exact
         ' text.
@@ -395,12 +384,12 @@ Partial Public Class fentaVofrm
         Try
             ' Compiled .pyo and .pyc files are removed before the copy, so the package gets the
             ' source default.py only.
-            delete1 = addonfolder & "/default.pyo"
-            delete2 = addonfolder & "/default.pyc"
+            pyofile = addonfolder & "/default.pyo"
+            pycfile = addonfolder & "/default.pyc"
             ' File.Delete does nothing when the file is absent. A missing folder or a locked file
             ' throws, and the catch lets packaging go on.
-            System.IO.File.Delete(delete1)
-            System.IO.File.Delete(delete2)
+            System.IO.File.Delete(pyofile)
+            System.IO.File.Delete(pycfile)
         Catch ex As Exception
 
         End Try
@@ -476,10 +465,10 @@ Partial Public Class fentaVofrm
     Private Sub YttoolsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles YttoolsToolStripMenuItem.Click
         Dim myfile As String = appPath & "\scripts\script.module.main\lib\yttools.py"
         Try
-            Dim WebBrowserPath As String
+            Dim idlepath As String
 
-            WebBrowserPath = pythonpath & "\\Lib\idlelib\idle.bat"
-            System.Diagnostics.Process.Start(WebBrowserPath, QuoteArgument(myfile))
+            idlepath = pythonpath & "\\Lib\idlelib\idle.bat"
+            System.Diagnostics.Process.Start(idlepath, QuoteArgument(myfile))
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -493,13 +482,12 @@ Partial Public Class fentaVofrm
             ' gives "-1.png".
             Dim mindex As Integer = menulst.SelectedIndex
             Dim imname As String = mindex & ".png"
-            Dim d As Integer = 1
             ' The img subfolder must already exist; Image.Save does not create folders.
             Dim imagefile As String = Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imname
             ' If the PictureBox has no image, this throws and the message box shows the error.
             PictureBox1.Image.Save(imagefile, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -514,23 +502,21 @@ Partial Public Class fentaVofrm
 
             Dim mindex As Integer = menulst.SelectedIndex
             Dim imname As String = mindex & ".png"
-            Dim d As Integer = 1
             Dim imagefile As String = Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imname
             ' This is the same save as the menu item, except that success is reported in
             ' statuslbl.
             PictureBox1.Image.Save(imagefile, System.Drawing.Imaging.ImageFormat.Png)
             statuslbl.Text = "picture saved as " & imagefile
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
 
     Private Sub PackagesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PackagesToolStripMenuItem.Click
-        Dim pluginpath = ""
-        pluginpath = appPath & "/packages"
+        Dim folderpath = appPath & "/packages"
         Try
-            Process.Start(pluginpath)
+            Process.Start(folderpath)
         Catch
             label1.Text = "Unable to open default file"
         End Try
@@ -538,30 +524,27 @@ Partial Public Class fentaVofrm
 
 
     Private Sub TestsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TestsToolStripMenuItem.Click
-        Dim pluginpath = ""
-        pluginpath = appPath & "/development/codes"
+        Dim folderpath = appPath & "/development/codes"
         Try
-            Process.Start(pluginpath)
+            Process.Start(folderpath)
         Catch
             label1.Text = "Unable to open default file"
         End Try
     End Sub
 
     Private Sub SampleToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SampleToolStripMenuItem.Click
-        Dim pluginpath = ""
-        pluginpath = appPath & "/development/samples"
+        Dim folderpath = appPath & "/development/samples"
         Try
-            Process.Start(pluginpath)
+            Process.Start(folderpath)
         Catch
             label1.Text = "Unable to open default file"
         End Try
     End Sub
 
     Private Sub PelisresolverServersToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PelisresolverServersToolStripMenuItem.Click
-        Dim pluginpath = ""
-        pluginpath = appPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers"
+        Dim folderpath = appPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers"
         Try
-            Process.Start(pluginpath)
+            Process.Start(folderpath)
         Catch
             label1.Text = "Unable to open default file"
         End Try
@@ -579,7 +562,7 @@ Partial Public Class fentaVofrm
         ' does not create it.
         System.IO.File.WriteAllText(Application.StartupPath & "/tmp/opensource.bat", batstr)
         ' Starting the .bat through the shell runs it in a new console.
-        Dim myprogram As Object = Process.Start(Application.StartupPath & "/tmp/opensource.bat")
+        Process.Start(Application.StartupPath & "/tmp/opensource.bat")
 
     End Sub
 
@@ -595,7 +578,7 @@ Partial Public Class fentaVofrm
 
 
         System.IO.File.WriteAllText(Application.StartupPath & "/tmp/opensource.bat", batstr)
-        Dim myprogram As Object = Process.Start(Application.StartupPath & "/tmp/opensource.bat")
+        Process.Start(Application.StartupPath & "/tmp/opensource.bat")
 
     End Sub
 

@@ -18,9 +18,9 @@ Partial Public Class fentaVofrm
         System.IO.File.WriteAllText(Application.StartupPath + "/tmp/convert.bat", code)
         ' Process.Start does not wait for the batch, so the lines below run while it may still be
         ' converting.
-        Dim StartPro = Process.Start(Application.StartupPath + "/tmp/convert.bat")
+        Process.Start(Application.StartupPath + "/tmp/convert.bat")
         Dim path = ""
-        Dim cmd = ""
+        Dim idlepath = ""
         ' Kodi add-ons are looked up under kodipath, while every other section lives under
         ' appPath\addons\<section>.
         If sectionscmb.Text = "Kodi" Then
@@ -28,9 +28,9 @@ Partial Public Class fentaVofrm
         Else
             path = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem + "\default.py"
         End If
-        cmd = pythonpath + "\Lib\idlelib\idle.pyw"
+        idlepath = pythonpath + "\Lib\idlelib\idle.pyw"
         Try
-            Dim MYBIN = Process.Start(cmd, QuoteArgument(path))
+            Process.Start(idlepath, QuoteArgument(path))
         Catch ex As Exception
             statuslbl.Text = "Unable to open default file"
             Exit Sub
@@ -40,10 +40,9 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub AddonsFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddonsFolderToolStripMenuItem.Click
-        Dim path = ""
-        path = appPath + "/addons"
+        Dim path = appPath + "/addons"
         Try
-            Dim MYBIN = Process.Start(path)
+            Process.Start(path)
         Catch ex As Exception
             label1.Text = "Unable to open addons folder"
             Exit Sub
@@ -52,28 +51,24 @@ Partial Public Class fentaVofrm
 
     Private Sub AssignImageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AssignImageToolStripMenuItem.Click
         Try
-            Dim num = menulst.SelectedIndex
             Dim imgname = getjparams(menu_data, menulst)(2)
-            Dim num1 = 1
             Dim dst = Application.StartupPath + "/addons/" + sectionscmb.SelectedItem + "/" + addonslst.SelectedItem + "/img/" + imgname
             PictureBox1.Image.Save(dst, ImageFormat.Jpeg)
             statuslbl.Text = "picture saved as " + dst
             PictureBox1.BackgroundImage = System.Drawing.Bitmap.FromFile(dst)
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
 
     Private Sub AssignPictureToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
-            Dim num = menulst.SelectedIndex
             Dim imgname = getjparams(menu_data, menulst)(2)
-            Dim num1 = 1
             PictureBox1.Image.Save(imgname, ImageFormat.Png)
             statuslbl.Text = "picture saved as " + imgname
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
 
     End Sub
@@ -115,7 +110,7 @@ Partial Public Class fentaVofrm
     ''' and default.py, and may hold logo.png.
     ''' </summary>
     Sub manageimages(ByVal srcdir As String)
-        Dim tx = vbCrLf
+        Dim newline = vbCrLf
         ' Lets the form repaint before the file work blocks the UI thread.
         Application.DoEvents()
         Dim msg As String = ""
@@ -139,16 +134,16 @@ Partial Public Class fentaVofrm
                 res = ResizeImagefromfile(srcdir + "\icon.png", srcdir + "\IPTVPlayer\icons\PlayerSelector\" + hostname + "100.png", 100, 100)
                 msg = res
                 res = ResizeImagefromfile(srcdir + "\icon.png", srcdir + "\IPTVPlayer\icons\PlayerSelector\" + hostname + "120.png", 120, 120)
-                msg += tx + res
+                msg += newline + res
                 res = ResizeImagefromfile(srcdir + "\icon.png", srcdir + "\IPTVPlayer\icons\PlayerSelector\" + hostname + "135.png", 135, 135)
-                msg += tx + res
+                msg += newline + res
 
 
                 ' This copy keeps the full selected name, not the stripped hostname, and
                 ' overwrites any existing file.
                 File.Copy(srcdir + "\default.py", srcdir + "\IPTVPlayer\hosts\" + addonslst.SelectedItem + ".py", True) 'addons name is not always parsers name
             Catch e As Exception
-                msg += tx + e.Message
+                msg += newline + e.Message
 
             End Try
 
@@ -159,14 +154,14 @@ Partial Public Class fentaVofrm
                 ' A 120x42 logo is made from logo.png when it exists, and from icon.png otherwise.
                 If File.Exists(srcdir + "\logo.png") Then
                     res = ResizeImagefromfile(srcdir + "\logo.png", srcdir + "\IPTVPlayer\icons\logos\" + hostname + "logo.png", 120, 42)
-                    msg += tx + res
+                    msg += newline + res
                 Else
                     res = ResizeImagefromfile(srcdir + "\icon.png", srcdir + "\IPTVPlayer\icons\logos\" + hostname + "logo.png", 120, 42)
-                    msg += tx + res
+                    msg += newline + res
                 End If
 
             Catch e As Exception
-                msg += tx + e.Message
+                msg += newline + e.Message
             End Try
 
 
@@ -182,10 +177,9 @@ Partial Public Class fentaVofrm
 
 
     Private Sub ToolStripMenuItem4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem4.Click
-        Dim path = ""
-        path = appPath + "/scripts/script.module.urlresolver/lib/urlresolver/hosts"
+        Dim path = appPath + "/scripts/script.module.urlresolver/lib/urlresolver/hosts"
         Try
-            Dim MYBIN = Process.Start(path)
+            Process.Start(path)
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
@@ -194,10 +188,9 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub ToolStripMenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem6.Click
-        Dim path = ""
-        path = appPath + "/scripts/script.module.urlresolver/lib/IPTVPlayer/libs/urlparser.py"
+        Dim path = appPath + "/scripts/script.module.urlresolver/lib/IPTVPlayer/libs/urlparser.py"
         Try
-            Dim MYBIN = Process.Start(path)
+            Process.Start(path)
         Catch ex As Exception
             label1.Text = "Unable to open default file"
             Exit Sub
@@ -205,10 +198,9 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub ToolStripMenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem5.Click
-        Dim path = ""
-        path = appPath + "/scripts/script.module.urlresolver/lib/urlresolver/supservers.py"
+        Dim path = appPath + "/scripts/script.module.urlresolver/lib/urlresolver/supservers.py"
         Try
-            Dim MYBIN = Process.Start(path)
+            Process.Start(path)
         Catch ex As Exception
             label1.Text = "Unable to open default file"
             Exit Sub
@@ -216,10 +208,9 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub ToolStripMenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem7.Click
-        Dim path = ""
-        path = appPath + "/scripts/script.module.urlresolver/lib/IPTVPlayer/libs/pCommon.py"
+        Dim path = appPath + "/scripts/script.module.urlresolver/lib/IPTVPlayer/libs/pCommon.py"
         Try
-            Dim MYBIN = Process.Start(path)
+            Process.Start(path)
         Catch ex As Exception
             label1.Text = "Unable to open default file"
             Exit Sub
@@ -232,7 +223,7 @@ Partial Public Class fentaVofrm
         Try
             ' The same file can also be opened by SToolToolStripMenuItem with iTools.py casing,
             ' which matches on a case-insensitive file system.
-            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
+            Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
@@ -243,7 +234,7 @@ Partial Public Class fentaVofrm
     Private Sub ToolStripMenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem9.Click
         Dim path = appPath + "\scripts\script.module.main\lib\tstools.py"
         Try
-            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
+            Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
@@ -261,8 +252,8 @@ Partial Public Class fentaVofrm
             statuslbl.Text = "No selected addon"
             Exit Sub
         End If
-        Dim FileCorrect As New Form16
-        FileCorrect.ShowDialog()
+        Dim frm As New Form16
+        frm.ShowDialog()
     End Sub
 
     Private Sub ToolStripMenuItem1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
@@ -278,9 +269,9 @@ Partial Public Class fentaVofrm
             Exit Sub
         End If
 
-        Dim packageIdentifier As String = getpotplayer()
+        Dim playerexe As String = getpotplayer()
         ' Quoting keeps a URL with spaces or quotes as one argument to the player.
-        Dim MYBIN = Process.Start(packageIdentifier, QuoteArgument(url))
+        Process.Start(playerexe, QuoteArgument(url))
 
     End Sub
 
@@ -322,23 +313,22 @@ Partial Public Class fentaVofrm
 
     Private Sub InstallPythonPackageToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InstallPythonPackageToolStripMenuItem.Click
 
-        Dim FileCorrect As New Form17
-        FileCorrect.ShowDialog()
+        Dim frm As New Form17
+        frm.ShowDialog()
 
     End Sub
 
     Private Sub ConvertPyoOrPycModuleToPyToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConvertPyoOrPycModuleToPyToolStripMenuItem.Click
-        Dim FileCorrect As New Form18
-        FileCorrect.ShowDialog()
+        Dim frm As New Form18
+        frm.ShowDialog()
 
     End Sub
 
     Private Sub ToolStripMenuItem12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem12.Click
-        Dim msg, darkym, command, path As String
+        Dim msg, darkenpy, command, path As String
         ' The three darken handlers differ only in this trailing value passed to darken.py.
         msg = """" + appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg"" 0.6"
-        darkym = appPath + "\pymodules\darken.py"
-        command = ""
+        darkenpy = appPath + "\pymodules\darken.py"
         command = "pause"
         path = Application.StartupPath + "\tmp\darken.bat"
         ' The batch is written in append mode below, so deleting it first keeps earlier commands
@@ -349,19 +339,18 @@ Partial Public Class fentaVofrm
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
         ' The trailing pause line keeps the console open so the script output can be read.
-        msg = vbCrLf + """" + pythoncli + """ """ + darkym + """ " + "'1' " + msg + " " + vbCrLf + command
+        msg = vbCrLf + """" + pythoncli + """ """ + darkenpy + """ " + "'1' " + msg + " " + vbCrLf + command
         ' The True flag appends, which relies on the delete above to start from an empty file.
         My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
-        Dim MYBIN = Process.Start(Application.StartupPath + "\tmp\darken.bat")
+        Process.Start(Application.StartupPath + "\tmp\darken.bat")
 
     End Sub
 
     Private Sub ToolStripMenuItem13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
-        Dim msg, darkym, command, path As String
+        Dim msg, darkenpy, command, path As String
         ' Same as the 0.6 handler except for the trailing value.
         msg = """" + appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg"" 0.4"
-        darkym = appPath + "\pymodules\darken.py"
-        command = ""
+        darkenpy = appPath + "\pymodules\darken.py"
         command = "pause"
         path = Application.StartupPath + "\tmp\darken.bat"
         If File.Exists(path) Then
@@ -369,18 +358,17 @@ Partial Public Class fentaVofrm
         End If
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
-        msg = vbCrLf + """" + pythoncli + """ """ + darkym + """ " + "'1' " + msg + " " + vbCrLf + command
+        msg = vbCrLf + """" + pythoncli + """ """ + darkenpy + """ " + "'1' " + msg + " " + vbCrLf + command
         My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
-        Dim MYBIN = Process.Start(Application.StartupPath + "\tmp\darken.bat")
+        Process.Start(Application.StartupPath + "\tmp\darken.bat")
 
     End Sub
 
     Private Sub ToolStripMenuItem14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
-        Dim msg, darkym, command, path As String
+        Dim msg, darkenpy, command, path As String
         ' Same as the 0.6 handler except for the trailing value.
         msg = """" + appPath + "\addons\" + LCase(sectionscmb.SelectedItem) + "\" + LCase(addonslst.SelectedItem) + "\fanart.jpg"" 0.8"
-        darkym = appPath + "\pymodules\darken.py"
-        command = ""
+        darkenpy = appPath + "\pymodules\darken.py"
         command = "pause"
         path = Application.StartupPath + "\tmp\darken.bat"
         If File.Exists(path) Then
@@ -388,9 +376,9 @@ Partial Public Class fentaVofrm
         End If
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
-        msg = vbCrLf + """" + pythoncli + """ """ + darkym + """ " + "'1' " + msg + " " + vbCrLf + command
+        msg = vbCrLf + """" + pythoncli + """ """ + darkenpy + """ " + "'1' " + msg + " " + vbCrLf + command
         My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
-        Dim MYBIN = Process.Start(Application.StartupPath + "\tmp\darken.bat")
+        Process.Start(Application.StartupPath + "\tmp\darken.bat")
 
     End Sub
 
@@ -401,7 +389,7 @@ Partial Public Class fentaVofrm
     Private Sub SToolToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SToolToolStripMenuItem.Click
         Dim path = appPath + "\scripts\script.module.main\lib\iTools.py"
         Try
-            Dim MYBIN = Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
+            Process.Start(pythonpath + "\\Lib\idlelib\idle.bat", QuoteArgument(path))
         Catch ex As Exception
             MsgBox(ex.Message)
             Exit Sub
