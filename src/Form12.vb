@@ -28,16 +28,15 @@ Public Class Form12
     End Sub
     Private Sub localrepolist()
         repolist.Items.Clear()
-        Dim i As String
-        i = ""
+        Dim filename As String
         Dim repopath As String = Application.StartupPath & "\repo\repo"
 
         Try
-            Dim dirs() As String = System.IO.Directory.GetFiles(repopath)
-            Dim dir As String
-            For Each dir In dirs
-                i = Path.GetFileName(dir)
-                repolist.Items.Add(i)
+            Dim files() As String = System.IO.Directory.GetFiles(repopath)
+            Dim filepath As String
+            For Each filepath In files
+                filename = Path.GetFileName(filepath)
+                repolist.Items.Add(filename)
             Next
         Catch ex As Exception
             Label7.Text = ex.Message
@@ -51,9 +50,8 @@ Public Class Form12
     ''' Returns the file's last write date as a short date string in the current culture, so it can
     ''' be compared as text with today's date.
     ''' </summary>
-    Private Function getdate(ByVal file) As Object
-        Dim filedate As String = System.IO.File.GetLastWriteTime(file).ToShortDateString
-        Return filedate
+    Private Function getdate(ByVal filepath) As Object
+        Return System.IO.File.GetLastWriteTime(filepath).ToShortDateString
     End Function
     ''' <summary>
     ''' Lists only files in the updates folder whose last write date is today. The time of day is
@@ -62,19 +60,18 @@ Public Class Form12
     Private Sub tsupdatelst()
 
         updateslst.Items.Clear()
-        Dim i As String
-        i = ""
+        Dim filename As String
         Dim repopath As String = My.Settings.teldevikPath & "\updates"
 
         Try
-            Dim dirs() As String = System.IO.Directory.GetFiles(repopath)
-            Dim dir As String
-            For Each dir In dirs
-                Dim datei As String = getdate(dir)
-                Dim heute As String = Date.Now.ToShortDateString
-                i = Path.GetFileName(dir)
-                If heute = datei Then
-                    updateslst.Items.Add(i)
+            Dim files() As String = System.IO.Directory.GetFiles(repopath)
+            Dim filepath As String
+            For Each filepath In files
+                Dim filedate As String = getdate(filepath)
+                Dim todaydate As String = Date.Now.ToShortDateString
+                filename = Path.GetFileName(filepath)
+                If todaydate = filedate Then
+                    updateslst.Items.Add(filename)
                 End If
             Next
         Catch ex As Exception
@@ -91,25 +88,25 @@ Public Class Form12
     ''' </summary>
     Private Sub uploadrepo()
 
-        Dim src1, xmlsrc, xmldst As Object
-        Dim appPath, fn, filename As String
+        Dim addonpath, xmlsrc, md5src As Object
+        Dim appPath, reporoot, filename As String
         appPath = fentaVofrm.appPath
         Label7.Text = "Please wait.."
         filename = fentaVofrm.addonslst.SelectedItem
-        src1 = appPath & "\repo\repo\" & filename
+        addonpath = appPath & "\repo\repo\" & filename
         xmlsrc = appPath & "\repo\repo\addons.xml"
-        xmldst = appPath & "\repo\repo\addons.xml.md5"
+        md5src = appPath & "\repo\repo\addons.xml.md5"
 
         ' serverrepopath must end with "/", because file names are appended with no separator. For
         ' example, "/TeldeVik/repo/" and "x" give "/TeldeVik/repo/x/".
-        fn = My.Settings.serverrepopath
-        filename = fn + fentaVofrm.addonslst.SelectedItem + "/"
+        reporoot = My.Settings.serverrepopath
+        filename = reporoot + fentaVofrm.addonslst.SelectedItem + "/"
         Try
-            mySession.PutFiles(xmlsrc, fn & "addons.xml").Check()
-            mySession.PutFiles(xmldst, fn & "addons.xml.md5").Check()
+            mySession.PutFiles(xmlsrc, reporoot & "addons.xml").Check()
+            mySession.PutFiles(md5src, reporoot & "addons.xml.md5").Check()
             ' The wildcard sends the folder's contents into the remote folder. Check() throws on a
             ' failed transfer, so the remaining steps are skipped and the message goes to Label7.
-            mySession.PutFiles(src1 + "\*", filename).Check()
+            mySession.PutFiles(addonpath + "\*", filename).Check()
             Label7.Text = "Server repo updated successfully"
         Catch ex As Exception
             Label7.Text = ex.Message
@@ -246,8 +243,7 @@ Public Class Form12
     End Sub
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
-        Dim xmlurl As String = ""
-        xmlurl = "http://updates.example/TeldeVik/teldevik.php?xml=UPDATE"
+        Dim xmlurl As String = "http://updates.example/TeldeVik/teldevik.php?xml=UPDATE"
 
         fentaVofrm.ShellExecute(xmlurl)
     End Sub
@@ -296,16 +292,16 @@ Public Class Form12
     End Sub
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click
 
-        Dim host, pass, user, str As String
-        Dim appname As String = Application.StartupPath & "/WinSCP.exe"
+        Dim host, pass, user, address As String
+        Dim winscppath As String = Application.StartupPath & "/WinSCP.exe"
         host = TextBox2.Text
         user = TextBox3.Text
         pass = TextBox1.Text
         If pass Is Nothing Then
             Label2.Text = "Host is not available,please select from list"
         Else
-            str = "ftp://" & user & ":" & pass & "@" & host
-            Process.Start(appname, """" & str & """")
+            address = "ftp://" & user & ":" & pass & "@" & host
+            Process.Start(winscppath, """" & address & """")
         End If
 
     End Sub

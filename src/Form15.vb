@@ -27,14 +27,13 @@ Public Class Form15
     Private Sub sendstream()
 
 
-        Dim apppath As String = fentaVofrm.appPath
         Dim localfile As String
         Dim streamlink As String
         Dim stream As String = ""
         Dim remotefile As String
         Label4.Text = "Please wait.."
         Application.DoEvents()
-        localfile = apppath & "\tmp\iptvlst"
+        localfile = fentaVofrm.appPath & "\tmp\iptvlst"
         remotefile = "/media/hdd/TeldeVik/iptv/iptvlist"
         Try
 
@@ -67,11 +66,10 @@ Public Class Form15
         End Try
     End Sub
     Private Sub sendm3u()
-        Dim localfile As String
-        Dim localfile1 As String = ""
+        Dim localfile As String = ""
         If ofd1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            localfile1 = ofd1.FileName
+            localfile = ofd1.FileName
         Else
             Me.Close()
             Exit Sub
@@ -79,8 +77,7 @@ Public Class Form15
         Dim remotefile As String
         Label4.Text = "Please wait.."
         Application.DoEvents()
-        localfile = localfile1
-        remotefile = "/media/hdd/TeldeVik/iptv/" & IO.Path.GetFileName(localfile1)
+        remotefile = "/media/hdd/TeldeVik/iptv/" & IO.Path.GetFileName(localfile)
         Try
 
             mySession.PutFiles(localfile, remotefile).Check()
@@ -124,20 +121,19 @@ Public Class Form15
 
             Exit Sub
         End Try
-        Dim m As New Form4
+        Dim frm As New Form4
 
-        m.ShowDialog()
+        frm.ShowDialog()
 
 
         Me.Close()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim apppath As String = fentaVofrm.appPath
-        Dim veralib As String
-        veralib = apppath & "\external_software\ipscanner.exe"
+        Dim scannerpath As String
+        scannerpath = fentaVofrm.appPath & "\external_software\ipscanner.exe"
         Try
-            Process.Start(veralib)
+            Process.Start(scannerpath)
         Catch ex As Exception
             MsgBox(ex.Message)
 

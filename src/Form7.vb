@@ -31,7 +31,7 @@ Public Class Form7
             Dim sourcetxt As String = Replace(source, ".zip", ".txt")
             Dim destinationtxt As String = Replace(destination, ".zip", ".txt")
             If File.Exists(sourcetxt) Then
-                Dim uploadedtxt As Boolean = uploadfile(sourcetxt, destinationtxt)
+                uploadfile(sourcetxt, destinationtxt)
             End If
             ' The status reports the zip upload and the stub copies; a failed note upload is not
             ' shown.
@@ -48,14 +48,14 @@ Public Class Form7
                 If Not uploadfile(tmpzip, destination) Then Label2.Text = "file " + CStr(counter) + " upload failed"
                 If File.Exists(sourcetxt) Then
                     Dim newtxt As String = Replace(destination, ".zip", ".txt")
-                    Dim uploadednew As Boolean = uploadfile(sourcetxt, newtxt)
+                    uploadfile(sourcetxt, newtxt)
                 End If
             Else
                 destination = "/TeldeVik/updated/" + item
                 If Not uploadfile(tmpzip, destination) Then Label2.Text = "file " + CStr(counter) + " upload failed"
                 If File.Exists(sourcetxt) Then
                     Dim updatedtxt As String = Replace(destination, ".zip", ".txt")
-                    Dim uploadedupdated As Boolean = uploadfile(sourcetxt, updatedtxt)
+                    uploadfile(sourcetxt, updatedtxt)
                 End If
             End If
             If CheckBox1.Checked Then
@@ -63,7 +63,7 @@ Public Class Form7
                 If Not uploadfile(tmpzip, destination) Then Label2.Text = "file " + CStr(counter) + " upload failed"
                 If File.Exists(sourcetxt) Then
                     Dim toptxt As String = Replace(destination, ".zip", ".txt")
-                    Dim uploadedtop As Boolean = uploadfile(sourcetxt, toptxt)
+                    uploadfile(sourcetxt, toptxt)
                 End If
             End If
         Next
@@ -115,19 +115,18 @@ Public Class Form7
 
                 Dim entry As String = item
                 If Not addonslst.SelectedItem Is Nothing Then
-                    Dim values As String = addonslst.SelectedItem.ToString
                     ' The last "_" segment is taken as the version and removed to leave a prefix.
                     ' For example, "plugin_foo_1.2.zip" gives "1.2.zip" and the prefix
                     ' "plugin_foo_", which also matches "plugin_foo_1.1.zip". Replace drops every
                     ' occurrence of that segment, not only the trailing one.
-                    Dim myNumbers As String() = addonslst.SelectedItem.ToString.Split("_")
-                    Dim version As String = myNumbers(myNumbers.Length - 1)
-                    Dim resultstring As String = addonslst.SelectedItem.ToString.Replace(version, "")
+                    Dim parts As String() = addonslst.SelectedItem.ToString.Split("_")
+                    Dim version As String = parts(parts.Length - 1)
+                    Dim prefix As String = addonslst.SelectedItem.ToString.Replace(version, "")
                     ' InStr returns the match position, so any nonzero value counts as a match.
                     ' The box allows one selection, so the last matching entry in listing order
                     ' stays selected. A name with no "_" leaves an empty prefix, which matches
                     ' every entry.
-                    If InStr(entry, resultstring) Then
+                    If InStr(entry, prefix) Then
                         box.SelectedItem = entry
                     End If
                 End If
@@ -159,10 +158,10 @@ Public Class Form7
                 'compose string to inday in order to find and select last version of the file
                 If Not addonslst.SelectedItem Is Nothing Then
                     ' Same prefix rule as selectfile, applied right after the box is refilled.
-                    Dim myNumbers As String() = addonslst.SelectedItem.ToString.Split("_")
-                    Dim version As String = myNumbers(myNumbers.Length - 1)
-                    Dim resultstring As String = addonslst.SelectedItem.ToString.Replace(version, "")
-                    If InStr(entry, resultstring) Then
+                    Dim parts As String() = addonslst.SelectedItem.ToString.Split("_")
+                    Dim version As String = parts(parts.Length - 1)
+                    Dim prefix As String = addonslst.SelectedItem.ToString.Replace(version, "")
+                    If InStr(entry, prefix) Then
                         box.SelectedItem = entry
                     End If
                 End If
@@ -188,7 +187,6 @@ Public Class Form7
             ' conversion from altering zip files.
             transferResult = mySession.GetFiles(src, dst, False, transferOptions)
             transferResult.Check()
-            downloadfile = True
         Catch ex As Exception
             MsgBox(ex.Message)
             Label2.Text = ex.Message
@@ -269,12 +267,12 @@ Public Class Form7
         connect()
         'get addon name which are in Taddonslist and search for the same version in serverlist 
         Try
-            Dim ctr As String = fentaVofrm.addonslst.SelectedItem
+            Dim addon As String = fentaVofrm.addonslst.SelectedItem
             ' The last entry containing the main form's selected addon ends up selected. Errors in
             ' this search are ignored.
             For Each item As Object In addonslst.Items
                 Dim entry As String = item
-                If InStr(entry, ctr) > 0 Then
+                If InStr(entry, addon) > 0 Then
                     addonslst.SelectedItem = entry
                 End If
 
@@ -290,19 +288,13 @@ Public Class Form7
         ' folders are then looked up from that drive root.
         Dim drivepath As String = appPath.Substring(0, 2)
         Dim spath As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\version"
-        ' ReadAllText is outside the Try, so a missing version file throws to the caller. The text
-        ' is used as read, including any trailing line break.
+        ' ReadAllText is outside the Try, so a missing version file throws to the caller.
         Dim version As String = File.ReadAllText(spath)
         Label2.Text = "Please wait.."
         serverlst.Items.Clear()
 
-        Dim plugin As String = Form2.ListBox2.SelectedItem
         Dim tsadddon As String = Form2.ListBox1.SelectedItem
-        Dim sourcezip As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim sourceshortcutszip As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\shortcuts\" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim serverfile As String = "/TeldeVik/" + tsadddon + "/" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim fileversion As String = ""
-        fileversion = "/TeldeVik/" + sectionscmb.Text
+        Dim fileversion As String = "/TeldeVik/" + sectionscmb.Text
         Dim ressource As String = tsadddon + "_" + Form2.ListBox2.SelectedItem
         Try
             ' Listing of directory
@@ -354,11 +346,7 @@ Public Class Form7
         Dim spath As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\version"
         Dim version As String = File.ReadAllText(spath)
         Label2.Text = "Please wait.."
-        Dim plugin As String = Form2.ListBox2.SelectedItem
         Dim tsadddon As String = Form2.ListBox1.SelectedItem
-        Dim sourcezip As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim sourceshortcutszip As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\shortcuts\" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim serverfile As String = "/TeldeVik/" + tsadddon + "/" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
         Dim fileversion As String = ""
         If RadioButton1.Checked Then
             fileversion = "/TeldeVik/new"
@@ -391,9 +379,8 @@ Public Class Form7
         ' Delete file
         Dim removalResult As WinSCP.OperationResultBase = mySession.RemoveFiles(dst)
         Dim sourcetxt As String = Replace(dst, ".zip", ".txt", 1, -1, CompareMethod.Binary)
-        Dim removalResult2 As WinSCP.OperationResultBase
         If mySession.FileExists(sourcetxt) Then
-            removalResult2 = mySession.RemoveFiles(sourcetxt)
+            mySession.RemoveFiles(sourcetxt)
         End If
         ' The status reflects the zip removal only.
         If removalResult.IsSuccess Then
@@ -461,8 +448,7 @@ Public Class Form7
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
-        Dim weblink As String = ""
-        weblink = "http://teldevik-updates.example/TeldeVik/teldevik.php?xml=UPDATE"
+        Dim weblink As String = "http://teldevik-updates.example/TeldeVik/teldevik.php?xml=UPDATE"
         ' Opening this address asks the server to rebuild the remote index; nothing here waits for
         ' or checks the result.
         fentaVofrm.ShellExecute(weblink)
@@ -477,24 +463,17 @@ Public Class Form7
     Private Sub getaddons()
 
         addonslst.Items.Clear()
-        Dim name As String = ""
-        Dim entry As String = ""
         Dim addon As String = ""
-        Dim dircount As Integer
-        Dim thelist As List(Of List(Of String))
-        Dim line As String = ""
-        thelist = New List(Of List(Of String))()
         If sectionscmb.SelectedItem Is Nothing Then
             Label2.Text = "please select section"
             Exit Sub
         End If
-        dircount = 0
 
 
-        Dim policiposcursor As String = fentaVofrm.appPath + "\packages\"
+        Dim packagesdir As String = fentaVofrm.appPath + "\packages\"
         Try
-            For Each dir As String In System.IO.Directory.GetFiles(policiposcursor)
-                addon = System.IO.Path.GetFileName(dir)
+            For Each filepath As String In System.IO.Directory.GetFiles(packagesdir)
+                addon = System.IO.Path.GetFileName(filepath)
 
                 If (addon.EndsWith(".zip") = False) And (addon.EndsWith(".txt") = False) Then
                     Continue For
@@ -519,8 +498,6 @@ Public Class Form7
     Private Sub Button6_Click(sender As Object, e As EventArgs)
         'copy python files to server for update
         Dim package As String = ""
-        Dim sourcepy As String
-        Dim destinationpy As String
         If fd.ShowDialog = Windows.Forms.DialogResult.OK Then
             package = fd.FileName
         Else
@@ -533,11 +510,9 @@ Public Class Form7
         Label2.Text = "Please wait.."
 
         Threading.Thread.Sleep(1000)
-        Dim addon As String = fentaVofrm.addonslst.SelectedItem
         Dim filename As String = System.IO.Path.GetFileName(package)
         Dim directory As String = System.IO.Path.GetDirectoryName(package)
         Dim sourceupdatetxt As String = directory + "\teldevik_updates.txt"
-        Dim sourceupdate As String = package
         Dim serverfilesrc As String = "/TeldeVik/software_official/" + filename
         Dim serverfileupdate As String = "/TeldeVik/softupdates/" + "teldevik_updates.txt"
         Try
@@ -546,7 +521,7 @@ Public Class Form7
             transferResult = mySession.PutFiles(sourceupdatetxt, serverfileupdate)
             transferResult.Check()
             'upload file 
-            transferResult = mySession.PutFiles(sourceupdate, serverfilesrc)
+            transferResult = mySession.PutFiles(package, serverfilesrc)
             transferResult.Check()
             'update list
             listfiles()
@@ -624,15 +599,9 @@ Public Class Form7
         Dim spath As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\version"
         Dim version As String = File.ReadAllText(spath)
         Label2.Text = "Please wait.."
-        Dim plugin As String = Form2.ListBox2.SelectedItem
         Dim tsadddon As String = Form2.ListBox1.SelectedItem
-        Dim sourcezip As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim sourceshortcutszip As String = drivepath + "\TeldeVikTools\Kodi\TeldeVik\shortcuts\" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim serverfile As String = "/TeldeVik/" + tsadddon + "/" + tsadddon + "_" + Form2.ListBox2.SelectedItem + "_" + version + ".zip"
-        Dim fileversion As String = ""
-        fileversion = "/TeldeVik/" + sectionscmb.Text
+        Dim fileversion As String = "/TeldeVik/" + sectionscmb.Text
         Dim selectedfile As String = Nothing
-        Dim ressource As String = tsadddon + "_" + Form2.ListBox2.SelectedItem
         Dim serverfilerm As String
 
         ' Delete file
@@ -665,7 +634,6 @@ Public Class Form7
         'top
         'remove old version in top
         If sectionscmb.Text <> "top" And selectedfile Is Nothing = False Then
-            serverfile = "/TeldeVik/top"
             Dim serverfile1 As String = "/TeldeVik/top/" + selectedfile
             If mySession.FileExists(serverfile1) Then
                 Label10.Text = "File present in top,deleting top Please wait.."
@@ -710,7 +678,6 @@ Public Class Form7
         'new
         'remove old version in new
         If sectionscmb.Text <> "new" And selectedfile Is Nothing = False Then
-            serverfile = "/TeldeVik/new"
             Dim serverfile3 As String = "/TeldeVik/new/" + selectedfile
             If mySession.FileExists(serverfile3) Then
                 Label10.Text = "File present in new,deleting  Please wait.."

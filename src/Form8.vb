@@ -1,5 +1,4 @@
 Imports System.Net
-Imports System.Text
 Imports System.IO
 Public Class Form8
     ''' <summary>
@@ -26,13 +25,13 @@ Public Class Form8
     End Sub
 
     Private Sub Form8_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        Dim dialogresult As DialogResult
+        Dim answer As DialogResult
         ' Button2 being enabled is the only record of unsaved list changes. Update, add and delete
         ' enable it, and a successful save disables it.
         If Button2.Enabled = True Then
-            dialogresult = MessageBox.Show("Changes not saved ,exist now?", "Delete", MessageBoxButtons.YesNo)
+            answer = MessageBox.Show("Changes not saved ,exist now?", "Delete", MessageBoxButtons.YesNo)
             'on cancel button 
-            If dialogresult = Windows.Forms.DialogResult.No Then
+            If answer = Windows.Forms.DialogResult.No Then
                 e.Cancel = True
 
             Else
@@ -48,7 +47,6 @@ Public Class Form8
         Dim filePath As String = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/supservers.py"
         Dim arr As Object
         Dim line As String
-        Dim linetemp As String
         arr = IO.File.ReadAllLines(filePath)
         ListBox1.Items.Clear()
         Dim host As String
@@ -63,9 +61,6 @@ Public Class Form8
             ' lines before it.
             If line.Contains("}") Then Exit For
             If Trim(line) = "" Then Continue For
-            If line.Contains(",") Then
-
-            End If
 
             If line.Contains("""") Then line = line.Replace("""", "")
             line = Replace(line, "[", "")
@@ -118,7 +113,6 @@ Public Class Form8
 
         Dim arr() As String
         Dim line As String
-        Dim linetemp As String
         Dim item As String
         Dim splitline() As String
         Try
@@ -138,7 +132,7 @@ Public Class Form8
             Next line
             Try
                 If ListBox1.SelectedIndex > -1 Then ComboBox2.SelectedItem = ListBox1.SelectedItem.split(":")(0)
-            Catch pepe2 As Exception
+            Catch ex As Exception
                 ComboBox2.Text = ""
             End Try
 
@@ -153,7 +147,7 @@ Public Class Form8
         Dim di As IO.DirectoryInfo
         Dim aryFi As IO.FileInfo()
         Dim fi As IO.FileInfo
-        Dim temp As String
+        Dim modulename As String
         If ComboBox1.Text = "urlresolver" Then
             ddir = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins"
         ElseIf ComboBox1.Text = "pelisresolver" Then
@@ -176,15 +170,15 @@ Public Class Form8
                 If fi.ToString.StartsWith("__init__") Then Continue For
                 If fi.ToString.EndsWith(".py") Then
                     ' Example: streamhost.py becomes streamhost.
-                    temp = Replace(fi.ToString, ".py", "")
-                    ComboBox2.Items.Add(temp)
-                    ComboBox4.Items.Add(temp)
+                    modulename = Replace(fi.ToString, ".py", "")
+                    ComboBox2.Items.Add(modulename)
+                    ComboBox4.Items.Add(modulename)
 
                 End If
                 Try
                     If ListBox1.SelectedIndex > -1 Then ComboBox2.SelectedItem = ListBox1.SelectedItem.split(":")(0)
 
-                Catch pepe2 As Exception
+                Catch ex As Exception
                     ComboBox2.Text = ""
 
                 End Try
@@ -232,7 +226,6 @@ Public Class Form8
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim sb As New StringBuilder
 
         Dim filePath As String = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/supservers.py"
         Dim text_to_write As String
@@ -305,7 +298,6 @@ Public Class Form8
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         'add server
 
-        Dim servers() As String
         Dim pos As Integer = ListBox1.FindString(ComboBox4.Text & ",")
         Dim myMsgBoxResult As MsgBoxResult
 
@@ -396,7 +388,6 @@ Public Class Form8
         Dim arr As Object = IO.File.ReadAllLines(filePath)
         Dim line As String
         Dim pattern As String
-        Dim classname As String
 
         For Each line In arr
             line = line.Trim
@@ -404,7 +395,6 @@ Public Class Form8
                 ' Example: pattern = 'abc' has its first quote at 10 and its second at 14, which
                 ' gives Substring(11, 3) = "abc".
                 pattern = line.Substring(line.IndexOf("'") + 1, line.IndexOf("'", line.IndexOf("'") + 1) - line.IndexOf("'") - 1)
-                classname = line.Split("(")(0).Replace("class", "").Trim
                 Exit For
             End If
 
@@ -420,8 +410,6 @@ Public Class Form8
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
         'Edit server module
-        Dim pattern As String = ""
-        Dim classname As String = ""
 
         Dim filePath As String = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins/" & ComboBox2.Text & ".py"
         If ComboBox1.Text = "youtube_dl" Then
@@ -440,12 +428,12 @@ Public Class Form8
         End If
 
         'watch for python editor
-        Dim file As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
+        Dim idlepath As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
 
         Try
             ' This opens the module in IDLE from the Python install that fentaVofrm.pythonpath
             ' points to. Any start failure is reported as one message.
-            System.Diagnostics.Process.Start(file, fentaVofrm.QuoteArgument(filePath))
+            System.Diagnostics.Process.Start(idlepath, fentaVofrm.QuoteArgument(filePath))
         Catch
             MsgBox("unable to open file")
         End Try
@@ -453,27 +441,11 @@ Public Class Form8
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim scriptfile As String = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins/" & ComboBox2.Text & ".py"
-        Dim txtfile As String = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins/" & ComboBox2.Text & ".txt"
-        Dim pluginurl As String = My.Settings.urlresolver_server & "/" & ComboBox2.Text & ".py"
-        If ComboBox1.Text = "pelisresolver" Then
-            scriptfile = Application.StartupPath & "/scripts/script.module.pelisresolver/lib/servers/" & ComboBox2.Text & ".py"
-            txtfile = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers/" & ComboBox2.Text & ".txt"
-            pluginurl = My.Settings.pelisserver_server & "/" & ComboBox2.Text & ".py"
-
-        End If
-
-
 
     End Sub
 
 
     Private Sub Button8_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
-
-        Dim url As String = Nothing
-
-
 
     End Sub
     Private Sub downloadfile(ByVal webfile As String, ByVal localfile As String)
@@ -501,8 +473,6 @@ Public Class Form8
     End Sub
 
     Private Sub Button9_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Dim webfile As String = Nothing
-        Dim localfile As String = Nothing
         Dim lista() As String
         lista = IO.File.ReadAllLines(Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers.txt")
         Dim linea As String = ""
@@ -522,8 +492,6 @@ Public Class Form8
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        Dim webfile As String = Nothing
-        Dim localfile As String = Nothing
         Dim lista() As String
         lista = IO.File.ReadAllLines(Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers.txt")
         Dim linea As String = ""
@@ -548,14 +516,13 @@ Public Class Form8
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim filePath As String = ""
-        filePath = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/supservers.py"
+        Dim filePath As String = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/supservers.py"
 
         ''watch for python editor
-        Dim file As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
+        Dim idlepath As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
 
         Try
-            System.Diagnostics.Process.Start(file, fentaVofrm.QuoteArgument(filePath))
+            System.Diagnostics.Process.Start(idlepath, fentaVofrm.QuoteArgument(filePath))
         Catch
             Label1.Text = "Unable to open supported servers file"
         End Try
@@ -563,8 +530,6 @@ Public Class Form8
     End Sub
 
     Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim webfile As String = Nothing
-        Dim localfile As String = Nothing
         Dim lista() As String
         lista = IO.File.ReadAllLines(Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers.txt")
         Dim linea As String = ""
@@ -582,8 +547,6 @@ Public Class Form8
     End Sub
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
-        Dim webfile As String = Nothing
-        Dim localfile As String = Nothing
         Dim lista() As String
         lista = IO.File.ReadAllLines(Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers.txt")
         Dim linea As String = ""
@@ -600,8 +563,6 @@ Public Class Form8
     End Sub
 
     Private Sub Button11_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        Dim webfile As String = Nothing
-        Dim localfile As String = Nothing
         Dim lista() As String
         lista = IO.File.ReadAllLines(Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/servers.txt")
         Dim linea As String = ""
@@ -618,10 +579,7 @@ Public Class Form8
     End Sub
 
     Private Sub Button8_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        Dim filePath As String = ""
-        Dim classname As String = ""
-
-        filePath = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins/" & ComboBox2.Text & ".py"
+        Dim filePath As String = Application.StartupPath & "/scripts/script.module.urlresolver/lib/urlresolver/plugins/" & ComboBox2.Text & ".py"
 
         If ComboBox1.Text = "youtube_dl" Then
             filePath = ddir & "/" & ComboBox2.Text & ".py"
@@ -653,10 +611,10 @@ Public Class Form8
         ' shared urlparser.py, which is only opened, so the new host is added to it by hand.
         If ComboBox1.Text <> "e2ipresolver" Then IO.File.WriteAllText(filePath, sampletext)
         ''watch for python editor
-        Dim file As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
+        Dim idlepath As String = fentaVofrm.pythonpath & "\Lib\idlelib\idle.pyw"
 
         Try
-            System.Diagnostics.Process.Start(file, fentaVofrm.QuoteArgument(filePath))
+            System.Diagnostics.Process.Start(idlepath, fentaVofrm.QuoteArgument(filePath))
         Catch
             MsgBox("unable to open file")
         End Try
