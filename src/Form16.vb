@@ -16,8 +16,8 @@ Public Class Form16
         ' A missing fanart.jpg does not stop the dialog opening. An error raised inside
         ' readparmfile ends that routine early and returns here.
         On Error Resume Next
-        Dim s As String = fentaVofrm.appPath + "\addons\" + LCase(fentaVofrm.sectionscmb.Text) + "\" + fentaVofrm.addonslst.SelectedItem + "\fanart.jpg"
-        Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(s)))
+        Dim fanartfile As String = fentaVofrm.appPath + "\addons\" + LCase(fentaVofrm.sectionscmb.Text) + "\" + fentaVofrm.addonslst.SelectedItem + "\fanart.jpg"
+        Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fanartfile)))
         readparmfile()
     End Sub
     Private Sub readparmfile()
@@ -96,38 +96,38 @@ Public Class Form16
         ' Opening with append set to False empties the file, so the old lines must already be in
         ' args by this point.
         file = My.Computer.FileSystem.OpenTextFileWriter(params, False)
-        Dim s As String = ""
+        Dim seen As String = ""
         file.WriteLine("##params##")
         For Each line In (args)
             line = Trim(line)
             ' Blank lines are not carried into the saved file.
             If line = "" Then Continue For
             If line.StartsWith("textsize") Then
-                s = s + "textsize"
+                seen = seen + "textsize"
                 file.WriteLine("textsize==" + ComboBox1.Text)
             ElseIf line.StartsWith("textcolor") Then
-                s = s + "textcolor"
+                seen = seen + "textcolor"
                 file.WriteLine("textcolor==" + ComboBox2.Text)
             ElseIf line.StartsWith("infobar_forecolor") Then
-                s = s + "infobar_forecolor"
+                seen = seen + "infobar_forecolor"
                 file.WriteLine("infobar_forecolor==" + ComboBox8.Text)
             ElseIf line.StartsWith("infobar_color") Then
-                s = s + "infobar_color"
+                seen = seen + "infobar_color"
                 file.WriteLine("infobar_color==" + ComboBox9.Text)
             ElseIf line.StartsWith("style") Then
-                s = s + "style"
+                seen = seen + "style"
                 file.WriteLine("style==" + ComboBox3.Text)
             ElseIf line.StartsWith("fanart") Then
-                s = s + "fanart"
+                seen = seen + "fanart"
                 file.WriteLine("fanart==" + ComboBox4.Text)
             ElseIf line.StartsWith("mediatype") Then
-                s = s + "mediatype"
+                seen = seen + "mediatype"
                 file.WriteLine("mediatype==" + ComboBox5.Text)
             ElseIf line.StartsWith("downloadimage_by") Then
-                s = s + "downloadimage_by"
+                seen = seen + "downloadimage_by"
                 file.WriteLine("downloadimage_by==" + ComboBox6.Text)
             ElseIf line.StartsWith("autonext") Then
-                s = s + "autonext"
+                seen = seen + "autonext"
                 file.WriteLine("autonext==" + ComboBox7.Text)
             Else
                 ' Lines without "==" are dropped, which includes the "##params##" header from an
@@ -135,18 +135,18 @@ Public Class Form16
                 If line.Contains("==") Then file.WriteLine(line)
             End If
         Next
-        ' A key seen in the old file is added to s; any key never seen is appended here, so the
+        ' A key seen in the old file is added to seen; any key never seen is appended here, so the
         ' saved file always holds all nine keys. A missing file gives an empty args, and only
         ' these lines are written.
-        If Not s.Contains("textsize") Then file.WriteLine("textsize==" + ComboBox1.Text)
-        If Not s.Contains("textcolor") Then file.WriteLine("textcolor==" + ComboBox2.Text)
-        If Not s.Contains("infobar_forecolor") Then file.WriteLine("infobar_forecolor==" + ComboBox8.Text)
-        If Not s.Contains("infobar_color") Then file.WriteLine("infobar_color==" + ComboBox9.Text)
-        If Not s.Contains("style") Then file.WriteLine("style==" + ComboBox3.Text)
-        If Not s.Contains("fanart") Then file.WriteLine("fanart==" + ComboBox4.Text)
-        If Not s.Contains("mediatype") Then file.WriteLine("mediatype==" + ComboBox5.Text)
-        If Not s.Contains("downloadimage_by") Then file.WriteLine("downloadimage_by==" + ComboBox6.Text)
-        If Not s.Contains("autonext") Then file.WriteLine("autonext==" + ComboBox7.Text)
+        If Not seen.Contains("textsize") Then file.WriteLine("textsize==" + ComboBox1.Text)
+        If Not seen.Contains("textcolor") Then file.WriteLine("textcolor==" + ComboBox2.Text)
+        If Not seen.Contains("infobar_forecolor") Then file.WriteLine("infobar_forecolor==" + ComboBox8.Text)
+        If Not seen.Contains("infobar_color") Then file.WriteLine("infobar_color==" + ComboBox9.Text)
+        If Not seen.Contains("style") Then file.WriteLine("style==" + ComboBox3.Text)
+        If Not seen.Contains("fanart") Then file.WriteLine("fanart==" + ComboBox4.Text)
+        If Not seen.Contains("mediatype") Then file.WriteLine("mediatype==" + ComboBox5.Text)
+        If Not seen.Contains("downloadimage_by") Then file.WriteLine("downloadimage_by==" + ComboBox6.Text)
+        If Not seen.Contains("autonext") Then file.WriteLine("autonext==" + ComboBox7.Text)
         file.Close()
         ' The dialog closes only after the file has been closed.
         Me.Close()
@@ -159,11 +159,11 @@ Public Class Form16
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         ' The preview uses half the chosen size, rounded to the nearest even integer on a tie. For
         ' example, 22 gives 11, and 23 gives 11.5, which becomes 12.
-        Dim s As Integer = CInt(ComboBox1.Text) / 2
-        Label7.Font = New System.Drawing.Font("Comic Sans MS", s, FontStyle.Bold Or FontStyle.Underline)
-        Label8.Font = New System.Drawing.Font("Comic Sans MS", s, FontStyle.Bold Or FontStyle.Underline)
-        Label10.Font = New System.Drawing.Font("Comic Sans MS", s, FontStyle.Bold Or FontStyle.Underline)
-        Label11.Font = New System.Drawing.Font("Comic Sans MS", s, FontStyle.Bold Or FontStyle.Underline)
+        Dim fontsize As Integer = CInt(ComboBox1.Text) / 2
+        Label7.Font = New System.Drawing.Font("Comic Sans MS", fontsize, FontStyle.Bold Or FontStyle.Underline)
+        Label8.Font = New System.Drawing.Font("Comic Sans MS", fontsize, FontStyle.Bold Or FontStyle.Underline)
+        Label10.Font = New System.Drawing.Font("Comic Sans MS", fontsize, FontStyle.Bold Or FontStyle.Underline)
+        Label11.Font = New System.Drawing.Font("Comic Sans MS", fontsize, FontStyle.Bold Or FontStyle.Underline)
 
     End Sub
 

@@ -1,8 +1,5 @@
 Imports System.IO
-imports System.Runtime.InteropServices
 Imports System.Xml
-Imports Newtonsoft.Json.Linq
-Imports Newtonsoft.Json
 Imports Ionic.Zip
 Public Class Form9
     Dim urls As New ArrayList
@@ -16,28 +13,28 @@ Public Class Form9
 
         Dim doc As New XmlDocument
 
-        Dim url2 As String = String.Empty
+        Dim addonurl As String
 
         doc.Load(url)
         Dim cont, nm As String
-        Dim xPushnode As XmlElement
-        Dim xnode As XmlElement
+        Dim sectionnode As XmlElement
+        Dim pluginnode As XmlElement
 
-        Dim y As XmlNodeList
-        Dim z As XmlNodeList
-        y = doc.GetElementsByTagName("plugins")
-        For Each xPushnode In y
+        Dim sectionnodes As XmlNodeList
+        Dim pluginnodes As XmlNodeList
+        sectionnodes = doc.GetElementsByTagName("plugins")
+        For Each sectionnode In sectionnodes
 
-            cont = xPushnode.Attributes.ItemOf("cont").Value
+            cont = sectionnode.Attributes.ItemOf("cont").Value
             If cont = LCase(fentaVofrm.sectionscmb.SelectedItem) Then
 
-                z = xPushnode.GetElementsByTagName("plugin")
-                For Each xnode In z
+                pluginnodes = sectionnode.GetElementsByTagName("plugin")
+                For Each pluginnode In pluginnodes
 
-                    nm = xnode.Attributes.ItemOf("name").Value
-                    url2 = (xnode.Item("url").InnerText.ToString)
+                    nm = pluginnode.Attributes.ItemOf("name").Value
+                    addonurl = pluginnode.Item("url").InnerText
                     Try
-                        urls.Insert(ListBox1.Items.Add(nm), url2)
+                        urls.Insert(ListBox1.Items.Add(nm), addonurl)
                     Catch
                     End Try
 
@@ -46,12 +43,12 @@ Public Class Form9
 
         Next
 
-        Dim str = fentaVofrm.addonslst.SelectedItem
+        Dim selected = fentaVofrm.addonslst.SelectedItem
 
-        If str IsNot Nothing Then
+        If selected IsNot Nothing Then
 
             For Each i As Object In ListBox1.Items
-                If InStr(CStr(i), CStr(str)) Then
+                If InStr(CStr(i), CStr(selected)) Then
                     ListBox1.SelectedItem = i
                     Exit Sub
                 End If
@@ -75,13 +72,11 @@ Public Class Form9
         End Using
     End Sub
     Private Sub extract_package(ByVal src)
-        Dim strsrc As String = CStr(src)
-
         Using zip As ZipFile = New ZipFile
 
             zip.ExtractAll(src, ExtractExistingFileAction.OverwriteSilently)
-            Dim tmpfolder As String = fentaVofrm.appPath & "\addons\" + LCase(fentaVofrm.sectionscmb.SelectedItem) + "\"
-            zip.Save(tmpfolder)
+            Dim sectionfolder As String = fentaVofrm.appPath & "\addons\" + LCase(fentaVofrm.sectionscmb.SelectedItem) + "\"
+            zip.Save(sectionfolder)
 
         End Using
     End Sub
@@ -137,8 +132,8 @@ Public Class Form9
     Function UnZip(ByVal src As String)
         'Beginning of try block
         Try
-            Dim addon_name As String = Path.GetFileName(src).Split("_")(0)
-            Dim addon_resol As String = Path.GetFileName(src).Split("_")(1)
+            Dim section As String = Path.GetFileName(src).Split("_")(0)
+            Dim addonid As String = Path.GetFileName(src).Split("_")(1)
 
             If Directory.Exists(tmpdir) Then
                 Module2.removedir(tmpdir)
@@ -156,34 +151,34 @@ Public Class Form9
             ' The shell's folder copy would return before the zip is extracted, so Extract unpacks
             ' it in full before the copies below.
             Extract(src, tmpdir & "\extracted_files")
-            Dim tmpaddonfolder = tmpdir & "\" & addon_name
+            Dim tmpaddonfolder = tmpdir & "\" & section
             If Directory.Exists(tmpaddonfolder) Then
 
 
                 Module2.removedir(tmpaddonfolder)
 
             End If
-            Dim extractedaddon As Object = apppath & "\tmp\ezip\extracted_files\usr\lib\enigma2\python\Plugins\Extensions\TeldeVik\addons\" & addon_name
-            Dim mytmpfolder As String = tmpdir & "\" & addon_name & "\"
+            Dim extractedaddon As Object = apppath & "\tmp\ezip\extracted_files\usr\lib\enigma2\python\Plugins\Extensions\TeldeVik\addons\" & section
+            Dim mytmpfolder As String = tmpdir & "\" & section & "\"
             IO.Directory.CreateDirectory(mytmpfolder)
 
             My.Computer.FileSystem.CopyDirectory(extractedaddon, mytmpfolder, True)
 
 
-            If Directory.Exists(apppath & "\addons\" & addon_name & "\" & addon_resol) Then
-                Module2.removedir(apppath & "\addons\" & addon_name & "\" & addon_resol)
+            If Directory.Exists(apppath & "\addons\" & section & "\" & addonid) Then
+                Module2.removedir(apppath & "\addons\" & section & "\" & addonid)
 
             End If
 
-            My.Computer.FileSystem.CopyDirectory(mytmpfolder, apppath & "\addons\" & addon_name, True)
+            My.Computer.FileSystem.CopyDirectory(mytmpfolder, apppath & "\addons\" & section, True)
 
             Label1.Text = "Archive extracted successfully"
 
             fentaVofrm.getaddons()
 
-            fentaVofrm.sectionscmb.SelectedItem = addon_name
+            fentaVofrm.sectionscmb.SelectedItem = section
 
-            fentaVofrm.addonslst.SelectedItem = addon_resol
+            fentaVofrm.addonslst.SelectedItem = addonid
             Return tmpdir
 
 

@@ -1,39 +1,38 @@
 Imports System.IO
-Imports Microsoft.Win32
 Public Class newfrm
     Public addonname As String
     Private Sub edit_default(ByVal destdir As String)
 
         Dim defaultfile As String = destdir + "\default.py"
-        Dim fileReader As String = System.IO.File.ReadAllText(defaultfile)
+        Dim filetext As String = System.IO.File.ReadAllText(defaultfile)
         ' Replace swaps every occurrence of the template tokens, matching case. The name is
         ' trimmed here, but the folder name in Button2_Click is not.
-        fileReader = Replace(fileReader, "class host(CBaseAddonClass)", "class " + Trim(TextBox1.Text) + "(CBaseAddonClass)")
-        fileReader = Replace(fileReader, "host.cookie", Trim(TextBox1.Text) + ".cookie")
-        fileReader = Replace(fileReader, "self.MAIN_URL = baseurl", "self.MAIN_URL = '" + Trim(TextBox6.Text) + "'")
-        fileReader = Replace(fileReader, "addon=host", "addon=" + Trim(TextBox1.Text))
+        filetext = Replace(filetext, "class host(CBaseAddonClass)", "class " + Trim(TextBox1.Text) + "(CBaseAddonClass)")
+        filetext = Replace(filetext, "host.cookie", Trim(TextBox1.Text) + ".cookie")
+        filetext = Replace(filetext, "self.MAIN_URL = baseurl", "self.MAIN_URL = '" + Trim(TextBox6.Text) + "'")
+        filetext = Replace(filetext, "addon=host", "addon=" + Trim(TextBox1.Text))
         If (RadioButton5.Checked = True) Then
             ' In a server module, default.py refers to the module by the token "servermodule". It
             ' is replaced with the addon name to match the file that Button2_Click renames to
             ' <name>.py.
-            fileReader = Replace(fileReader, "servermodule", Trim(TextBox1.Text))
+            filetext = Replace(filetext, "servermodule", Trim(TextBox1.Text))
         End If
-        System.IO.File.WriteAllText(defaultfile, fileReader)
+        System.IO.File.WriteAllText(defaultfile, filetext)
     End Sub
 
     Private Sub edit_servermodule(ByVal destdir As String)
 
         Dim defaultfile As String = destdir + "\servermodule.py"
-        Dim fileReader As String = System.IO.File.ReadAllText(defaultfile)
-        fileReader = Replace(fileReader, "class host(CBaseAddonClass)", "class " + Trim(TextBox1.Text) + "(CBaseAddonClass)")
-        fileReader = Replace(fileReader, "host.cookie", Trim(TextBox1.Text) + ".cookie")
-        fileReader = Replace(fileReader, "self.MAIN_URL = baseurl", "self.MAIN_URL = '" + Trim(TextBox6.Text) + "'")
-        fileReader = Replace(fileReader, "addon=host", "addon=" + Trim(TextBox1.Text))
+        Dim filetext As String = System.IO.File.ReadAllText(defaultfile)
+        filetext = Replace(filetext, "class host(CBaseAddonClass)", "class " + Trim(TextBox1.Text) + "(CBaseAddonClass)")
+        filetext = Replace(filetext, "host.cookie", Trim(TextBox1.Text) + ".cookie")
+        filetext = Replace(filetext, "self.MAIN_URL = baseurl", "self.MAIN_URL = '" + Trim(TextBox6.Text) + "'")
+        filetext = Replace(filetext, "addon=host", "addon=" + Trim(TextBox1.Text))
         ' Every occurrence of "servermodule" is replaced, including where it forms part of a
         ' longer identifier.
-        fileReader = Replace(fileReader, "servermodule", Trim(TextBox1.Text))
+        filetext = Replace(filetext, "servermodule", Trim(TextBox1.Text))
 
-        System.IO.File.WriteAllText(defaultfile, fileReader)
+        System.IO.File.WriteAllText(defaultfile, filetext)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
@@ -60,7 +59,6 @@ Public Class newfrm
         Dim destdir = fentaVofrm.appPath + "\tmp\new_addons\" + TextBox1.Text
         CopyDirectory(sourcedir, destdir, True)
         Dim addonxmlfile As String = fentaVofrm.appPath + "\tmp\new_addons\" + TextBox1.Text + "\addon.xml"
-        Dim defaultfile = fentaVofrm.appPath + "tmp\new_addons\" + TextBox1.Text + "\default.py"
         Dim xml1 As String = "<?xml version=" + Chr(34) + "1.0" + Chr(34) + " encoding=" + Chr(34) + "UTF-8" + Chr(34) + "?>"
         Dim xml2 As String = "<addon"
         Dim xml3 As String = " id=" + Chr(34) + TextBox1.Text + Chr(34)
@@ -69,13 +67,12 @@ Public Class newfrm
         Dim xml6 As String = " provider-name=" + Chr(34) + Security.SecurityElement.Escape(TextBox3.Text) + Chr(34) + ">"
         Dim xml7 As String = " <requires>"
         Dim xml8 As String = "        <import addon=" + Chr(34) + "xbmc.python" + Chr(34) + " version=" + Chr(34) + "2.1.0" + Chr(34) + " optional=" + Chr(34) + "true" + Chr(34) + " />"
-        Dim xml06 As String = ""
-        Dim xml60 As String = vbCrLf
+        Dim deps As String = ""
         ' Each selected dependency adds one import line. With nothing selected, only an empty line
         ' sits between the python import and </requires>.
         For Each itm As String In ListBox1.SelectedItems
-            Dim xml07 As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>"
-            xml06 = xml06 + xml60 + xml07
+            Dim depline As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>"
+            deps = deps + vbCrLf + depline
         Next
 
         Dim xml9 As String = "  </requires>"
@@ -98,7 +95,7 @@ Public Class newfrm
         Dim xml17 As String = "   <platform>all</platform>"
         Dim xml18 As String = "  </extension>"
         Dim xml19 As String = "</addon>"
-        Dim xml As String = xml1 + vbCrLf + xml2 + vbCrLf + xml3 + vbCrLf + xml4 + vbCrLf + xml5 + vbCrLf + xml6 + vbCrLf + xml7 + vbCrLf + xml8 + vbCrLf + xml06 + vbCrLf + xml9 + vbCrLf + xml10 + vbCrLf + xml11 + vbCrLf + xml12 + vbCrLf + xml13 + vbCrLf + xml14 + vbCrLf + xml15 + vbCrLf + xml16 + vbCrLf + xml17 + vbCrLf + xml18 + vbCrLf + xml19
+        Dim xml As String = xml1 + vbCrLf + xml2 + vbCrLf + xml3 + vbCrLf + xml4 + vbCrLf + xml5 + vbCrLf + xml6 + vbCrLf + xml7 + vbCrLf + xml8 + vbCrLf + deps + vbCrLf + xml9 + vbCrLf + xml10 + vbCrLf + xml11 + vbCrLf + xml12 + vbCrLf + xml13 + vbCrLf + xml14 + vbCrLf + xml15 + vbCrLf + xml16 + vbCrLf + xml17 + vbCrLf + xml18 + vbCrLf + xml19
         System.IO.File.WriteAllText(addonxmlfile, xml)
         ' This runs after the manifest is written and patches the copied default.py in destdir,
         ' never the sample.
@@ -166,7 +163,6 @@ Public Class newfrm
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         Dim msg As String = ""
-        Dim drivet As String
         Dim url As String
         Dim destdir = fentaVofrm.appPath + "\tmp\new_addons\" + TextBox1.Text
         ' E2iplayer hosts use an icon and a logo at different sizes from the other sections, which
@@ -177,8 +173,6 @@ Public Class newfrm
             msg = "select image and save to " + destdir + " as " + "icon.png with size 150*150 or fanart.jpg with size 1000*700"
         End If
         MsgBox(msg)
-        url = ""
-        drivet = System.Windows.Forms.Application.StartupPath.Substring(0, 2)
         ' The image search query is the addon title.
         url = "https://www.google.co.in/search?q=" + Uri.EscapeDataString(TextBox2.Text) + "&source=lnms&tbm=isch"
 
@@ -200,7 +194,7 @@ Public Class newfrm
             fentaVofrm.addonslst.SelectedItem = TextBox1.Text
             ' The rating is stored as the number of stars, not the text, e.g. "****" is written as
             ' "rating==4".
-            create_newparamsfile(destdir, "subsection==" + subsectioncmb.Text, "group==" + cmbgroup.Text, "rating==" + cmbratings.Text.Length.ToString, "baseurl==" + TextBox6.Text.ToString)
+            create_newparamsfile(destdir, "subsection==" + subsectioncmb.Text, "group==" + cmbgroup.Text, "rating==" + cmbratings.Text.Length.ToString, "baseurl==" + TextBox6.Text)
             Label5.Text = "Addon created,close this window and search for the new addon in addons list"
         Catch ex As Exception
             Label5.Text = ex.Message
@@ -337,11 +331,10 @@ Public Class newfrm
             Dim xml6 As String = " provider-name=" + Chr(34) + Security.SecurityElement.Escape(TextBox3.Text) + Chr(34) + ">"
             Dim xml7 As String = " <requires>"
             Dim xml8 As String = "        <import addon=" + Chr(34) + "xbmc.python" + Chr(34) + " version=" + Chr(34) + "2.1.0" + Chr(34) + " optional=" + Chr(34) + "true" + Chr(34) + " />"
-            Dim xml06 As String = ""
-            Dim xml60 As String = vbCrLf
+            Dim deps As String = ""
             For Each itm As String In ListBox1.SelectedItems
-                Dim xml07 As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>"
-                xml06 = xml06 + xml60 + xml07
+                Dim depline As String = "        <import addon=" + Chr(34) + itm + Chr(34) + "/>"
+                deps = deps + vbCrLf + depline
             Next
 
             Dim xml9 As String = "  </requires>"
@@ -360,7 +353,7 @@ Public Class newfrm
             Dim xml17 As String = "   <platform>all</platform>"
             Dim xml18 As String = "  </extension>"
             Dim xml19 As String = "</addon>"
-            Dim xml As String = xml1 + vbCrLf + xml2 + vbCrLf + xml3 + vbCrLf + xml4 + vbCrLf + xml5 + vbCrLf + xml6 + vbCrLf + xml7 + vbCrLf + xml8 + vbCrLf + xml06 + vbCrLf + xml9 + vbCrLf + xml10 + vbCrLf + xml11 + vbCrLf + xml12 + vbCrLf + xml13 + vbCrLf + xml14 + vbCrLf + xml15 + vbCrLf + xml16 + vbCrLf + xml17 + vbCrLf + xml18 + vbCrLf + xml19
+            Dim xml As String = xml1 + vbCrLf + xml2 + vbCrLf + xml3 + vbCrLf + xml4 + vbCrLf + xml5 + vbCrLf + xml6 + vbCrLf + xml7 + vbCrLf + xml8 + vbCrLf + deps + vbCrLf + xml9 + vbCrLf + xml10 + vbCrLf + xml11 + vbCrLf + xml12 + vbCrLf + xml13 + vbCrLf + xml14 + vbCrLf + xml15 + vbCrLf + xml16 + vbCrLf + xml17 + vbCrLf + xml18 + vbCrLf + xml19
             System.IO.File.WriteAllText(addonxmlfile, xml)
 
             Label6.Text = "Addon created in tmp folder,puplish the addon after adding icon.png"

@@ -25,13 +25,11 @@ Public Class zipfrm
         If IO.Directory.Exists(Folder) Then
             Dim files As String() = IO.Directory.GetFiles(Folder)
             For i As Integer = 0 To files.Length - 1
-                Dim tfile As String = files(i)
-                IO.File.Delete(tfile)
+                IO.File.Delete(files(i))
             Next
             Dim folders As String() = IO.Directory.GetDirectories(Folder)
             For i As Integer = 0 To folders.Length - 1
-                Dim remfolder As String = folders(i)
-                DeleteFilesFromFolder(remfolder)
+                DeleteFilesFromFolder(folders(i))
             Next
         End If
     End Sub
@@ -39,7 +37,7 @@ Public Class zipfrm
         Try
             ' The plugin id is the file name between "<section>_" and the last "_" piece, or
             ' Nothing when the name does not start with the section.
-            Dim get_pluginid = getpluginid(src)
+            Dim pluginid = getpluginid(src)
             Dim section As String = LCase(ComboBox1.Text)
             If IO.Directory.Exists(tmpdir) Then
                 DeleteFilesFromFolder(tmpdir)
@@ -57,9 +55,9 @@ Public Class zipfrm
             Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(src)
                 zip.ExtractAll(tmpdir & "\extracted_files", Ionic.Zip.ExtractExistingFileAction.OverwriteSilently)
             End Using
-            Dim usrdir As String = tmpdir & "\" & section
-            If IO.Directory.Exists(usrdir) Then
-                DeleteFilesFromFolder(usrdir)
+            Dim sectiondir As String = tmpdir & "\" & section
+            If IO.Directory.Exists(sectiondir) Then
+                DeleteFilesFromFolder(sectiondir)
             End If
             ' This only works when the archive holds the full device path down to
             ' addons\<section>. UnZip2 copies the archive root instead.
@@ -76,7 +74,7 @@ Public Class zipfrm
             ' The section here is lower-cased, so it only selects an item that is written in lower
             ' case.
             fentaVofrm.sectionscmb.SelectedItem = section
-            fentaVofrm.addonslst.SelectedItem = get_pluginid
+            fentaVofrm.addonslst.SelectedItem = pluginid
             Return tmpdir
         Catch ex As Exception
             Label3.Text = ex.Message
@@ -100,9 +98,9 @@ Public Class zipfrm
             Using zip As Ionic.Zip.ZipFile = Ionic.Zip.ZipFile.Read(src)
                 zip.ExtractAll(tmpdir & "\extracted_files", Ionic.Zip.ExtractExistingFileAction.OverwriteSilently)
             End Using
-            Dim usrdir As String = tmpdir & "\" & section
-            If IO.Directory.Exists(usrdir) Then
-                DeleteFilesFromFolder(usrdir)
+            Dim sectiondir As String = tmpdir & "\" & section
+            If IO.Directory.Exists(sectiondir) Then
+                DeleteFilesFromFolder(sectiondir)
             End If
             Dim sourceDir As String = apppath & "\tmp\ezip\extracted_files\"
             Dim targetDir As String = tmpdir & "\" & section & "\"
