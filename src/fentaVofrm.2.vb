@@ -1,9 +1,3 @@
-Imports Newtonsoft.Json
-Imports System.Dynamic
-Imports WinSCP
-Imports Ionic.Zip
-Imports Microsoft.VisualBasic.FileIO
-
 Partial Public Class fentaVofrm
     Inherits System.Windows.Forms.Form
 

@@ -1,9 +1,4 @@
 Imports System.IO
-Imports Newtonsoft.Json
-Imports WinSCP
-Imports System.Security.Cryptography
-Imports Ionic.Zip
-Imports System.Drawing.Imaging
 
 Partial Public Class fentaVofrm
     Inherits System.Windows.Forms.Form
@@ -20,14 +15,12 @@ Partial Public Class fentaVofrm
     ''' nothing is returned to the caller.
     ''' </summary>
     Private Sub decompyle(params As String)
-        statuslbl.Text() = "Please wait....."
+        statuslbl.Text = "Please wait....."
         ' Flushes pending paint messages so "Please wait" shows up now, because the steps below
         ' run on the UI thread and no repaint happens until they finish.
         Application.DoEvents()
-        Dim _message As String
-        _message = "text"
         Dim batPath As String = Application.StartupPath & "\data.bat"
-        Dim tmp As String()
+        Dim lines As String()
 
         ' Deleting first means a script left from an earlier run is gone before writetobat is
         ' called with this run's params.
@@ -42,19 +35,19 @@ Partial Public Class fentaVofrm
         ' Success is judged only by data_file existing and holding at least one line; its content
         ' is not checked.
         If File.Exists(data_file) Then
-            tmp = File.ReadAllLines(data_file)
+            lines = File.ReadAllLines(data_file)
 
             ' An existing but empty data_file counts as a failure, the same as a missing one.
-            If tmp.Length < 1 Then
-                statuslbl.Text() = "Failed getting data"
+            If lines.Length < 1 Then
+                statuslbl.Text = "Failed getting data"
                 Exit Sub
             Else
-                statuslbl.Text() = ("Done ")
+                statuslbl.Text = ("Done ")
             End If
         Else
             ' A missing data_file gives the same message as an empty one, so the two cases can't
             ' be told apart from the status line.
-            statuslbl.Text() = "Failed getting data"
+            statuslbl.Text = "Failed getting data"
 
         End If
     End Sub

@@ -1,13 +1,7 @@
 Imports System
 Imports System.IO
-Imports System.IO.Compression
 Imports System.Diagnostics
-Imports System.Uri
 Imports System.Collections
-Imports Newtonsoft
-Imports Newtonsoft.Json
-Imports Newtonsoft.Json.Linq
-Imports System.Text.RegularExpressions
 
 Partial Public Class fentaVofrm
     Inherits System.Windows.Forms.Form
@@ -21,12 +15,10 @@ Partial Public Class fentaVofrm
         addonslst.Items.Clear()
         Dim addon_icon_path As String = ""
         Dim sectionpath, fld As String
-        Dim adonsp As String = ""
+        Dim addon_name As String = ""
         Dim addon_fanart_path As String = ""
         Dim addon_categories As String = ""
-        Dim addon_attr As New List(Of List(Of String))
-        Dim lf As String
-        Dim addon_count As Integer
+        Dim addon_record As String
         ' With no section selected the list stays cleared and only the status text changes.
         If sectionscmb.SelectedItem Is Nothing Then
             statuslbl.Text = "please select section"
@@ -34,7 +26,6 @@ Partial Public Class fentaVofrm
         End If
 
 
-        addon_count = 0
         ' Sections map to lower-cased folders under appPath\addons, except "Kodi", which reads
         ' kodipath\addons instead.
         sectionpath = appPath & "\addons\" & LCase(sectionscmb.SelectedItem)
@@ -47,13 +38,13 @@ Partial Public Class fentaVofrm
             ' A missing section folder throws here; the exception text goes to statuslbl and any
             ' add-ons already listed stay.
             For Each fld In Directory.GetDirectories(sectionpath)
-                adonsp = Path.GetFileName(fld)
+                addon_name = Path.GetFileName(fld)
                 ' A default params file is written only when none exists, so edited params files
                 ' are never overwritten.
                 If Not IO.File.Exists(fld & "\params") Then
                     create_paramsfile(fld, "subsection==general", "group==movies&series", "rating==3", "baseurl==http:/media-addons.example")
                 End If
-                addonslst.Items.Add(adonsp)
+                addonslst.Items.Add(addon_name)
                 addon_icon_path = fld & "\icon.png"
                 addon_fanart_path = fld & "\fanart.jpg"
                 addon_categories = ""
@@ -62,9 +53,8 @@ Partial Public Class fentaVofrm
                 ' Record layout is name;categories;icon;fanart;folder, e.g.
                 ' "myaddon;;C:\app\addons\movies\myaddon\icon.png;...\fanart.jpg;C:\app\addons\movies\myaddon".
                 ' Categories are always empty here.
-                lf = adonsp & ";" & addon_categories & ";" & addon_icon_path & ";" & addon_fanart_path & ";" & fld
-                addons_data.Add(lf)
-                addon_count += 1
+                addon_record = addon_name & ";" & addon_categories & ";" & addon_icon_path & ";" & addon_fanart_path & ";" & fld
+                addons_data.Add(addon_record)
 
             Next
 
@@ -82,29 +72,25 @@ Partial Public Class fentaVofrm
     ''' Lists only data_file lines whose first field is exactly "Exit".
     ''' </summary>
     Private Sub listplugs()
-        Dim v() As String
-        Dim v_info() As String
-        Dim addon_count As Integer
+        Dim lines() As String
+        Dim fields() As String
         decompyle("addons_menu")
         addonslst.Items.Clear()
 
         If IO.File.Exists(data_file) = True Then
-            v = IO.File.ReadAllLines(data_file)
+            lines = IO.File.ReadAllLines(data_file)
         Else
 
             statuslbl.Text = "No data available"
             Exit Sub
         End If
 
-        addon_count = 0
+        For Each line In lines
 
-        For Each rom In v
-
-            If Not Trim(rom) = "" Then
-                v_info = rom.Split(";")
-                If v_info(0) = "Exit" Then
-                    addonslst.Items.Add(v_info(0))
-                    addon_count += 1
+            If Not Trim(line) = "" Then
+                fields = line.Split(";")
+                If fields(0) = "Exit" Then
+                    addonslst.Items.Add(fields(0))
                 End If
 
             End If
@@ -155,19 +141,18 @@ Partial Public Class fentaVofrm
     ''' Writes tmp\data.bat plus the tmp\param and tmp\args.txt side files for one Python call.
     ''' </summary>
     Private Sub writetobat(param)
-        Dim mystring As String = ""
-        If debugmode Then mystring = "pause"
+        Dim pausecmd As String = ""
+        If debugmode Then pausecmd = "pause"
         Dim res As String
-        Dim file As String = Application.StartupPath & "\tmp\data.bat"
+        Dim batfile As String = Application.StartupPath & "\tmp\data.bat"
         ' The batch write below appends, so the old file must be removed first or commands would
         ' pile up.
-        If IO.File.Exists(file) Then IO.File.Delete(file)
+        If IO.File.Exists(batfile) Then IO.File.Delete(batfile)
 
-        param = param
-        Dim rf As String = pythonpath & "\python.exe"
+        Dim pythonexe As String = pythonpath & "\python.exe"
         ' The batch line passes '1' and the parameter in single quotes; in debug mode a trailing
         ' pause keeps the console open.
-        res = vbCrLf & """" & rf & """ """ & pythmodule_path & """ '1'" & " '" & param & "' " & vbCr & vbLf & mystring
+        res = vbCrLf & """" & pythonexe & """ """ & pythmodule_path & """ '1'" & " '" & param & "' " & vbCr & vbLf & pausecmd
 
         IO.File.WriteAllText(appPath & "/tmp/param", param)
         ' Only args.txt gets the space-free parameter, e.g. "my film" becomes "myfilm"; the param
@@ -232,7 +217,6 @@ Partial Public Class fentaVofrm
         cntr = Int(cntr) + 1
         My.Settings.updatecounter = Str(cntr)
         My.Settings.Save()
-        Dim logx As String = "fentaVo_" & "17.2.0_10-10-2019"
         Dim vers As String = versioninfo1()
         Me.Text = vers & " JSmith-ExampleForum"
     End Sub
@@ -303,7 +287,7 @@ Partial Public Class fentaVofrm
 
 
     Private Sub copywsyspath()
-        Dim wsyspath As String
+        Dim initdest As String
         Dim f As String = appPath & "\wsyspath.py"
         Dim destfile As String = appPath & "\addons\" & sectionscmb.SelectedItem & "\" & addonslst.SelectedItem & "\wsyspath.py"
         If sectionscmb.SelectedItem = "Kodi" Then
@@ -316,9 +300,9 @@ Partial Public Class fentaVofrm
         End If
 
         f = appPath & "\__init__.py"
-        wsyspath = appPath & "\addons\" & sectionscmb.SelectedItem & "\" & addonslst.SelectedItem & "\__init__.py"
+        initdest = appPath & "\addons\" & sectionscmb.SelectedItem & "\" & addonslst.SelectedItem & "\__init__.py"
         If sectionscmb.SelectedItem = "Kodi" Then
-            wsyspath = kodipath & "\addons\" & addonslst.SelectedItem & "\__init__.py"
+            initdest = kodipath & "\addons\" & addonslst.SelectedItem & "\__init__.py"
 
             IO.File.WriteAllText(kodipath & "\addons\" & addonslst.SelectedItem & "\scripts_path", appPath & "\scripts")
         End If
@@ -326,7 +310,7 @@ Partial Public Class fentaVofrm
             ' Error skipping stays on for the rest of this method, so a failed copy goes
             ' unreported.
             On Error Resume Next
-            IO.File.Copy(f, wsyspath, True)
+            IO.File.Copy(f, initdest, True)
         End If
 
 
@@ -339,34 +323,20 @@ Partial Public Class fentaVofrm
         itemslst.Items.Clear()
         countlbl.Text = itemslst.Items.Count
         copywsyspath()
-        Dim ok, selected_addon_path As String
-        selected_addon_path = appPath & "\addons\" & sectionscmb.SelectedItem & "\" & addonslst.SelectedItem
 
         ' From here, failing statements are skipped instead of ending the handler.
         On Error Resume Next
-        If sectionscmb.SelectedItem = "Kodi" Then
-            selected_addon_path = kodipath & "\addons\" & addonslst.SelectedItem
-        End If
-
-        If sectionscmb.SelectedItem = "Kodi" Then
-            Dim selected_addon_path_kodi As String = kodipath & "\addons\" & addonslst.SelectedItem & "\" & "default.py?url=" & "&" & "mode="
-        End If
 
         ' The old data_file is removed so the existence check below sees only output from this
         ' request.
         If IO.File.Exists(data_file) = True Then IO.File.Delete(data_file)
-        Dim d1, file1 As String
-        Dim cindex As Integer
-        d1 = ""
-        cindex = addonslst.SelectedIndex
-        file1 = ""
+        Dim request, file1 As String
         ' The request is a single-quoted dictionary, e.g.
         ' {'csection_id':'Movies','caddon_id':'myaddon'}.
-        d1 = "{'csection_id':'" & sectionscmb.SelectedItem & "'" + "," + "'caddon_id':" + "'" & addonslst.SelectedItem & "'" & "}"
-        decompyle(d1)
-        ok = "file_addons"
+        request = "{'csection_id':'" & sectionscmb.SelectedItem & "'" + "," + "'caddon_id':" + "'" & addonslst.SelectedItem & "'" & "}"
+        decompyle(request)
 
-        file1 = appPath & "/tmp/" & ok & ".json"
+        file1 = appPath & "/tmp/" & "file_addons" & ".json"
         If IO.File.Exists(file1) Then IO.File.Delete(file1)
         If IO.File.Exists(data_file) Then
             IO.File.Copy(data_file, file1, True)
@@ -412,29 +382,27 @@ Partial Public Class fentaVofrm
         Catch
         End Try
 
-        Dim v_info As String = readaddondata()
+        Dim addoninfo As String = readaddondata()
 
         ' The Catch covers records with fewer than four fields or no record at all.
         Try
-            Label7.Text = v_info.Split(";")(3)
-            Label8.Text = v_info.Split(";")(2)
+            Label7.Text = addoninfo.Split(";")(3)
+            Label8.Text = addoninfo.Split(";")(2)
         Catch
         End Try
     End Sub
     Private Sub menulst_DoubleClick(sender As Object, e As EventArgs) Handles menulst.DoubleClick
         first = True
-        Dim u, b, d1, prmdata As String
+        Dim title, url, request, prmdata As String
         Dim cindex As Integer
 
-        ' Menu fields: 1 is the URL, 2 is the stream, 3 is the mode code that decides the action
+        ' Menu fields: 1 is the title, 2 is the URL, 3 is the mode code that decides the action
         ' below.
-        Dim v_info = getjparams(menu_data, menulst)
-        If v_info Is Nothing Then Exit Sub
-        prmdata = v_info(3)
-        Dim v_info1 = getjparams(menu_data, menulst)
-        b = v_info1(2)
-        Dim v_info2 = getjparams(menu_data, menulst)
-        u = v_info2(1)
+        Dim params = getjparams(menu_data, menulst)
+        If params Is Nothing Then Exit Sub
+        prmdata = params(3)
+        url = getjparams(menu_data, menulst)(2)
+        title = getjparams(menu_data, menulst)(1)
 
 
         ' Codes -1 and 10 do nothing; code 0 plays field 2 directly without a new request.
@@ -443,7 +411,7 @@ Partial Public Class fentaVofrm
         End If
 
         If prmdata = "0" Then
-            playstream(b)
+            playstream(url)
             Exit Sub
         End If
         If prmdata = "10" Then
@@ -452,7 +420,7 @@ Partial Public Class fentaVofrm
         ' Search-type codes ask for input first; an empty answer cancels the request.
         If prmdata = "103" Or prmdata = "503" Or prmdata = "603" Or prmdata = "703" Or prmdata = "803" Then
 
-            If Not u.Contains("next") Then
+            If Not title.Contains("next") Then
 
             End If
             Dim p As Boolean = fillsearch(itemslst, prmdata)
@@ -463,13 +431,10 @@ Partial Public Class fentaVofrm
         End If
 
         If IO.File.Exists(data_file) = True Then IO.File.Delete(data_file)
-        d1 = ""
         cindex = menulst.SelectedIndex
-        Dim ok As String
-        ok = "file_addons"
         ' Requests the chosen menu entry by index, e.g. "file_addons,2" for the third entry.
-        d1 = "file_addons" & "," & cindex
-        decompyle(d1)
+        request = "file_addons" & "," & cindex
+        decompyle(request)
 
         Dim file1 As String
         file1 = "file_items"
@@ -494,7 +459,6 @@ Partial Public Class fentaVofrm
         itemslst.Select()
         itemslst.SelectedIndex = 0
         countlbl.Text = itemslst.Items.Count
-        Dim dd As Integer = 1
         maxcounter = 1
         counterlbl.Text = 1
         psel(1) = itemslst.SelectedIndex
@@ -518,22 +482,21 @@ Partial Public Class fentaVofrm
     ''' Returns True only when non-blank text was entered and saved.
     ''' </summary>
     Private Function fillsearch(listbox As ListBox, mode As String)
-        Dim v1, v2 As String
-        Dim sm As String = listbox.SelectedItem
-        Dim ssh As String = "Write your search text"
-        v2 = My.Settings.searchtext
+        Dim answer, defaulttext As String
+        Dim prompt As String = "Write your search text"
+        defaulttext = My.Settings.searchtext
         ' Mode 503 asks for a page number with default "5", yet the answer still replaces the
         ' saved search text.
         If mode = "503" Then
-            ssh = "Enter page number."
-            v2 = "5"
+            prompt = "Enter page number."
+            defaulttext = "5"
         End If
-        v1 = InputBox(ssh, "Search", v2)
+        answer = InputBox(prompt, "Search", defaulttext)
         ' Blank or whitespace-only input cancels and leaves the saved text unchanged.
-        If Trim(v1) = "" Then Return False
-        My.Settings.searchtext = v1
+        If Trim(answer) = "" Then Return False
+        My.Settings.searchtext = answer
         My.Settings.Save()
-        File.WriteAllText(search_file, v1)
+        File.WriteAllText(search_file, answer)
         Return True
 
 

@@ -1,13 +1,7 @@
-Imports System.Web
 Imports System.Net
 Imports System.IO
-Imports System.IO.Compression
 Imports System.Diagnostics
-Imports Ionic.Zip
-Imports Newtonsoft.Json.Linq
 Imports Newtonsoft.Json
-Imports WinSCP
-Imports Shell32
 
 
 Partial Public Class fentaVofrm
@@ -25,7 +19,7 @@ Partial Public Class fentaVofrm
         Dim addon_base As String = appPath & "\addons\"
 
         Dim defaultpath As String = addon_base & LCase(sectionscmb.SelectedItem) & "\" & addonslst.SelectedItem & "\icon.png"
-        Dim parms = CType(getjparams(menu_data, menulst), Object())
+        getjparams(menu_data, menulst)
         Dim image_url = ""
         Try
             Try
@@ -34,7 +28,6 @@ Partial Public Class fentaVofrm
                 image_url = defaultpath
             End Try
 
-            Dim image_exist = System.IO.File.Exists(image_url)
             If Not image_url.StartsWith("http") Then
                 'not a url
                 If Not System.IO.File.Exists(image_url) Then
@@ -108,8 +101,7 @@ Partial Public Class fentaVofrm
             System.IO.File.Delete(data_file)
         End If
 
-        Dim oparamfile As String
-        oparamfile = ""
+        Dim request As String
         Dim selected_category As Integer = itemslst.SelectedIndex
         Dim prev_file = ""
         If cnt < 2 Then
@@ -118,11 +110,10 @@ Partial Public Class fentaVofrm
             prev_file = "file_items" & cnt - 1
         End If
 
-        oparamfile = prev_file & "," & selected_category
-        decompyle(oparamfile)
+        request = prev_file & "," & selected_category
+        decompyle(request)
 
         Dim jfilename As String
-        jfilename = ""
         jfilename = "file_items" & cnt
         jfilename = appPath & "/tmp/" & jfilename & ".json"
 
@@ -203,7 +194,7 @@ Partial Public Class fentaVofrm
         Dim defaultpath As String = addon_base & sectionscmb.SelectedItem & "\" & addonslst.SelectedItem & "\icon.png"
         Dim image_url = ""
 
-        Dim p As Object() = CType(getjparams(items_data, itemslst), Object())
+        Dim p As Object() = getjparams(items_data, itemslst)
         Try
             label1.Text = p(2)
             Label3.Text = p(3)
@@ -303,7 +294,6 @@ Partial Public Class fentaVofrm
         Dim filebat As String
         Dim exe As String
         Dim param As Object
-        Dim param2 = "pause"
         Dim parampart2 = "pause"
         If debugmode = True Then
             parampart2 = "pause"
@@ -319,14 +309,13 @@ Partial Public Class fentaVofrm
         exe = pythonpath & "/python"
         param = appPath & "/scripts/tube_resolver/plugin.py"
 
-        param2 = Label3.Text
         Dim param1 = Trim(label1.Text)
         Dim firstcommand = ""
         If param1.Contains("youtube.com") Then
             Try
                 ShellExecute(defaultfile)
             Catch ex As Exception
-                statuslbl.Text = ex.Message.ToString
+                statuslbl.Text = ex.Message
                 Return
             End Try
 
@@ -348,8 +337,6 @@ Partial Public Class fentaVofrm
 
 
     Public Function readjputdata(oparamfile As String, data As ArrayList, box As ListBox, data_file As String)
-        Dim jParam As New ArrayList
-
         Dim sjParam As String
 
         Dim reader As JsonTextReader
@@ -359,7 +346,7 @@ Partial Public Class fentaVofrm
         Dim categorycount = 0
         While reader.Read()
             If reader.Value IsNot Nothing Then
-                Dim jpath = reader.Path.Split(".")(1).ToString
+                Dim jpath = reader.Path.Split(".")(1)
                 Dim value = reader.Value.ToString()
 
                 If value = "category" Then categorycount += 1
@@ -387,9 +374,9 @@ Partial Public Class fentaVofrm
         cval(7) = "\c00808080"
 
         Dim result = txt
-        For Each property_ In cval
-            If txt.Contains(property_) Then
-                txt = Replace(txt, property_, "")
+        For Each colorcode In cval
+            If txt.Contains(colorcode) Then
+                txt = Replace(txt, colorcode, "")
                 result = txt
             End If
 
@@ -402,8 +389,6 @@ Partial Public Class fentaVofrm
 
         Dim jvalues(8) As String
         Dim selected_item = box.SelectedIndex
-        Dim var_name As String = ""
-        Dim set_var As Boolean = False
 
         For Each line As String In data
 
@@ -477,9 +462,6 @@ Partial Public Class fentaVofrm
             Return Nothing
         End If
 
-        Dim var_name As String = ""
-        Dim set_var As Boolean = False
-        Dim category = 0
         For Each line As String In data
 
             Dim par = Split(line, ";")
@@ -557,11 +539,10 @@ Partial Public Class fentaVofrm
 
             Dim player_exe = getplayerexe()
 
-            Dim textFilePath As String = player_exe
-            Process.Start(textFilePath, url)
+            Process.Start(player_exe, url)
 
         Catch ex As Exception
-            statuslbl.Text = ex.Message.ToString
+            statuslbl.Text = ex.Message
         End Try
 
     End Sub
@@ -599,13 +580,11 @@ Partial Public Class fentaVofrm
 
 
     Public Function pShellExecute(ByVal File As String) As Boolean
-        Dim proc, SrvProcess As Process
-        Dim str2 As String = File
+        Dim proc As Process
         Dim flag As Boolean
-        SrvProcess = New Process
 
         proc = New Process
-        Dim argument = "-NoExit -Command " & str2 & ""
+        Dim argument = "-NoExit -Command " & File & ""
 
         proc.StartInfo.WorkingDirectory = Environment.SystemDirectory & "\WindowsPowershell\v1.0\"
 

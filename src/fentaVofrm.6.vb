@@ -7,7 +7,7 @@ Partial Public Class fentaVofrm
     Private Sub EditDefaultModuleToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EditDefaultModuleToolStripMenuItem.Click
 
         Dim defpath As String = ""
-        Dim defpath1 As String = ""
+        Dim idlepath As String = ""
 
         If addonslst.SelectedItem Is Nothing Then
             statuslbl.Text = "No selected addon"
@@ -21,11 +21,11 @@ Partial Public Class fentaVofrm
             defpath = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem + "\default.py"
         End If
 
-        defpath1 = pythonpath & "\Lib\idlelib\idle.pyw"
+        idlepath = pythonpath & "\Lib\idlelib\idle.pyw"
         Try
             ' Process.Start uses shell execute here, so the .pyw file runs through its file
             ' association and IDLE receives default.py as its argument.
-            System.Diagnostics.Process.Start(defpath1, QuoteArgument(defpath))
+            System.Diagnostics.Process.Start(idlepath, QuoteArgument(defpath))
         Catch
             statuslbl.Text = "Unable to open default file"
         End Try
@@ -33,33 +33,29 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub ShowLogFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ShowLogFileToolStripMenuItem.Click
-        Dim setpath As String = ""
-
-        setpath = Application.StartupPath & "\packages\new_addons"
+        Dim setpath As String = Application.StartupPath & "\packages\new_addons"
 
         Process.Start("notepad++.exe", QuoteArgument(setpath))
     End Sub
 
     Private Sub OpenAddonPathToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenAddonPathToolStripMenuItem.Click
-        Dim defpath As String = ""
-        Dim defpath1 As String = ""
+        Dim addonpath As String = ""
 
         If addonslst.SelectedItem Is Nothing Then
             statuslbl.Text = "No selected addon"
             Exit Sub
         End If
         If sectionscmb.Text = "Kodi" Then
-            defpath = kodipath + "\addons\" + addonslst.SelectedItem
+            addonpath = kodipath + "\addons\" + addonslst.SelectedItem
 
         Else
-            defpath = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem
+            addonpath = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem
 
         End If
 
-        defpath1 = pythonpath & "\Lib\idlelib\idle.pyw"
         Try
             ' Starting a folder path opens it in Explorer.
-            System.Diagnostics.Process.Start(defpath)
+            System.Diagnostics.Process.Start(addonpath)
         Catch
             statuslbl.Text = "Unable to open default file"
         End Try
@@ -94,8 +90,8 @@ Partial Public Class fentaVofrm
             playtube()
         Else
             Try
-                Dim i_vplayer As String = getplayerexe()
-                Process.Start(i_vplayer, link)
+                Dim playerexe As String = getplayerexe()
+                Process.Start(playerexe, link)
 
             Catch
                 statuslbl.Text = "unable to open application"
@@ -129,7 +125,6 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub SendAddToBoxToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SendAddToBoxToolStripMenuItem.Click
-        Dim tmp = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem
         statuslbl.Text = "Please wait.."
 
         ' DoEvents lets the status text repaint before the modal dialog blocks the message loop.
@@ -266,7 +261,6 @@ Partial Public Class fentaVofrm
 
     End Sub
     Private Sub updaterepo()
-        Dim batrunner As String = "pause"
         Dim pyner As String = "pause"
         Dim batfile As String = Application.StartupPath & "\data2.bat"
         ' The file is deleted first because the write below appends and would otherwise repeat
@@ -276,13 +270,8 @@ Partial Public Class fentaVofrm
         End If
         Dim pythondrive As String = pythonpath & "\python"
         Dim scriptfile = appPath & "\repo\_tools\generate_repo.py"
-        Dim pathdrive As String = ""
 
-        Dim fileout As String = ""
-        Dim datatoadd As String = ""
-
-        fileout = Replace(fileout, "&", "@")
-        datatoadd = vbNewLine + """" + pythondrive + """ """ + scriptfile + """" + vbNewLine + pyner
+        Dim datatoadd As String = vbNewLine + """" + pythondrive + """ """ + scriptfile + """" + vbNewLine + pyner
 
         My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data2.bat", datatoadd, True)
         ShellandWait(batfile)
@@ -317,14 +306,14 @@ Partial Public Class fentaVofrm
 
         Next
 
-        Dim xmlnode As Xml.XmlNodeList
-        xmlnode = doc.GetElementsByTagName("description")
+        Dim descnodes As Xml.XmlNodeList
+        descnodes = doc.GetElementsByTagName("description")
 
-        For i As Integer = 0 To xmlnode.Count - 1
+        For i As Integer = 0 To descnodes.Count - 1
 
             ' InnerXml keeps any markup inside the description, and with several description
             ' elements only the last is logged.
-            description = xmlnode(i).InnerXml
+            description = descnodes(i).InnerXml
 
         Next
         ' Opened in append mode, so the repo log accumulates one block per added addon.
@@ -346,10 +335,7 @@ Partial Public Class fentaVofrm
         createrepo()
     End Sub
     Sub createrepo()
-        Dim batrunner As String = "pause"
         Dim pyner As String = "pause"
-        batrunner = "pause"
-        pyner = "pause"
 
         Dim batfile As String = Application.StartupPath & "\tmp\data7.bat"
         ' WriteAllText below appends, so the old batch file is deleted first or the script would
@@ -362,9 +348,6 @@ Partial Public Class fentaVofrm
 
 
         Dim scriptfile = appPath & "\repo\_tools\configtools.py"
-        Dim pathdrive1 As String = ""
-
-        Dim dataintoconfig As String = ""
 
         Dim datatoadd As String
 
@@ -394,16 +377,13 @@ Partial Public Class fentaVofrm
 
     End Sub
     Private Sub RepoLogToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RepoLogToolStripMenuItem.Click
-        Dim setpath As String = ""
-
-        setpath = appPath + "\repo\newaddons"
+        Dim setpath As String = appPath + "\repo\newaddons"
 
         Process.Start("notepad++.exe", QuoteArgument(setpath))
     End Sub
 
     Private Sub RepoFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RepoFolderToolStripMenuItem.Click
-        Dim setpath As String = ""
-        setpath = appPath + "\repo\repo"
+        Dim setpath As String = appPath + "\repo\repo"
         Try
             System.Diagnostics.Process.Start(setpath)
         Catch
@@ -532,21 +512,20 @@ Partial Public Class fentaVofrm
             Dim nodex As Xml.XmlNodeList
 
             Dim addondatatomem As String
-            Dim addonpath3 As String = ""
+            Dim addonpath As String = ""
 
             If sectionscmb.Text = "Kodi" Then
-                addonpath3 = kodipath + "\addons\" + addonslst.SelectedItem
+                addonpath = kodipath + "\addons\" + addonslst.SelectedItem
             Else
-                addonpath3 = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem
+                addonpath = appPath + "\addons\" + sectionscmb.Text + "\" + addonslst.SelectedItem
             End If
-            Dim xmljsonpath3 = addonpath3 + "\addon.xml"
+            Dim addonxml = addonpath + "\addon.xml"
 
 
             doc = New Xml.XmlDocument
-            Dim fname As String = String.Empty
 
             'loads the XML file
-            doc.Load(xmljsonpath3)
+            doc.Load(addonxml)
 
             nodex = doc.GetElementsByTagName("addon")
             id = ""
@@ -574,7 +553,6 @@ Partial Public Class fentaVofrm
     End Function
     Public Function readoutputdata(oparamfile As String, data As ArrayList, box As ListBox)
 
-        Dim rec_data As New ArrayList
         Dim itmbox As ListBox = Nothing
         ' The target ArrayList and the child list box are emptied before reading, so a failed read
         ' leaves them empty rather than holding the previous addon's data.
@@ -593,8 +571,7 @@ Partial Public Class fentaVofrm
             itmbox = itemslst
         End If
         Try
-            Dim jsonpath As String = oparamfile
-            Dim jsonstr = File.ReadAllText(jsonpath)
+            Dim jsonstr = File.ReadAllText(oparamfile)
 
             Dim reader As New Newtonsoft.Json.JsonTextReader(New StringReader(jsonstr))
 
@@ -613,7 +590,7 @@ Partial Public Class fentaVofrm
                     ' Each key is the path part after the first dot, so a path such as "[0].title"
                     ' yields "title". A property-name token has the name as both path tail and
                     ' value, so it is skipped and only value tokens are recorded.
-                    key = reader.Path.Split(".")(1).ToString()
+                    key = reader.Path.Split(".")(1)
                     value = reader.Value.ToString()
                     If key = value Then
                         Continue While

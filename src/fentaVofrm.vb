@@ -1,6 +1,3 @@
-Imports Newtonsoft.Json.Linq
-Imports Newtonsoft.Json
-Imports Ionic.Zip
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class fentaVofrm
 
