@@ -104,13 +104,13 @@ Public Class Form15
             My.Settings.stbuser = TextBox2.Text
             My.Settings.stbpass = protectpassword(TextBox3.Text)
             My.Settings.Save()
-            If fentaVofrm.form4str = "stream" Then
+            If fentaVofrm.form15str = "stream" Then
                 sendstream()
 
 
                 Exit Sub
             End If
-            If fentaVofrm.form4str = "m3u" Then
+            If fentaVofrm.form15str = "m3u" Then
                 sendm3u()
 
 

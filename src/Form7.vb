@@ -489,7 +489,7 @@ Public Class Form7
         addonslst.Select()
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles sectionscmb.SelectedIndexChanged
+    Private Sub sectionscmb_SelectedIndexChanged(sender As Object, e As EventArgs) Handles sectionscmb.SelectedIndexChanged
         getaddons()
 
         Label11.Text = sectionscmb.SelectedItem

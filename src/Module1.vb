@@ -77,7 +77,7 @@ Module Module1
     Private Sub wClient_DownloadProgressChanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs) Handles wClient.DownloadProgressChanged
     End Sub
 
-    Private Sub client_DownloadCompleted(ByVal sender As Object, ByVal e As DownloadStringCompletedEventArgs) Handles wClient.DownloadStringCompleted
+    Private Sub wClient_DownloadStringCompleted(ByVal sender As Object, ByVal e As DownloadStringCompletedEventArgs) Handles wClient.DownloadStringCompleted
         If user = False Then
             If counter > 0 Then
                 counter = 0

@@ -20,7 +20,7 @@ Public Class downloadfrm
         End Try
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub downloadfrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         btn_Cancel.Enabled = False
 
         lbl_DownloadStatus.Text = ""

@@ -14,7 +14,7 @@ Partial Public Class fentaVofrm
     ''' Runs the conversion through a batch script and reports the outcome on the status line only;
     ''' nothing is returned to the caller.
     ''' </summary>
-    Private Sub decompyle(params As String)
+    Private Sub requestdata(params As String)
         statuslbl.Text = "Please wait....."
         ' Flushes pending paint messages so "Please wait" shows up now, because the steps below
         ' run on the UI thread and no repaint happens until they finish.

@@ -74,7 +74,7 @@ Partial Public Class fentaVofrm
     Private Sub listplugs()
         Dim lines() As String
         Dim fields() As String
-        decompyle("addons_menu")
+        requestdata("addons_menu")
         addonslst.Items.Clear()
 
         If IO.File.Exists(data_file) = True Then
@@ -180,7 +180,7 @@ Partial Public Class fentaVofrm
     ''' <summary>
     ''' Returns the trimmed version file text, or an empty string when the file cannot be read.
     ''' </summary>
-    Function versioninfo1()
+    Function versioninfo()
         Dim a As String = ""
         Try
 
@@ -217,11 +217,11 @@ Partial Public Class fentaVofrm
         cntr = Int(cntr) + 1
         My.Settings.updatecounter = Str(cntr)
         My.Settings.Save()
-        Dim vers As String = versioninfo1()
+        Dim vers As String = versioninfo()
         Me.Text = vers & " JSmith-ExampleForum"
     End Sub
     Private Sub debugdisable()
-        DeveloperMenuToolStripMenuItem.Visible = False
+        AddonToolStripMenuItem.Visible = False
         BoxToolStripMenuItem.Visible = False
         SoftwareToolStripMenuItem.Visible = False
         Button2.Visible = False
@@ -247,7 +247,7 @@ Partial Public Class fentaVofrm
         End If
     End Sub
     Private Sub debugenable()
-        DeveloperMenuToolStripMenuItem.Visible = True
+        AddonToolStripMenuItem.Visible = True
         BoxToolStripMenuItem.Visible = True
         SoftwareToolStripMenuItem.Visible = True
         ShowLogFileToolStripMenuItem.Visible = True
@@ -334,7 +334,7 @@ Partial Public Class fentaVofrm
         ' The request is a single-quoted dictionary, e.g.
         ' {'csection_id':'Movies','caddon_id':'myaddon'}.
         request = "{'csection_id':'" & sectionscmb.SelectedItem & "'" + "," + "'caddon_id':" + "'" & addonslst.SelectedItem & "'" & "}"
-        decompyle(request)
+        requestdata(request)
 
         file1 = appPath & "/tmp/" & "file_addons" & ".json"
         If IO.File.Exists(file1) Then IO.File.Delete(file1)
@@ -434,7 +434,7 @@ Partial Public Class fentaVofrm
         cindex = menulst.SelectedIndex
         ' Requests the chosen menu entry by index, e.g. "file_addons,2" for the third entry.
         request = "file_addons" & "," & cindex
-        decompyle(request)
+        requestdata(request)
 
         Dim file1 As String
         file1 = "file_items"

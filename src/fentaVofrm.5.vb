@@ -111,7 +111,7 @@ Partial Public Class fentaVofrm
         End If
 
         request = prev_file & "," & selected_category
-        decompyle(request)
+        requestdata(request)
 
         Dim jfilename As String
         jfilename = "file_items" & cnt
@@ -637,10 +637,6 @@ Partial Public Class fentaVofrm
 
     End Sub
 
-    Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs)
-
-    End Sub
-
 
     Private Sub SplitContainer4_Panel1_Paint(sender As Object, e As PaintEventArgs) Handles SplitContainer4.Paint
 
@@ -653,7 +649,7 @@ Partial Public Class fentaVofrm
         getaddons()
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub SettingsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SettingsToolStripMenuItem.Click
 
         Dim frm As New settfrm
 
@@ -669,7 +665,7 @@ Partial Public Class fentaVofrm
 
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem1.Click
+    Private Sub ExitToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 

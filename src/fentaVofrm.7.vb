@@ -296,19 +296,19 @@ Partial Public Class fentaVofrm
     End Sub
 
     Private Sub SendM3uFileToStbToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SendM3uFileToStbToolStripMenuItem.Click
-        ' The same Form15 serves both menu items. form4str selects "m3u" or "stream" and is reset
+        ' The same Form15 serves both menu items. form15str selects "m3u" or "stream" and is reset
         ' after the dialog closes.
-        form4str = "m3u"
+        form15str = "m3u"
         Dim frm = New Form15
         frm.ShowDialog()
-        form4str = ""
+        form15str = ""
     End Sub
 
     Private Sub PlayStreamOnStbToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PlayStreamOnStbToolStripMenuItem.Click
-        form4str = "stream"
+        form15str = "stream"
         Dim frm = New Form15
         frm.ShowDialog()
-        form4str = ""
+        form15str = ""
     End Sub
 
     Private Sub PackagesLogFileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PackagesLogFileToolStripMenuItem.Click

@@ -57,9 +57,9 @@ Partial Class fentaVofrm
         Me.MenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.InstallAddonFromArchiveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddonsFolderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SettingsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.DeveloperMenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AddonToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CreateNewAddonsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditAddonToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
@@ -699,7 +699,7 @@ Partial Class fentaVofrm
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuToolStripMenuItem, Me.DeveloperMenuToolStripMenuItem, Me.BoxToolStripMenuItem, Me.RepoToolStripMenuItem, Me.DeveloperToolStripMenuItem, Me.SoftwareToolStripMenuItem, Me.ServerToolStripMenuItem, Me.UpdatesToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuToolStripMenuItem, Me.AddonToolStripMenuItem, Me.BoxToolStripMenuItem, Me.RepoToolStripMenuItem, Me.DeveloperToolStripMenuItem, Me.SoftwareToolStripMenuItem, Me.ServerToolStripMenuItem, Me.UpdatesToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Padding = New System.Windows.Forms.Padding(9, 2, 0, 2)
@@ -709,7 +709,7 @@ Partial Class fentaVofrm
         '
         'MenuToolStripMenuItem
         '
-        Me.MenuToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InstallAddonFromArchiveToolStripMenuItem, Me.AddonsFolderToolStripMenuItem, Me.ExitToolStripMenuItem, Me.ExitToolStripMenuItem1})
+        Me.MenuToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.InstallAddonFromArchiveToolStripMenuItem, Me.AddonsFolderToolStripMenuItem, Me.SettingsToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.MenuToolStripMenuItem.Name = "MenuToolStripMenuItem"
         Me.MenuToolStripMenuItem.Size = New System.Drawing.Size(69, 29)
         Me.MenuToolStripMenuItem.Text = "Menu"
@@ -726,24 +726,24 @@ Partial Class fentaVofrm
         Me.AddonsFolderToolStripMenuItem.Size = New System.Drawing.Size(291, 30)
         Me.AddonsFolderToolStripMenuItem.Text = "Addons folder"
         '
+        'SettingsToolStripMenuItem
+        '
+        Me.SettingsToolStripMenuItem.Name = "SettingsToolStripMenuItem"
+        Me.SettingsToolStripMenuItem.Size = New System.Drawing.Size(291, 30)
+        Me.SettingsToolStripMenuItem.Text = "Settings"
+        '
         'ExitToolStripMenuItem
         '
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(291, 30)
-        Me.ExitToolStripMenuItem.Text = "Settings"
+        Me.ExitToolStripMenuItem.Text = "Exit"
         '
-        'ExitToolStripMenuItem1
+        'AddonToolStripMenuItem
         '
-        Me.ExitToolStripMenuItem1.Name = "ExitToolStripMenuItem1"
-        Me.ExitToolStripMenuItem1.Size = New System.Drawing.Size(291, 30)
-        Me.ExitToolStripMenuItem1.Text = "Exit"
-        '
-        'DeveloperMenuToolStripMenuItem
-        '
-        Me.DeveloperMenuToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CreateNewAddonsToolStripMenuItem, Me.EditAddonToolStripMenuItem, Me.ToolStripMenuItem10, Me.EditDefaultModuleToolStripMenuItem, Me.RemoveAddonToolStripMenuItem, Me.OpenAddonPathToolStripMenuItem, Me.PluginSettingsToolStripMenuItem, Me.AddonInfoToolStripMenuItem1, Me.ShowLogFileToolStripMenuItem, Me.CreateAddonPackageToolStripMenuItem, Me.ConvertDefaultModuleToolStripMenuItem, Me.ResizeImagesToolStripMenuItem, Me.DarkenFanartToolStripMenuItem})
-        Me.DeveloperMenuToolStripMenuItem.Name = "DeveloperMenuToolStripMenuItem"
-        Me.DeveloperMenuToolStripMenuItem.Size = New System.Drawing.Size(79, 29)
-        Me.DeveloperMenuToolStripMenuItem.Text = "Addon"
+        Me.AddonToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.CreateNewAddonsToolStripMenuItem, Me.EditAddonToolStripMenuItem, Me.ToolStripMenuItem10, Me.EditDefaultModuleToolStripMenuItem, Me.RemoveAddonToolStripMenuItem, Me.OpenAddonPathToolStripMenuItem, Me.PluginSettingsToolStripMenuItem, Me.AddonInfoToolStripMenuItem1, Me.ShowLogFileToolStripMenuItem, Me.CreateAddonPackageToolStripMenuItem, Me.ConvertDefaultModuleToolStripMenuItem, Me.ResizeImagesToolStripMenuItem, Me.DarkenFanartToolStripMenuItem})
+        Me.AddonToolStripMenuItem.Name = "AddonToolStripMenuItem"
+        Me.AddonToolStripMenuItem.Size = New System.Drawing.Size(79, 29)
+        Me.AddonToolStripMenuItem.Text = "Addon"
         '
         'CreateNewAddonsToolStripMenuItem
         '

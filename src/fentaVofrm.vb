@@ -62,7 +62,7 @@ Partial Public Class fentaVofrm
     ''' 0 through 40.
     ''' </summary>
     Dim psel(40) As String
-    Public form4str As String
+    Public form15str As String
     Public logfrmstring As String
     Public archivename As String = ""
 
@@ -109,9 +109,9 @@ Partial Public Class fentaVofrm
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents MenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InstallAddonFromArchiveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SettingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents DeveloperMenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddonInfoToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CreateNewAddonsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents EditDefaultModuleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

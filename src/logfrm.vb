@@ -4,7 +4,7 @@ Public Class logfrm
 
     End Sub
 
-    Private Sub Form4_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub logfrm_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Dim myfile As String = ""
         r1.Text = ""
 

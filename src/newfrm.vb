@@ -130,7 +130,7 @@ Public Class newfrm
         Me.Dispose()
     End Sub
 
-    Private Sub Form5_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub newfrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ListBox1.SelectedIndex = 0
         ListBox1.Focus()

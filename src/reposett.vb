@@ -11,7 +11,7 @@ Public Class reposett
     ''' <summary>
     ''' Copies text unchecked, so empty boxes are stored as empty strings.
     ''' </summary>
-    Private Sub Form8_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub reposett_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 
         My.Settings.reponame = Me.TextBox13.Text
         My.Settings.repoid = Me.TextBox15.Text
@@ -28,7 +28,7 @@ Public Class reposett
     ''' <summary>
     ''' Every designer default text is replaced here, so default values belong in the settings.
     ''' </summary>
-    Private Sub Form8_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub reposett_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.TextBox13.Text = My.Settings.reponame
         me.TextBox15.Text = My.Settings.repoid
         me.TextBox16.Text =My.Settings.repoversion  

@@ -172,7 +172,7 @@ Public Class zipfrm
         Me.Dispose()
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub zipfrm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The form is shown first so the file dialog opens over it.
         Me.Show()
         If archivename = "" Then

@@ -54,11 +54,11 @@ Public Class MainWindowTests
         Settings.Reload()
         Assert.True(Settings.debugmode)
         Assert.Equal(python, Settings.pythonpath)
-        Assert.True(frm.DeveloperMenuToolStripMenuItem.Visible)
+        Assert.True(frm.AddonToolStripMenuItem.Visible)
         SetInSettings(frm, False, python)
         Settings.Reload()
         Assert.False(Settings.debugmode)
-        Assert.False(frm.DeveloperMenuToolStripMenuItem.Visible)
+        Assert.False(frm.AddonToolStripMenuItem.Visible)
         frm.Close()
     End Sub
 
@@ -68,7 +68,7 @@ Public Class MainWindowTests
         Dim frm = Main(Section)
         frm.addonslst.SelectedItem = "beta"
         Dim sectionIndex = frm.sectionscmb.SelectedIndex
-        Click(frm, "ExitToolStripMenuItem1_Click")
+        Click(frm, "ExitToolStripMenuItem_Click")
         Assert.True(frm.IsDisposed)
         Settings.Reload()
         Assert.Equal(sectionIndex, Settings.lastsection_index)
@@ -184,7 +184,7 @@ Public Class MainWindowTests
                    sett.TextBox1.Text = python
                    sett.Close()
                End Sub)
-        Click(frm, "ExitToolStripMenuItem_Click")
+        Click(frm, "SettingsToolStripMenuItem_Click")
     End Sub
 
     ''' <summary>The main window started again as Main starts it, but keeping the settings the last run left.</summary>

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Running an add-on (jobs 18-21), the host jobs that end in a batch, and the rules they rest on.
-''' The .bat cannot run here, so a test plays the host: Host() writes tmp\data.json when decompyle
+''' The .bat cannot run here, so a test plays the host: Host() writes tmp\data.json when requestdata
 ''' shows "Please wait.....", after the handler has deleted the old data file and before it looks
 ''' for the new one.
 ''' </summary>
