@@ -160,7 +160,7 @@ Partial Public Class fentaVofrm
         param = Replace(param, " ", "")
         Dim args As String = pythmodule_path & " 1" & " " & param
         IO.File.WriteAllText(appPath & "/tmp/args.txt", args)
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\tmp\data.bat", res, True)
+        My.Computer.FileSystem.WriteAllText(batfile, res, True)
 
 
     End Sub

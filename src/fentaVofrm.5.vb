@@ -330,7 +330,7 @@ Partial Public Class fentaVofrm
 
         firstcommand = "" & vbNewLine & """" & exe & """ """ & param & """ '" & 1 & "' " & "'" & param1 & "'" & Chr(13) & vbLf & parampart2
 
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data2.bat", firstcommand, True)
+        My.Computer.FileSystem.WriteAllText(filebat, firstcommand, True)
 
         ShellandWait(filebat)
     End Sub

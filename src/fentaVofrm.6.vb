@@ -273,7 +273,7 @@ Partial Public Class fentaVofrm
 
         Dim datatoadd As String = vbNewLine + """" + pythondrive + """ """ + scriptfile + """" + vbNewLine + pyner
 
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\data2.bat", datatoadd, True)
+        My.Computer.FileSystem.WriteAllText(batfile, datatoadd, True)
         ShellandWait(batfile)
 
     End Sub
@@ -371,7 +371,7 @@ Partial Public Class fentaVofrm
         datatoadd = vbNewLine + """" + pythondrive + """ """ + scriptfile + """ " + datatoadd + " " + vbNewLine + pyner
 
         'write file  
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\tmp\data7.bat", datatoadd, True)
+        My.Computer.FileSystem.WriteAllText(batfile, datatoadd, True)
 
         ShellandWait(batfile)
 

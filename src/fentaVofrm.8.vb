@@ -341,8 +341,8 @@ Partial Public Class fentaVofrm
         ' The trailing pause line keeps the console open so the script output can be read.
         msg = vbCrLf + """" + pythoncli + """ """ + darkenpy + """ " + "'1' " + msg + " " + vbCrLf + command
         ' The True flag appends, which relies on the delete above to start from an empty file.
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
-        Process.Start(Application.StartupPath + "\tmp\darken.bat")
+        My.Computer.FileSystem.WriteAllText(path, msg, True)
+        Process.Start(path)
 
     End Sub
 
@@ -359,8 +359,8 @@ Partial Public Class fentaVofrm
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
         msg = vbCrLf + """" + pythoncli + """ """ + darkenpy + """ " + "'1' " + msg + " " + vbCrLf + command
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
-        Process.Start(Application.StartupPath + "\tmp\darken.bat")
+        My.Computer.FileSystem.WriteAllText(path, msg, True)
+        Process.Start(path)
 
     End Sub
 
@@ -377,8 +377,8 @@ Partial Public Class fentaVofrm
         Dim pythoncli As String
         pythoncli = pythonpath + "\python.exe"
         msg = vbCrLf + """" + pythoncli + """ """ + darkenpy + """ " + "'1' " + msg + " " + vbCrLf + command
-        My.Computer.FileSystem.WriteAllText(Application.StartupPath + "\tmp\darken.bat", msg, True)
-        Process.Start(Application.StartupPath + "\tmp\darken.bat")
+        My.Computer.FileSystem.WriteAllText(path, msg, True)
+        Process.Start(path)
 
     End Sub
 
