@@ -17,12 +17,14 @@ Public Class Form16
         ' readparmfile ends that routine early and returns here.
         On Error Resume Next
         Dim fanartfile As String = fentaVofrm.appPath + "\addons\" + LCase(fentaVofrm.sectionscmb.Text) + "\" + fentaVofrm.addonslst.SelectedItem + "\fanart.jpg"
+        If fentaVofrm.sectionscmb.Text = "Kodi" Then fanartfile = fentaVofrm.kodipath + "\addons\" + fentaVofrm.addonslst.SelectedItem + "\fanart.jpg"
         Me.BackgroundImage = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(fanartfile)))
         readparmfile()
     End Sub
     Private Sub readparmfile()
         Dim args() As String
         Dim pfile As String = fentaVofrm.appPath + "\addons\" + LCase(fentaVofrm.sectionscmb.Text) + "\" + fentaVofrm.addonslst.SelectedItem + "\params"
+        If fentaVofrm.sectionscmb.Text = "Kodi" Then pfile = fentaVofrm.kodipath + "\addons\" + fentaVofrm.addonslst.SelectedItem + "\params"
 
         If Not IO.File.Exists(pfile) Then
             Exit Sub
@@ -77,6 +79,7 @@ Public Class Form16
         Dim args() As String
         Dim line As String
         Dim params As String = fentaVofrm.appPath + "\addons\" + LCase(fentaVofrm.sectionscmb.Text) + "\" + fentaVofrm.addonslst.SelectedItem + "\params"
+        If fentaVofrm.sectionscmb.Text = "Kodi" Then params = fentaVofrm.kodipath + "\addons\" + fentaVofrm.addonslst.SelectedItem + "\params"
 
         If IO.File.Exists(params) Then
             args = IO.File.ReadAllLines(params)

@@ -115,6 +115,20 @@ Public Class AddonTests
         End Sub)
         Assert.Equal("24,#FF0000,#00FF00,#000080,list,False,music,twisted,False", shown)
         Assert.Equal({"##params##", "plugin_id==alpha"}.Concat(keys.Select(Function(k) k.Replace("list", "thumbnails"))).Concat({"autonext==False"}), File.ReadAllLines(params))
+        ' A Kodi add-on's params lie in its own folder under kodipath.
+        Dim kodi = Path.Combine(AppPath, "tmp", "kodi", "addons", "plugin.video.kx")
+        MakeAddon(kodi, "plugin.video.kx")
+        File.WriteAllLines(Path.Combine(kodi, "params"), {"textsize==30"})
+        frm.kodipath = Path.Combine(AppPath, "tmp", "kodi")
+        frm.sectionscmb.SelectedItem = "Kodi"
+        frm.addonslst.SelectedItem = "plugin.video.kx"
+        Open(Of Form16)(frm, "ToolStripMenuItem10_Click", Sub(p)
+            shown = p.ComboBox1.Text
+            Click(p, "Button1_Click")
+        End Sub)
+        Assert.Equal("30", shown)
+        Assert.Equal(10, File.ReadAllLines(Path.Combine(kodi, "params")).Length)
+        Directory.Delete(frm.kodipath, True)
         frm.Close()
     End Sub
 
