@@ -38,6 +38,7 @@ Partial Class Form3
         Me.r1.Location = New System.Drawing.Point(23, 52)
         Me.r1.Name = "r1"
         Me.r1.Size = New System.Drawing.Size(483, 341)
+        Me.r1.WordWrap = False
         Me.r1.TabIndex = 0
         Me.r1.Text = ""
         '
@@ -60,6 +61,7 @@ Partial Class Form3
         Me.r2.Location = New System.Drawing.Point(525, 52)
         Me.r2.Name = "r2"
         Me.r2.Size = New System.Drawing.Size(471, 341)
+        Me.r2.WordWrap = False
         Me.r2.TabIndex = 2
         Me.r2.Text = ""
         '
@@ -104,6 +106,7 @@ Partial Class Form3
         Me.r3.Location = New System.Drawing.Point(23, 475)
         Me.r3.Name = "r3"
         Me.r3.Size = New System.Drawing.Size(973, 238)
+        Me.r3.WordWrap = False
         Me.r3.TabIndex = 6
         Me.r3.Text = ""
         '

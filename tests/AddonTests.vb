@@ -166,6 +166,19 @@ Public Class AddonTests
         Assert.False(File.Exists(AppFile("addons", "movies", "beta", "resources", "settings.xml")))
         Assert.Equal("Settings.xml is not available", shown(6))
         Assert.Contains("resources", shown.Last())
+        ' A Kodi add-on's addon.xml lies under kodipath; its lines, longer than the box is wide, are saved as they were.
+        Dim kodi = Path.Combine(AppPath, "tmp", "kodi", "addons", "plugin.video.kx")
+        MakeAddon(kodi, "plugin.video.kx")
+        Dim lines = File.ReadAllLines(Path.Combine(kodi, "addon.xml"))
+        frm.kodipath = Path.Combine(AppPath, "tmp", "kodi")
+        frm.sectionscmb.SelectedItem = "Kodi"
+        frm.addonslst.SelectedItem = "plugin.video.kx"
+        Open(Of Form3)(frm, "AddonInfoToolStripMenuItem1_Click", Sub(f)
+            f.r1.Text = f.r1.Text.TrimEnd() & vbLf & "<!-- added -->"
+            Click(f, "Button1_Click")
+        End Sub)
+        Assert.Equal(lines.Concat({"<!-- added -->"}), File.ReadAllLines(Path.Combine(kodi, "addon.xml")))
+        Directory.Delete(frm.kodipath, True)
         frm.Close()
     End Sub
 
